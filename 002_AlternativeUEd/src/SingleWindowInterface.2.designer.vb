@@ -1,0 +1,56 @@
+Partial Class SingleWindowInterface
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnBrushSelectLast As System.Windows.Forms.Button
+    Friend WithEvents btnBrushSelectNext As System.Windows.Forms.Button
+    Friend WithEvents btnBrushSelectNonsolids As System.Windows.Forms.Button
+    Friend WithEvents btnBrushSelectFirst As System.Windows.Forms.Button
+    Friend WithEvents btnBrushSelectSubtracts As System.Windows.Forms.Button
+    Friend WithEvents btnBrushSelectAll As System.Windows.Forms.Button
+    Friend WithEvents btnBrushSelectSemisolids As System.Windows.Forms.Button
+    Friend WithEvents btnBrushSelectAdds As System.Windows.Forms.Button
+    Friend WithEvents btnTransformPermamently As System.Windows.Forms.Button
+    Friend WithEvents btnBrushDelete As System.Windows.Forms.Button
+    Friend WithEvents btnBrushDuplicate As System.Windows.Forms.Button
+    Friend WithEvents btnBrushOrderLast As System.Windows.Forms.Button
+    Friend WithEvents btnBrushOrderFirst As System.Windows.Forms.Button
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnU95GravityOff As System.Windows.Forms.Button
+    Friend WithEvents btnU95CollisionOff As System.Windows.Forms.Button
+    Friend WithEvents btnU95PlayerCtrlsOff As System.Windows.Forms.Button
+    Friend WithEvents btnU95GravityOn As System.Windows.Forms.Button
+    Friend WithEvents btnU95CollisionOn As System.Windows.Forms.Button
+    Friend WithEvents btnU95PlayerCtrlsOn As System.Windows.Forms.Button
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents btnSelectSurfCoplanar As System.Windows.Forms.Button
+    Friend WithEvents lbSurfacesSelected As System.Windows.Forms.Label
+    Friend WithEvents btnSelectSurfBrush As System.Windows.Forms.Button
+    Friend WithEvents btnSelectSurfNone As System.Windows.Forms.Button
+    Friend WithEvents lbActorsSelected As System.Windows.Forms.Label
+    Friend WithEvents btnSelectSurfAll As System.Windows.Forms.Button
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents btnSelectActorsAll As System.Windows.Forms.Button
+    Friend WithEvents btnSelectActorsOfclass As System.Windows.Forms.Button
+    Friend WithEvents btnSelectActorsNone As System.Windows.Forms.Button
+    Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents menuNew As System.Windows.Forms.MenuItem
+    Friend WithEvents menuOpen As System.Windows.Forms.MenuItem
+    Friend WithEvents menuSave As System.Windows.Forms.MenuItem
+    Friend WithEvents menuSaveAs As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents menuImportT3D As System.Windows.Forms.MenuItem
+    Friend WithEvents menuExportT3D As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents menuUndo As System.Windows.Forms.MenuItem
+    Friend WithEvents menuRedo As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+    Friend WithEvents menuCut As System.Windows.Forms.MenuItem
+    Friend WithEvents menuCopy As System.Windows.Forms.MenuItem
+End Class

@@ -1,0 +1,51 @@
+Partial Class SingleWindowInterface
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents menuPaste As System.Windows.Forms.MenuItem
+    Friend WithEvents menuDuplicate As System.Windows.Forms.MenuItem
+    Friend WithEvents menuDelete As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents menuBrushLoad As System.Windows.Forms.MenuItem
+    Friend WithEvents menuBrushSave As System.Windows.Forms.MenuItem
+    Friend WithEvents menuBrushImport As System.Windows.Forms.MenuItem
+    Friend WithEvents menuBrushExport As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents menuLevelLinks As System.Windows.Forms.MenuItem
+    Friend WithEvents menuValidateLevel As System.Windows.Forms.MenuItem
+    Friend WithEvents menuOptions As System.Windows.Forms.MenuItem
+    Friend WithEvents menuEditorOptions As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
+    Friend WithEvents menuAntialias As System.Windows.Forms.MenuItem
+    Friend WithEvents menuStretch As System.Windows.Forms.MenuItem
+    Friend WithEvents menuBilinear As System.Windows.Forms.MenuItem
+    Friend WithEvents menuLightmap As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents menuEpicWebsite As System.Windows.Forms.MenuItem
+    Friend WithEvents menuAbout As System.Windows.Forms.MenuItem
+    Friend WithEvents LevelContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents LevelPropertiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActorContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ActorPropertiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MoverToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Key0baseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Key1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Key2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Key3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SelectNoneToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAllOfThisTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeThisCurrentClassToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PlaceOnFloorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlaceOnCeilingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FloorAboveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FloorBelowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DuplicateToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SurfaceContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SurfacePropertiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TexturePanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextureRotateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

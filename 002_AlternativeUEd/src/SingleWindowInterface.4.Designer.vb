@@ -1,0 +1,49 @@
+Partial Class SingleWindowInterface
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextureScaleToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AlignSelectedToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FloorceilingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WallDirectionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WallPanToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UnalignToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As ToolStripSeparator
+    Friend WithEvents SelectSurfacesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MatchingGroupsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MatchingItemsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MatchingBrushToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MatchingTextureToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents AllAdjacentsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AdjacentCoplanarsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AdjacentWallsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AdjacentFloorsceilingsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AdjacentSlantsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents ReverseToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As ToolStripSeparator
+    Friend WithEvents MemorizeSetToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RecallMemoryToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OrWithMemoryToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AndWithMemoryToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents XorWithMemoryToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SelectAllSurfacesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SelectNoneToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label31 As Label
+    Friend WithEvents SplitContainer1 As SplitContainer
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents btnDelete As Button
+    Friend WithEvents btnDuplicate As Button
+    Friend WithEvents btnSave As Button
+    Friend WithEvents btnRedo As Button
+    Friend WithEvents btnOpen As Button
+    Friend WithEvents btnUndo As Button
+    Friend WithEvents btnNew As Button
+    Friend WithEvents btnScriptEd As Button
+    Friend WithEvents btnPropLevel As Button
+    Friend WithEvents btnBuildOptions As Button
+    Friend WithEvents btnBrMesh As Button
+    Friend WithEvents btnPropSurface As Button
+    Friend WithEvents btnBuildAll As Button
+End Class
