@@ -192,6 +192,6 @@ Public Class BrushBuilderPropertiesAsync
 
     Private Sub btnBuild_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnBuild.Click
         ' Builds with the field values as currently written, so later edits need another click.
-        theBrush.BuildAndSet()
+        theBrush.BuildPressed()
     End Sub
 End Class

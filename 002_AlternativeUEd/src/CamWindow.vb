@@ -10,7 +10,7 @@ Public Class CamWindow
     ''' </summary>
     Private Sub FormLoadedTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormLoadedTimer.Tick
         FormLoadedTimer.Stop()
-        Unr.Exec("CAMERA OPEN HWND=" & Convert.ToString(Handle) & " X=0 Y=0 XR=" & Width & " YR=" & Height & " FLAGS=1737 REN=6 NAME=" & Convert.ToString(Handle))
+        UnDllLoader.Exec("CAMERA OPEN HWND=" & Convert.ToString(Handle) & " X=0 Y=0 XR=" & Width & " YR=" & Height & " FLAGS=1737 REN=6 NAME=" & Convert.ToString(Handle))
         isLoaded = True
     End Sub
 
@@ -18,7 +18,7 @@ Public Class CamWindow
         ' Resizes before the first open are ignored. Later ones repeat the open under the same
         ' NAME with the new size, leaving out FLAGS and REN.
         If isLoaded Then
-            Unr.Exec("CAMERA OPEN HWND=" & Convert.ToString(Handle) & " X=0 Y=0 XR=" & Width & " YR=" & Height & " NAME=" & Convert.ToString(Handle))
+            UnDllLoader.Exec("CAMERA OPEN HWND=" & Convert.ToString(Handle) & " X=0 Y=0 XR=" & Width & " YR=" & Height & " NAME=" & Convert.ToString(Handle))
         End If
     End Sub
 

@@ -453,3 +453,18 @@ Public Module EditorActions
     End Sub
 
 End Module
+
+''' <summary>
+''' A single shared instance per builder means values edited in the dialog persist between openings.
+''' </summary>
+Public Module BrushBuilders
+    Public LinearStairBuilder As New LinearStairBuilder
+    Public CylinderBuilder As New CylinderBuilder
+    Public CubeBuilder As New CubeBuilder
+    Public ConeBuilder As New ConeBuilder
+    Public SheetBuilder As New SheetBuilder
+    Public VolumetricBuilder As New VolumetricBuilder
+    Public CurvedStairBuilder As New CurvedStairBuilder
+    Public SpiralStairBuilder As New SpiralStairBuilder
+    Public TetrahedronBuilder As New TetrahedronBuilder
+End Module

@@ -4,8 +4,6 @@ Imports System.IO
 Partial Public Class SingleWindowInterface
     Inherits System.Windows.Forms.Form
 
-    Private Const WM_CALLBACK As Integer = 32
-
     'Embed a window into center panel
 
     Public Sub OpenViewports()

@@ -142,7 +142,7 @@ Friend Class TwoDBrushBuilder
 			If make_back Then
 				For Each poly In Shapes
 					PolyBegin(If(test_left, -1, 1), "Back", 0)
-					For Each pv In poly.Verts
+					For Each pv As ProcessedVert In poly.Verts
 						' The back cap sits at the last segment's end angle, e.g. 4 of 8 gives
 						' 32768.
 						Dim pv3d = TwoDTo3D(pv.Vert), rotpv3d = pv3d.Rotate(Rot(CInt(RevolveUsed / RevolvePer360 * 65536), 0, 0))

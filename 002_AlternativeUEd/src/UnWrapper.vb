@@ -422,9 +422,9 @@ Public Class UnWrapper
                 UnDllLoader.Exec("Mode BrushRotate")
             Case EMode.BrushScale
                 UnDllLoader.Exec("Mode BrushScale")
-            Case EMode.AddActor
+            Case EMode.ActorAdd
                 UnDllLoader.Exec("Mode AddActor")
-            Case EMode.MoveActor
+            Case EMode.ActorMove
                 UnDllLoader.Exec("Mode MoveActor")
         End Select
     End Sub

@@ -5,9 +5,35 @@
 ''' </summary>
 Public MustInherit Class BrushBuilder
 
+    ''' <summary>
+    ''' Raised by BuildPressed with the brush as T3D text, for the program to set it.
+    ''' </summary>
+    Public Event Built(ByVal sender As Object, ByVal e As BuiltEventArgs)
+
+    ''' <summary>
+    ''' Writes vertices as "Vertex X=x Y=y Z=z" instead of "Vertex x, y, z".
+    ''' </summary>
+    Public Shared UseU95Syntax As Boolean
+
+    Private Shared PropertiesWindow As PropWindow
+
+    Public Overridable ReadOnly Property Name() As String
+        Get
+            Return Me.GetType.Name
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property Icon() As Image
+        Get
+            Return Nothing
+        End Get
+    End Property
+
 #Region "Public methods"
-    Public Sub ShowPropertiesAsync()
-        BrushBuilderPropertiesAsync.EditProps(Me)
+    Public Sub ShowProperties()
+        ' One window serves every builder; once closed it is made anew.
+        If PropertiesWindow Is Nothing OrElse PropertiesWindow.IsDisposed Then PropertiesWindow = New PropWindow
+        PropertiesWindow.EditProps(Me)
     End Sub
 
 
@@ -90,7 +116,7 @@ Public MustInherit Class BrushBuilder
                     sb.Append("X=")
                 End If
 
-                sb.Append(EdModule.NumToStr(vert.X))
+                sb.Append(NumToStr(vert.X))
 
                 If Not useU95Syntax Then
                     sb.Append(","c)
@@ -102,7 +128,7 @@ Public MustInherit Class BrushBuilder
                     sb.Append("Y=")
                 End If
 
-                sb.Append(EdModule.NumToStr(vert.Y))
+                sb.Append(NumToStr(vert.Y))
 
                 If Not useU95Syntax Then
                     sb.Append(","c)
@@ -114,7 +140,7 @@ Public MustInherit Class BrushBuilder
                     sb.Append("Z=")
                 End If
 
-                sb.AppendLine(EdModule.NumToStr(vert.Z))
+                sb.AppendLine(NumToStr(vert.Z))
             Next
 
             'End of polygon.
@@ -131,20 +157,14 @@ Public MustInherit Class BrushBuilder
     ''' </summary>
     Public Function BuildT3D() As String
         Build()
-        Return GetT3D(EdSettings.Settings.GetBool("compat u95"))
+        Return GetT3D(UseU95Syntax)
     End Function
 
-    Public Sub BuildAndSet()
-
-        ' The brush is sent first, so the integrity warning never stops it from being set.
-        UnrW.BrushSet(BuildT3D())
-
-        If EdSettings.Settings.GetBool("checkbrush") = True Then CheckIntegrity()
-
-        If (EdSettings.Settings.GetBool("editing cameramove on brushbuild") = True) Then
-            ActModeCameraMove()
-        End If
-
+    ''' <summary>
+    ''' Builds and, only when Build succeeds, raises Built with the brush's T3D text.
+    ''' </summary>
+    Public Sub BuildPressed()
+        If Build() Then RaiseEvent Built(Me, New BuiltEventArgs With {.T3D = GetT3D(UseU95Syntax)})
     End Sub
 
 #End Region
@@ -296,6 +316,13 @@ Public MustInherit Class BrushBuilder
     ''' <summary>
     ''' Ends a polygon description.
     ''' </summary>
+    ''' <summary>
+    ''' Adds a new vertex at V to the polygon begun by PolyBegin.
+    ''' </summary>
+    Protected Sub Polyv(ByVal V As Vector)
+        Polyi(Vertexv(V))
+    End Sub
+
     Protected Sub PolyEnd()
         ' So this method doesn't actually do anything. And that's fine ^_^.
     End Sub
@@ -316,6 +343,20 @@ Public MustInherit Class BrushBuilder
         End With
 
         Return Vect
+    End Function
+
+    ''' <summary>
+    ''' Creates a rotator; 65536 units make a full turn.
+    ''' </summary>
+    Protected Shared Function Rot(ByVal Pitch As Integer, ByVal Yaw As Integer, ByVal Roll As Integer) As Rotator
+        Rot.Pitch = Pitch : Rot.Yaw = Yaw : Rot.Roll = Roll
+    End Function
+
+    ''' <summary>
+    ''' Numbers in T3D text always use "." and at most 6 decimals.
+    ''' </summary>
+    Private Shared Function NumToStr(ByVal val As Double) As String
+        Return (Math.Round(val * 1000000.0) * 0.000001).ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Function
 
     Protected Shared Function Distance(ByVal vect1 As Vector, ByVal vect2 As Vector) As Double
@@ -413,6 +454,33 @@ Public MustInherit Class BrushBuilder
         Public Shared Operator /(ByVal lhs As Vector, ByVal rhs As Double) As Vector
             Return Vect(lhs.X / rhs, lhs.Y / rhs, lhs.Z / rhs)
         End Operator
+
+        ''' <summary>
+        ''' Multiplies component by component, e.g. to scale X and Y but not Z.
+        ''' </summary>
+        Public Shared Operator *(ByVal lhs As Vector, ByVal rhs As Vector) As Vector
+            Return Vect(lhs.X * rhs.X, lhs.Y * rhs.Y, lhs.Z * rhs.Z)
+        End Operator
+
+        ''' <summary>
+        ''' Turns by Roll (+Y toward +Z), then Pitch (+X toward +Z), then Yaw (+X toward +Y).
+        ''' </summary>
+        Public Function Rotate(ByVal r As Rotator) As Vector
+            Dim a As Double, v As Vector = Me
+            a = r.Roll * Math.PI / 32768
+            v = Vect(v.X, v.Y * Math.Cos(a) - v.Z * Math.Sin(a), v.Y * Math.Sin(a) + v.Z * Math.Cos(a))
+            a = r.Pitch * Math.PI / 32768
+            v = Vect(v.X * Math.Cos(a) - v.Z * Math.Sin(a), v.Y, v.X * Math.Sin(a) + v.Z * Math.Cos(a))
+            a = r.Yaw * Math.PI / 32768
+            Return Vect(v.X * Math.Cos(a) - v.Y * Math.Sin(a), v.X * Math.Sin(a) + v.Y * Math.Cos(a), v.Z)
+        End Function
+    End Structure
+
+    ''' <summary>
+    ''' A rotation in units of 65536 to a full turn.
+    ''' </summary>
+    Protected Structure Rotator
+        Dim Pitch, Yaw, Roll As Integer
     End Structure
 #End Region
 
@@ -432,16 +500,9 @@ Public Class EditableBBPropertyAttribute
 End Class
 
 ''' <summary>
-''' A single shared instance per builder means values edited in the dialog persist between openings.
+''' The brush built by BuildPressed, as T3D text.
 ''' </summary>
-Public Module BrushBuilders
-    Public LinearStairBuilder As New LinearStairBuilder
-    Public CylinderBuilder As New CylinderBuilder
-    Public CubeBuilder As New CubeBuilder
-    Public ConeBuilder As New ConeBuilder
-    Public SheetBuilder As New SheetBuilder
-    Public VolumetricBuilder As New VolumetricBuilder
-    Public CurvedStairBuilder As New CurvedStairBuilder
-    Public SpiralStairBuilder As New SpiralStairBuilder
-    Public TetrahedronBuilder As New TetrahedronBuilder
-End Module
+Public Class BuiltEventArgs
+    Inherits EventArgs
+    Public T3D As String
+End Class
