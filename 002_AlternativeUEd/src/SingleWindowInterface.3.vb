@@ -14,6 +14,22 @@ Partial Public Class SingleWindowInterface
     End Sub
 
     ''' <summary>
+    ''' Loads settings, engine and brush builders, then embeds the viewport that the "viewports"
+    ''' setting names: "four", "one", or nothing.
+    ''' </summary>
+    Private Sub SingleWindowInterface_Load(sender As Object, e As EventArgs) Handles Me.Load
+        EdModule.Init1(Me)
+        Select Case EdSettings.Settings.GetProp("viewports", "")
+            Case "four" : centerThing = New FourViewports
+            Case "one" : centerThing = New ViewportForm
+        End Select
+        If centerThing IsNot Nothing Then
+            Utils.PutFormInside(centerThing, centerPanel)
+            centerThing.Show()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Runs on Shown rather than Load, so the window is already on screen when the cameras open.
     ''' Init2 comes last, after the viewports and brush builders.
     ''' </summary>

@@ -434,7 +434,7 @@ Public Class TwoDForm
                     isConcave = True
                     Dim generatorSide As Integer = 0
                     Dim left0 As Boolean = Not ps.GetVert(j - 1).ConcaveVert
-                    Dim right0 As Boolean = Not ps.GetVert(j - 1).ConcaveVert
+                    Dim right0 As Boolean = Not ps.GetVert(j + 1).ConcaveVert
 LabelSideLoop:
                     If left0 Then
                         generatorSide = -1
@@ -559,6 +559,16 @@ LabelSideLoop:
         Next
         theList.Clear()
         theList.AddRange(r)
+    End Sub
+
+    ''' <summary>
+    ''' Starts over with one square, the global origin at (0,0) and nothing selected.
+    ''' </summary>
+    Sub ResetShapes()
+        Me.Shapes.Clear()
+        Me.Shapes.Add(Polygon.CreateSquare())
+        GlobalOrigin = New PointF(0, 0)
+        Me.SelectedThing.Kind = ThingAtPointKind.Nothing
     End Sub
 
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click, NewToolStripMenuItem.Click
