@@ -1,0 +1,85 @@
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test code on one UI thread, where the program's default form instances live, and keeps
+''' the stand-in engine's log (it writes to standard output).
+''' </summary>
+Public Module Ui
+    Private Anchor As Form
+    Private ReadOnly Log As New StringWriter
+
+    Private Sub Start()
+        Console.SetOut(Log)
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                Anchor = New Form With {.ShowInTaskbar = False}
+                                Dim h = Anchor.Handle
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    ''' <summary>
+    ''' Runs action on the UI thread, with the main window started as the program starts it.
+    ''' </summary>
+    Public Sub Run(ByVal action As Action)
+        If Anchor Is Nothing Then Start()
+        Dim err As ExceptionDispatchInfo = Nothing
+        Anchor.Invoke(Sub()
+                          Try
+                              If Not Main.Visible Then Main.Show()
+                              action()
+                          Catch ex As Exception
+                              err = ExceptionDispatchInfo.Capture(ex)
+                          End Try
+                      End Sub)
+        If err IsNot Nothing Then err.Throw()
+    End Sub
+
+    Public ReadOnly Property Main As SingleWindowInterface
+        Get
+            Return Global.AlternativeUEd.My.MyProject.Forms.SingleWindowInterface
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The engine log written since the last call.
+    ''' </summary>
+    Public Function TakeLog() As String
+        Dim s = Log.ToString()
+        Log.GetStringBuilder().Clear()
+        Return s
+    End Function
+
+    ''' <summary>
+    ''' Runs action while answer handles each modal window it opens (a message box, a dialog);
+    ''' returns the titles and texts of those windows.
+    ''' </summary>
+    Public Function WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As String
+        Dim before As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim seen As New Text.StringBuilder
+        Dim tm As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    If before.Contains(f) OrElse Not f.Modal Then Continue For
+                                    before.Add(f)
+                                    seen.AppendLine(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                    If answer IsNot Nothing Then answer(f) Else f.Close()
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            action()
+        Finally
+            tm.Dispose()
+        End Try
+        Return seen.ToString()
+    End Function
+End Module
