@@ -61,6 +61,6 @@ Friend NotInheritable Class Backups
     End Sub
 
     Private Shared Sub SaveMapInternal(ByVal name As String)
-        UnrW.MapSave(name, False)
+        UnrW.MapSave(name, True)
     End Sub
 End Class

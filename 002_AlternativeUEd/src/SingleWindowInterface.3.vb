@@ -60,6 +60,41 @@ Partial Public Class SingleWindowInterface
         lbFile.Text = EdModule.UnrW.CurrentMap
     End Sub
 
+    ''' <summary>
+    ''' The engine reports its changes to this window as WM_CALLBACK with an EUnrealEdCallbacks
+    ''' code in WParam. Under Mono the message also arrives for other reasons, so only known codes
+    ''' are handed on, and the message always goes on to the base class.
+    ''' </summary>
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If m.Msg = WM_CALLBACK AndAlso [Enum].IsDefined(GetType(EUnrealEdCallbacks), m.WParam.ToInt32) Then
+            OnEngineCallback(CType(m.WParam.ToInt32, EUnrealEdCallbacks))
+        End If
+        MyBase.WndProc(m)
+    End Sub
+
+    Private Sub OnEngineCallback(ByVal num As EUnrealEdCallbacks)
+        Dim rtClickMenu As Boolean = EdSettings.Settings.GetBool("editing rtclick menu")
+        Select Case num
+            Case EUnrealEdCallbacks.EDC_CurClassChange, EUnrealEdCallbacks.EDC_CurTexChange, EUnrealEdCallbacks.EDC_MapChange
+                RefreshStatusBar()
+            Case EUnrealEdCallbacks.EDC_SelActorChange
+                RefreshStatusBar()
+                If EdSettings.Settings.GetBool("editing actormove cameramove on actorselection") Then
+                    EdModule.UnrW.SetMode(If(EdModule.UnrW.GetSelectedActorCount() > 0, EMode.ActorMove, EMode.CameraMove))
+                End If
+            Case EUnrealEdCallbacks.EDC_SelPolyChange
+                If EdSettings.Settings.GetBool("editing deselect actors on polyselect") Then EdModule.UnrW.ActorSelectNone()
+            Case EUnrealEdCallbacks.EDC_RtClickActor
+                If rtClickMenu Then ActorContextMenu.Show(Cursor.Position)
+            Case EUnrealEdCallbacks.EDC_RtClickPoly
+                If rtClickMenu Then SurfaceContextMenu.Show(Cursor.Position)
+            Case EUnrealEdCallbacks.EDC_RtClickWindow, EUnrealEdCallbacks.EDC_RtClickWindowCanAdd
+                If rtClickMenu Then LevelContextMenu.Show(Cursor.Position)
+        End Select
+        RaiseEvent EdCallback(num)
+        EdModule.RaiseEdCallback(num)
+    End Sub
+
     Private Sub icbGrid_CheckedChangedByUser(sender As Object, e As EventArgs) Handles icbGrid.CheckedChangedByUser
         EdModule.UnrW.SetGridEnabled(icbGrid.Checked)
     End Sub
@@ -129,7 +164,7 @@ Partial Public Class SingleWindowInterface
     End Sub
 
     Private Sub btnPolysFromBrush_Click(sender As Object, e As EventArgs) Handles btnPolysFromBrush.Click
-        EdModule.UnrW.PolysToBrush()
+        EdModule.UnrW.PolysFromBrush()
     End Sub
 
     ''' <summary>
@@ -624,19 +659,19 @@ Partial Public Class SingleWindowInterface
         EdModule.UnrW.Delete()
     End Sub
 
-    Private Sub btnBrClass_Click(sender As Object, e As EventArgs)
+    Private Sub btnBrClass_Click(sender As Object, e As EventArgs) Handles btnBrClass.Click
         Utils.ShowOrFocusForm(ClassBrowser)
     End Sub
 
-    Private Sub btnBrMusic_Click(sender As Object, e As EventArgs)
+    Private Sub btnBrMusic_Click(sender As Object, e As EventArgs) Handles btnBrMusic.Click
         Utils.ShowOrFocusForm(MusicBrowser)
     End Sub
 
-    Private Sub btnBrSound_Click(sender As Object, e As EventArgs)
+    Private Sub btnBrSound_Click(sender As Object, e As EventArgs) Handles btnBrSound.Click
         Utils.ShowOrFocusForm(SoundBrowser)
     End Sub
 
-    Private Sub btnBrTexture_Click(sender As Object, e As EventArgs)
+    Private Sub btnBrTexture_Click(sender As Object, e As EventArgs) Handles btnBrTexture.Click
         ' The "compat u95" setting decides which of the two texture browser windows opens.
         If EdSettings.Settings.GetBool("compat u95") Then Utils.ShowOrFocusForm(U95TextureBrowser) Else Utils.ShowOrFocusForm(TextureBrowser)
     End Sub
@@ -649,7 +684,7 @@ Partial Public Class SingleWindowInterface
         Utils.ShowOrFocusForm(ScriptWindow)
     End Sub
 
-    Private Sub btnPropActor_Click(sender As Object, e As EventArgs)
+    Private Sub btnPropActor_Click(sender As Object, e As EventArgs) Handles btnPropActor.Click
         ' With "compat u95" on, actor properties are shown as plain text read from the engine, not
         ' in the properties window.
         If EdSettings.Settings.GetBool("compat u95") Then LongTextWindow.ShowText(UnDllLoader.GetProp("ACTOR", "PROPERTIES"), "U95 actor properties") Else Utils.ShowOrFocusForm(PropertiesWindow)
@@ -665,15 +700,15 @@ Partial Public Class SingleWindowInterface
         If UnDllLoader.GetProp("actor", "levelproperties") = "" Then LevelProperties082.Show() Else PropertiesWindow.ShowLevelProperties()
     End Sub
 
-    Private Sub btnBuildGeom_Click(sender As Object, e As EventArgs)
+    Private Sub btnBuildGeom_Click(sender As Object, e As EventArgs) Handles btnBuildGeom.Click
         EdModule.UnrW.RebuildMap()
     End Sub
 
-    Private Sub btnBuildBSP_Click(sender As Object, e As EventArgs)
+    Private Sub btnBuildBSP_Click(sender As Object, e As EventArgs) Handles btnBuildBSP.Click
         EdModule.UnrW.RebuildBSP()
     End Sub
 
-    Private Sub btnBuildLight_Click(sender As Object, e As EventArgs)
+    Private Sub btnBuildLight_Click(sender As Object, e As EventArgs) Handles btnBuildLight.Click
         EdModule.UnrW.RebuildLighting()
     End Sub
 
@@ -685,63 +720,63 @@ Partial Public Class SingleWindowInterface
         Utils.ShowOrFocusForm(RebuildOptions)
     End Sub
 
-    Private Sub btnModeCamera_Click(sender As Object, e As EventArgs)
+    Private Sub btnModeCamera_Click(sender As Object, e As EventArgs) Handles btnModeCamera.Click
         UnDllLoader.Exec("MODE CAMERAMOVE")
     End Sub
 
-    Private Sub btnModeRotate_Click(sender As Object, e As EventArgs)
+    Private Sub btnModeRotate_Click(sender As Object, e As EventArgs) Handles btnModeRotate.Click
         UnDllLoader.Exec("MODE BRUSHROTATE")
     End Sub
 
-    Private Sub btnModeScale_Click(sender As Object, e As EventArgs)
+    Private Sub btnModeScale_Click(sender As Object, e As EventArgs) Handles btnModeScale.Click
         UnDllLoader.Exec("MODE BRUSHSCALE")
     End Sub
 
-    Private Sub btnModeMapEdit_Click(sender As Object, e As EventArgs)
+    Private Sub btnModeMapEdit_Click(sender As Object, e As EventArgs) Handles btnModeMapEdit.Click
         UnDllLoader.Exec("MAP EDIT=ON")
     End Sub
 
-    Private Sub btnModeActorAdd_Click(sender As Object, e As EventArgs)
+    Private Sub btnModeActorAdd_Click(sender As Object, e As EventArgs) Handles btnModeActorAdd.Click
         UnDllLoader.Exec("MODE ADDACTOR")
     End Sub
 
-    Private Sub btnModeTexPan_Click(sender As Object, e As EventArgs)
+    Private Sub btnModeTexPan_Click(sender As Object, e As EventArgs) Handles btnModeTexPan.Click
         UnDllLoader.Exec("MODE TEXTUREPAN")
     End Sub
 
-    Private Sub btnModeTexRot_Click(sender As Object, e As EventArgs)
+    Private Sub btnModeTexRot_Click(sender As Object, e As EventArgs) Handles btnModeTexRot.Click
         UnDllLoader.Exec("MODE TEXTUREROTATE")
     End Sub
 
-    Private Sub btnModeMore_Click(sender As Object, e As EventArgs)
+    Private Sub btnModeMore_Click(sender As Object, e As EventArgs) Handles btnModeMore.Click
         Utils.ShowOrFocusForm(ModeSelectionWindow)
     End Sub
 
-    Private Sub btnAdd_Click(sender As Object, e As EventArgs)
+    Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
         EdModule.UnrW.BrushAdd()
     End Sub
 
-    Private Sub btnSubtract_Click(sender As Object, e As EventArgs)
+    Private Sub btnSubtract_Click(sender As Object, e As EventArgs) Handles btnSubtract.Click
         EdModule.UnrW.BrushSubtract()
     End Sub
 
-    Private Sub btnIntersect_Click(sender As Object, e As EventArgs)
+    Private Sub btnIntersect_Click(sender As Object, e As EventArgs) Handles btnIntersect.Click
         EdModule.UnrW.BrushIntersect()
     End Sub
 
-    Private Sub btnDeintersect_Click(sender As Object, e As EventArgs)
+    Private Sub btnDeintersect_Click(sender As Object, e As EventArgs) Handles btnDeintersect.Click
         EdModule.UnrW.BrushDeintersect()
     End Sub
 
-    Private Sub btnAddSpecial_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddSpecial_Click(sender As Object, e As EventArgs) Handles btnAddSpecial.Click
         Utils.ShowOrFocusForm(AddSpecialWindow)
     End Sub
 
-    Private Sub btnAddMover_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddMover_Click(sender As Object, e As EventArgs) Handles btnAddMover.Click
         UnDllLoader.Exec("BRUSH ADDMOVER")
     End Sub
 
-    Private Sub btnNewCam_Click(sender As Object, e As EventArgs)
+    Private Sub btnNewCam_Click(sender As Object, e As EventArgs) Handles btnNewCam.Click
         Utils.ShowOrFocusForm(NewCameraWindow)
     End Sub
 
@@ -749,7 +784,7 @@ Partial Public Class SingleWindowInterface
     ''' Saves the level to a fixed temporary file and starts the configured program on it. With no
     ''' "playmap path" set, nothing is saved or started.
     ''' </summary>
-    Private Sub btnPlayMap_Click(sender As Object, e As EventArgs)
+    Private Sub btnPlayMap_Click(sender As Object, e As EventArgs) Handles btnPlayMap.Click
         Dim playmapPath As String = EdSettings.Settings.GetProp("playmap path", "")
         If playmapPath = "" Then Return
 
@@ -797,23 +832,23 @@ Partial Public Class SingleWindowInterface
         If MaybeAskSave() Then e.Cancel = True
     End Sub
 
-    Private Sub menuPathsShow_Click(sender As Object, e As EventArgs)
+    Private Sub menuPathsShow_Click(sender As Object, e As EventArgs) Handles menuPathsShow.Click
         UnDllLoader.Exec("PATHS SHOW")
     End Sub
 
-    Private Sub menuPathsHide_Click(sender As Object, e As EventArgs)
+    Private Sub menuPathsHide_Click(sender As Object, e As EventArgs) Handles menuPathsHide.Click
         UnDllLoader.Exec("PATHS HIDE")
     End Sub
 
-    Private Sub menuPathsRemove_Click(sender As Object, e As EventArgs)
+    Private Sub menuPathsRemove_Click(sender As Object, e As EventArgs) Handles menuPathsRemove.Click
         UnDllLoader.Exec("PATHS REMOVE")
     End Sub
 
-    Private Sub menuPathsDefine_Click(sender As Object, e As EventArgs)
+    Private Sub menuPathsDefine_Click(sender As Object, e As EventArgs) Handles menuPathsDefine.Click
         UnDllLoader.Exec("PATHS DEFINE")
     End Sub
 
-    Private Sub btnBuildPaths_Click(sender As Object, e As EventArgs)
+    Private Sub btnBuildPaths_Click(sender As Object, e As EventArgs) Handles btnBuildPaths.Click
         UnDllLoader.Exec("PATHS BUILD")
     End Sub
 End Class

@@ -15,7 +15,7 @@ Partial Public Class SingleWindowInterface
 
 #Region "Brush builders tab"
 
-    Private Sub menuSavePolys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuSavePolys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuSavePolys.Click
         Dim file = Utils.ShowSaveDialog("T3D files|*.t3d|All files|*.*", "Save polys", "", "")
         If file <> "" Then
             ' The merge question is asked only once a file has been chosen.
@@ -24,7 +24,7 @@ Partial Public Class SingleWindowInterface
         End If
     End Sub
 
-    Private Sub btn2DS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn2DS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn2DS.Click
         Utils.ShowOrFocusForm(TwoDForm)
     End Sub
 
@@ -72,7 +72,7 @@ Partial Public Class SingleWindowInterface
 
 #Region "Macros tab"
 
-    Private Sub menuMacroLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuMacroLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuMacroPlay.Click
         ' Loading is refused while a recording is running.
         If RecordedMacro <> "" Then
             MessageBox.Show("A macro is being recorded currently.")
@@ -87,7 +87,7 @@ Partial Public Class SingleWindowInterface
         UnDllLoader.Exec("MACRO PLAY NAME=" & tempname)
     End Sub
 
-    Private Sub menuMacroRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuMacroRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuMacroRecord.Click
         If RecordedMacro = "" Then
             RecordedMacro = GetUniqueMacroName()
             menuMacroRecord.Checked = True
@@ -113,7 +113,7 @@ Partial Public Class SingleWindowInterface
 
 #Region "Tools tab"
 
-    Private Sub menuResourceBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuResourceBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuResourceBrowser.Click
         ' The setting is compared in lower case; an empty or unknown value opens no window.
         Select Case EdSettings.Settings.GetProp("resbr", "").ToLower
             Case "u95" : Utils.ShowOrFocusForm(U95ResourceTree)
@@ -122,7 +122,7 @@ Partial Public Class SingleWindowInterface
         End Select
     End Sub
 
-    Private Sub menuUnrealInterface_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuUnrealInterface_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuUnrealInterface.Click
         Utils.ShowOrFocusForm(InterfaceToolbar)
     End Sub
 #End Region
