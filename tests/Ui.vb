@@ -7,7 +7,7 @@ Imports System.Threading
 ''' Runs test code on one UI thread, where the program's default form instances live, and keeps
 ''' the stand-in engine's log (it writes to standard output).
 ''' </summary>
-Public Module Ui
+Friend Module Ui
     Private Anchor As Form
     Private ReadOnly Log As New StringWriter
 
@@ -43,9 +43,18 @@ Public Module Ui
         If err IsNot Nothing Then err.Throw()
     End Sub
 
+    ''' <summary>
+    ''' The program's default form instances (its My.Forms).
+    ''' </summary>
+    Public ReadOnly Property Forms As Global.AlternativeUEd.My.MyProject.MyForms
+        Get
+            Return Global.AlternativeUEd.My.MyProject.Forms
+        End Get
+    End Property
+
     Public ReadOnly Property Main As SingleWindowInterface
         Get
-            Return Global.AlternativeUEd.My.MyProject.Forms.SingleWindowInterface
+            Return Forms.SingleWindowInterface
         End Get
     End Property
 
@@ -57,6 +66,19 @@ Public Module Ui
         Log.GetStringBuilder().Clear()
         Return s
     End Function
+
+    ''' <summary>
+    ''' Clicks a button or menu item as the user would.
+    ''' </summary>
+    Public Sub Press(ByVal item As Object)
+        If TypeOf item Is MenuItem Then
+            DirectCast(item, MenuItem).PerformClick()
+        ElseIf TypeOf item Is ToolStripItem Then
+            DirectCast(item, ToolStripItem).PerformClick()
+        Else
+            item.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, {EventArgs.Empty})
+        End If
+    End Sub
 
     ''' <summary>
     ''' Runs action while answer handles each modal window it opens (a message box, a dialog);

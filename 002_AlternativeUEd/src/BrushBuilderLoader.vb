@@ -19,7 +19,7 @@ Module BrushBuilderLoader
     Public Sub LoadBuilders()
         BrushBuilders.Clear()
         Dim d As String, base As String, f As String, files() As String
-        d = InMyDir("BrushBuilders\")
+        d = InMyDir("BrushBuilders")
         base = Path.Combine(d, "StandardBuilders.dll")
         f = Path.Combine(d, "BrushBuilderBase.dll")
         ' Added first so its builders lead the list; the loop below skips it and the base library.

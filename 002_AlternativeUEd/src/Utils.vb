@@ -96,10 +96,10 @@ Friend Module Utils
     Public Sub FreeForm(ByVal form As Form)
         ' Parent is cleared before TopLevel is set back, because a parented control cannot become
         ' top-level.
+        form.Dock = DockStyle.None
         form.Parent = Nothing
         form.TopLevel = True
         form.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
-        form.Dock = DockStyle.None
     End Sub
 #End Region
 

@@ -1,0 +1,158 @@
+Imports System.Reflection
+
+Public Class MainWindowTests
+    Private Shared Function Item(ByVal name As String) As Object
+        Return GetType(SingleWindowInterface).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Main)
+    End Function
+
+    <Theory>
+    <InlineData("btnBuildGeom", "MAP REBUILD")>
+    <InlineData("btnBuildPaths", "PATHS BUILD")>
+    <InlineData("btnModeCamera", "MODE CAMERAMOVE")>
+    <InlineData("btnModeTexPan", "MODE TEXTUREPAN")>
+    <InlineData("btnAdd", "BRUSH ADD")>
+    <InlineData("btnAddMover", "BRUSH ADDMOVER")>
+    <InlineData("btnPolysFromBrush", "MAP BRUSH PUT")>
+    <InlineData("menuPathsShow", "PATHS SHOW")>
+    <InlineData("menuPathsDefine", "PATHS DEFINE")>
+    Public Sub ButtonsAndMenuItemsReachTheEngine(ByVal control As String, ByVal command As String)
+        Ui.Run(Sub()
+                   TakeLog()
+                   Press(Item(control))
+                   Assert.Equal(command, TakeLog().Trim())
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("btnBrClass", "ClassBrowser")>
+    <InlineData("btnBrSound", "SoundBrowser")>
+    <InlineData("btnPropActor", "PropertiesWindow")>
+    <InlineData("btnModeMore", "ModeSelectionWindow")>
+    <InlineData("btnAddSpecial", "AddSpecialWindow")>
+    <InlineData("btnNewCam", "NewCameraWindow")>
+    <InlineData("btn2DS", "TwoDForm")>
+    <InlineData("menuUnrealInterface", "InterfaceToolbar")>
+    <InlineData("menuResourceBrowser", "U98ResourceBrowser")>
+    Public Sub ButtonsAndMenuItemsOpenTheirWindows(ByVal control As String, ByVal form As String)
+        Ui.Run(Sub()
+                   Press(Item(control))
+                   Dim f = Application.OpenForms(form)
+                   Assert.True(f IsNot Nothing AndAlso f.Visible)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MacroRecordingStartsAndEnds()
+        Ui.Run(Sub()
+                   TakeLog()
+                   Press(Main.menuMacroRecord)
+                   Assert.StartsWith("MACRO RECORD NAME=", TakeLog())
+                   Assert.True(Main.menuMacroRecord.Checked)
+                   WithDialogs(Sub() Press(Main.menuMacroRecord))
+                   Assert.Contains("MACRO ENDRECORD", TakeLog())
+                   Assert.False(Main.menuMacroRecord.Checked)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackupSaveKeepsTheCurrentMap()
+        Ui.Run(Sub()
+                   EdModule.UnrW.CurrentMap = "Mine.unr"
+                   GetType(SingleWindowInterface).Assembly.GetType("AlternativeUEd.Backups").GetMethod("SaveBackup", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+                   Assert.Contains("MapBackups", TakeLog())
+                   Assert.Equal("Mine.unr", EdModule.UnrW.CurrentMap)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EngineConsoleCommandShowsTheClassInTheStatusBar()
+        Ui.Run(Sub()
+                   Press(Main.menuUnrealInterface)
+                   Forms.InterfaceToolbar.tbCommand.Text = "ACTOR SET ADDCLASS=Light"
+                   Press(Forms.InterfaceToolbar.btnExecute)
+                   Assert.Equal("Light", Main.lbCurClass.Text)
+                   Forms.InterfaceToolbar.Close()
+               End Sub)
+    End Sub
+
+    Private Shared Sub Callback(ByVal code As EUnrealEdCallbacks)
+        Dim m = Message.Create(Main.Handle, &H20, New IntPtr(code), IntPtr.Zero)
+        GetType(Form).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {m})
+    End Sub
+
+    <Fact>
+    Public Sub RightClickCallbackShowsItsMenuOnlyWithTheSetting()
+        Ui.Run(Sub()
+                   EdSettings.Settings.SetBool("editing rtclick menu", False)
+                   Callback(EUnrealEdCallbacks.EDC_RtClickActor)
+                   Assert.False(Main.ActorContextMenu.Visible)
+                   EdSettings.Settings.SetBool("editing rtclick menu", True)
+                   Callback(EUnrealEdCallbacks.EDC_RtClickPoly)
+                   Assert.True(Main.SurfaceContextMenu.Visible)
+                   Main.SurfaceContextMenu.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SurfaceSelectionDeselectsActorsWithTheSetting()
+        Ui.Run(Sub()
+                   EdSettings.Settings.SetBool("editing deselect actors on polyselect", True)
+                   TakeLog()
+                   Callback(EUnrealEdCallbacks.EDC_SelPolyChange)
+                   EdSettings.Settings.SetBool("editing deselect actors on polyselect", False)
+                   Assert.Contains("ACTOR SELECT NONE", TakeLog())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SmallWindowsSendTheirCommands()
+        Ui.Run(Sub()
+                   Forms.AddSpecialWindow.Show()
+                   Forms.AddSpecialWindow.rbSemisolid.Checked = True
+                   TakeLog()
+                   Press(Forms.AddSpecialWindow.btnOK)
+                   Assert.Contains("BRUSH ADD", TakeLog())
+                   Forms.AddSpecialWindow.Close()
+
+                   Forms.ModeSelectionWindow.Show()
+                   Dim modeButton = Forms.ModeSelectionWindow.Controls.OfType(Of Button).First(Function(b) CStr(b.Tag) = "modesetbutton")
+                   Press(modeButton)
+                   Assert.Equal("MODE " & modeButton.Text.ToUpper, TakeLog().Trim())
+                   Forms.ModeSelectionWindow.Close()
+
+                   Forms.NewCameraWindow.Show()
+                   Press(Forms.NewCameraWindow.btnOpenCamera)
+                   Assert.StartsWith("CAMERA OPEN", TakeLog())
+
+                   Forms.RebuildOptions.Show()
+                   Forms.RebuildOptions.cbGeometry.Checked = True
+                   Press(Forms.RebuildOptions.btnRebuild)
+                   Assert.Contains("MAP REBUILD", TakeLog())
+                   Forms.RebuildOptions.Close()
+
+                   Forms.EditorOptions.Show()
+                   Dim u95 = Forms.EditorOptions.GetControlsRecursively(Forms.EditorOptions).OfType(Of CheckBox).First(Function(c) CStr(c.Tag) = "setting:compat u95")
+                   u95.Checked = True
+                   Forms.EditorOptions.Close()
+                   Assert.True(BrushBuilder.UseU95Syntax)
+                   EdSettings.Settings.SetBool("compat u95", False)
+                   BrushBuilder.UseU95Syntax = False
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BrowsersDockAndUndockThroughTheirWindowMenu()
+        Ui.Run(Sub()
+                   For Each browser As Form In {CType(Forms.ClassBrowser, Form), Forms.TextureBrowser}
+                       Dim windowMenu = browser.MainMenuStrip.Items.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Window")
+                       browser.Show()
+                       Press(windowMenu.DropDownItems.OfType(Of ToolStripItem).First(Function(i) i.Text = "Dock"))
+                       Assert.Same(Main.SplitContainer1.Panel2, browser.Parent)
+                       Press(windowMenu.DropDownItems.OfType(Of ToolStripItem).First(Function(i) i.Text = "Undock"))
+                       Assert.Null(browser.Parent)
+                       browser.Close()
+                   Next
+               End Sub)
+    End Sub
+End Class
