@@ -3,7 +3,6 @@
 Partial Public Class UnInterfaceWrapper
     Private Shared ReadOnly LevFields As String() = {"Title", "Author", "Release", "DesignNotes", "Project"}
 
-#Region "Class tree"
     Private Shared Function FindClass(ByVal name As String) As UClass
         Return Classes.Find(Function(k) Eq(k.Name, name))
     End Function
@@ -96,12 +95,12 @@ Partial Public Class UnInterfaceWrapper
             Case "SAVE", "SAVEBELOW"
                 Dim k As UClass = FindClass(name)
                 If k Is Nothing Then Note("no class " & name) : Return
-                Dim todo As New List(Of UClass) From {k}, out As New List(Of String)
-                For i As Integer = 0 To Integer.MaxValue
-                    If i >= todo.Count Then Exit For
+                Dim todo As New List(Of UClass) From {k}, i As Integer = 0, out As New List(Of String)
+                While i < todo.Count
                     out.AddRange(ClassLines(todo(i)))
                     If c.W(1) = "SAVEBELOW" Then todo.AddRange(Children(todo(i).Name))
-                Next
+                    i += 1
+                End While
                 WriteFile(c.A("FILE"), out)
             Case "LOAD" : LoadFile(c.A("FILE"))
         End Select
@@ -128,30 +127,14 @@ Partial Public Class UnInterfaceWrapper
         Texts("Results") = "Compiled " & what & ", " & errs.Count & " error(s)" & If(errs.Count > 0, vbCrLf & String.Join(vbCrLf, errs), "")
     End Sub
 
-    ''' <summary>A small check in place of a compiler: the class header, and balanced braces and brackets.</summary>
+    ''' <summary>A small check in place of a compiler: the class header and balanced braces.</summary>
     Private Shared Function CheckScript(ByVal k As UClass) As String
-        Dim ls As String() = Lines(k.Script), depth As Integer = 0, par As Integer = 0, head As Boolean = False
-        For i As Integer = 0 To ls.Length - 1
-            Dim l As String = ls(i).Trim()
-            If Not head AndAlso l <> "" AndAlso Not l.StartsWith("//") Then
-                If Not l.ToLowerInvariant().StartsWith("class " & k.Name.ToLowerInvariant()) Then Return k.Name & ".uc(" & (i + 1) & "): Error, expected 'class " & k.Name & "'"
-                head = True
-            End If
-            For Each ch In l
-                If ch = "{"c Then depth += 1
-                If ch = "}"c Then depth -= 1
-                If ch = "("c Then par += 1
-                If ch = ")"c Then par -= 1
-            Next
-            If depth < 0 OrElse par < 0 Then Return k.Name & ".uc(" & (i + 1) & "): Error, unexpected '" & If(depth < 0, "}", ")") & "'"
-        Next
-        If Not head Then Return k.Name & ".uc(1): Error, empty script"
-        If depth <> 0 OrElse par <> 0 Then Return k.Name & ".uc(" & ls.Length & "): Error, missing '" & If(depth <> 0, "}", ")") & "'"
+        Dim code As String = k.Script.Trim()
+        If Not code.StartsWith("class " & k.Name, StringComparison.OrdinalIgnoreCase) Then Return k.Name & ".uc(1): Error, expected 'class " & k.Name & "'"
+        If code.Split("{"c).Length <> code.Split("}"c).Length Then Return k.Name & ".uc(" & Lines(code).Length & "): Error, unbalanced braces"
         Return ""
     End Function
-#End Region
 
-#Region "Property values"
     Private Shared Function FmtType(ByVal t As String) As String
         Dim i As Integer = t.IndexOf("."c)
         Return If(i < 0, t.ToUpperInvariant(), t.Substring(0, i).ToUpperInvariant() & t.Substring(i))
@@ -238,9 +221,7 @@ Partial Public Class UnInterfaceWrapper
         If p Is Nothing Then a.Vals(name) = Unq(v) : Return
         a.Vals(p.Name) = NormVal(p.Type, v, If(a.Vals.ContainsKey(p.Name), a.Vals(p.Name), p.Value))
     End Sub
-#End Region
 
-#Region "Actors"
     Private Shared Function ActorQuery(ByVal c As Cmd) As String
         Dim sel As List(Of Actor) = Actors.FindAll(Function(a) a.Sel)
         Select Case c.W(0)
@@ -286,9 +267,7 @@ Partial Public Class UnInterfaceWrapper
     Private Shared Function LevGet(ByVal item As String) As String
         Dim i As Integer = CInt(Num(item, -1)), lv As Actor = LevelActor()
         If i < 0 OrElse i > 4 OrElse lv Is Nothing Then Return ""
-        Dim kv = ActorPairs(lv).Find(Function(x) Eq(x.Key.Name, LevFields(i)))
-        If kv.Key IsNot Nothing Then Return kv.Value
-        Return If(lv.Vals.ContainsKey(LevFields(i)), lv.Vals(LevFields(i)), "")
+        Return If(lv.Vals.ContainsKey(LevFields(i)), lv.Vals(LevFields(i)), ActorVal(lv, LevFields(i)))
     End Function
 
     Private Shared Sub LevSet(ByVal item As String, ByVal value As String)
@@ -325,15 +304,7 @@ Partial Public Class UnInterfaceWrapper
             Case "DELETE"
                 Actors.RemoveAll(Function(a) a.Sel AndAlso Not IsKindOf(a.Cls, "LevelInfo"))
                 Notify(EDC_SelActorChange)
-            Case "DUPLICATE"
-                For Each a In Actors.FindAll(Function(x) x.Sel AndAlso Not IsKindOf(x.Cls, "LevelInfo"))
-                    Dim n As New Actor With {.Cls = a.Cls, .Name = NewActorName(a.Cls), .Sel = True}
-                    For Each kv In a.Vals : n.Vals(kv.Key) = kv.Value : Next
-                    a.Sel = False
-                    Actors.Add(n)
-                Next
-                Notify(EDC_SelActorChange)
+            ' DUPLICATE, MOVETO: logged only.
         End Select
     End Sub
-#End Region
 End Class

@@ -1,18 +1,17 @@
 ' Stand-in for the engine's editor DLL: the map (brushes, surfaces, actors), CSG, map and brush files,
 ' T3D text, surface selection and flags, map statistics, validation and links.
 Partial Public Class UnInterfaceWrapper
-#Region "Map and brush commands"
     Private Shared Sub MapCmd(ByVal c As Cmd)
         Dim f As String = FixPath(c.A("FILE"))
         Select Case c.W(1)
             Case "NEW"
-                Actors.Clear() : Brushes.Clear() : PolyMemory.Clear()
+                Actors.Clear() : Brushes.Clear()
                 EnsureLevelInfo()
                 Notify(EDC_MapChange)
             Case "LOAD", "IMPORT"
                 If Not File.Exists(f) Then Note("can't find map " & f) : Return
                 Dim text As String = File.ReadAllText(f)
-                Actors.Clear() : Brushes.Clear() : PolyMemory.Clear()
+                Actors.Clear() : Brushes.Clear()
                 If text.TrimStart().StartsWith("Begin", StringComparison.OrdinalIgnoreCase) Then
                     Dim loose As New List(Of Poly)
                     ParseT3D(text, Actors, Brushes, loose)
@@ -105,9 +104,7 @@ Partial Public Class UnInterfaceWrapper
         Notify(EDC_MapChange)
         Return True
     End Function
-#End Region
 
-#Region "T3D"
     Private Shared Function PolyListT3D(ByVal polys As List(Of Poly)) As String
         Dim sb As New StringBuilder("    Begin PolyList" & vbCrLf)
         For Each p In polys
@@ -155,9 +152,7 @@ Partial Public Class UnInterfaceWrapper
             End If
         Next
     End Sub
-#End Region
 
-#Region "Surfaces"
     Private Shared Function AllSurfs() As List(Of Poly)
         Dim l As New List(Of Poly)
         For Each b In Brushes : l.AddRange(b.Polys) : Next
@@ -214,32 +209,7 @@ Partial Public Class UnInterfaceWrapper
                                 End Select
                             Next
                         Next
-                    Case "ADJACENT"
-                        ' Adjacent: shares a vertex with a selected surface.
-                        Dim pts As New HashSet(Of String)
-                        For Each s In sel
-                            For Each v In s.V : pts.Add(VKey(v)) : Next
-                        Next
-                        Dim planes As List(Of String) = sel.ConvertAll(Function(s) PlaneKey(s))
-                        For Each p In surfs
-                            If p.Sel OrElse Not p.V.Exists(Function(v) pts.Contains(VKey(v))) Then Continue For
-                            Dim nz As Double = Math.Abs(Normal(p)(2))
-                            Select Case c.W(3)
-                                Case "COPLANARS" : p.Sel = planes.Contains(PlaneKey(p))
-                                Case "WALLS" : p.Sel = nz < 0.01
-                                Case "FLOORS" : p.Sel = nz > 0.99
-                                Case "SLANTS" : p.Sel = nz >= 0.01 AndAlso nz <= 0.99
-                                Case Else : p.Sel = True
-                            End Select
-                        Next
-                    Case "MEMORY"
-                        Select Case c.W(3)
-                            Case "SET" : PolyMemory = sel
-                            Case "RECALL" : surfs.ForEach(Sub(p) p.Sel = PolyMemory.Contains(p))
-                            Case "UNION" : surfs.ForEach(Sub(p) p.Sel = p.Sel OrElse PolyMemory.Contains(p))
-                            Case "INTERSECTION" : surfs.ForEach(Sub(p) p.Sel = p.Sel AndAlso PolyMemory.Contains(p))
-                            Case "XOR" : surfs.ForEach(Sub(p) p.Sel = p.Sel Xor PolyMemory.Contains(p))
-                        End Select
+                    ' ADJACENT and MEMORY: logged only (no adjacency data).
                 End Select
                 Notify(EDC_SelPolyChange)
             Case "SET"
@@ -248,23 +218,7 @@ Partial Public Class UnInterfaceWrapper
                     If c.Has("TEXTURE") Then p.Tex = If(Eq(c.A("TEXTURE"), "None"), "", c.A("TEXTURE"))
                     If c.Has("ITEM") Then p.Item = c.A("ITEM")
                 Next
-            Case "TEXPAN"
-                For Each p In sel
-                    If c.W(2) = "RESET" Then p.PanU = 0 : p.PanV = 0 Else p.PanU += Num(c.A("U")) : p.PanV += Num(c.A("V"))
-                Next
-            Case "TEXSCALE", "TEXMULT", "TEXALIGN"
-                ' Mapping as a 2x2 matrix {UU, UV, VU, VV}; missing terms are the identity's.
-                Dim m As Double() = {Num(c.A("UU"), 1), Num(c.A("UV"), 0), Num(c.A("VU"), 0), Num(c.A("VV"), 1)}
-                For Each p In sel
-                    If c.W(1) = "TEXSCALE" Then
-                        p.M = m
-                    ElseIf c.W(1) = "TEXMULT" Then
-                        Dim o As Double() = p.M
-                        p.M = {o(0) * m(0) + o(1) * m(2), o(0) * m(1) + o(1) * m(3), o(2) * m(0) + o(3) * m(2), o(2) * m(1) + o(3) * m(3)}
-                    ElseIf c.W(2) = "DEFAULT" Then
-                        p.M = {1, 0, 0, 1} : p.PanU = 0 : p.PanV = 0
-                    End If
-                Next
+            ' TEXPAN, TEXSCALE, TEXMULT, TEXALIGN: logged only (nothing is drawn).
         End Select
     End Sub
 
@@ -296,9 +250,7 @@ Partial Public Class UnInterfaceWrapper
         Dim kv = ActorPairs(a).Find(Function(x) Eq(x.Key.Name, name))
         Return If(kv.Key Is Nothing, "", kv.Value)
     End Function
-#End Region
 
-#Region "Statistics, validation, links"
     Private Shared Function Stats(ByVal topic As String, ByVal item As String) As String
         Dim surfs As List(Of Poly) = AllSurfs(), np As Integer = surfs.Count, nb As Integer = Brushes.Count
         Dim pts As New HashSet(Of String), norms As New HashSet(Of String), planes As New HashSet(Of String), sides As Integer = 0
@@ -381,5 +333,4 @@ Partial Public Class UnInterfaceWrapper
         End If
         Texts("Results") = String.Join(vbCrLf, out)
     End Sub
-#End Region
 End Class

@@ -5,7 +5,6 @@ Partial Public Class UnInterfaceWrapper
         New String() {"Music", "Music"}, New String() {"Meshes", "Mesh"}, New String() {"Palettes", "Palette"},
         New String() {"Fonts", "Font"}, New String() {"Classes", "Class"}}
 
-#Region "Resource list"
     Private Shared Function NormKind(ByVal k As String) As String
         Select Case If(k, "").ToUpperInvariant()
             Case "TEXTURE", "TEX" : Return "Texture"
@@ -81,9 +80,7 @@ Partial Public Class UnInterfaceWrapper
         WriteFile(file, out)
         Return True
     End Function
-#End Region
 
-#Region "Commands"
     Private Shared Sub ResCmd(ByVal c As Cmd)
         Dim kind As String = NormKind(If(c.A("TYPE") <> "", c.A("TYPE"), "Texture"))
         Select Case c.W(1)
@@ -151,7 +148,7 @@ Partial Public Class UnInterfaceWrapper
 
     Private Shared Sub ImportTexture(ByVal c As Cmd)
         Dim f As String = FixPath(c.A("FILE")), name As String = c.A("NAME"), pal As Byte() = Nothing
-        If name = "" Then name = Path.GetFileNameWithoutExtension(f)
+        If name = "" Then name = Path.GetFileNameWithoutExtension(f).Replace(" ", "_")
         Dim wh As Integer() = ReadImage(f, pal)
         If wh Is Nothing Then Return
         Dim old As Res = FindRes("Texture", name), pr As Res = FindRes("Palette", c.A("PALETTE"))
@@ -167,7 +164,7 @@ Partial Public Class UnInterfaceWrapper
     Private Shared Sub ImportData(ByVal kind As String, ByVal c As Cmd)
         Dim f As String = FixPath(c.A("FILE")), name As String = c.A("NAME")
         If Not File.Exists(f) Then Note("can't find file " & f) : Return
-        If name = "" Then name = Path.GetFileNameWithoutExtension(f)
+        If name = "" Then name = Path.GetFileNameWithoutExtension(f).Replace(" ", "_")
         Dim old As Res = FindRes(kind, name)
         Dim r As New Res With {.Kind = kind, .Name = name, .Data = File.ReadAllBytes(f), .Ext = Path.GetExtension(f).TrimStart("."c).ToLowerInvariant()}
         r.Package = If(c.Any("PACKAGE", "FAMILY") <> "", c.Any("PACKAGE", "FAMILY"), If(old?.Package, If(kind = "Music", name, "MyLevel")))
@@ -182,21 +179,10 @@ Partial Public Class UnInterfaceWrapper
         file = FixPath(file)
         Select Case r.Kind
             Case "Texture", "Font" : WritePcx(file, r)
-            Case "Sound", "Music" : IO.File.WriteAllBytes(file, If(r.Data, SeedBytes(r)))
+            Case "Sound", "Music" : IO.File.WriteAllBytes(file, If(r.Data, Encoding.ASCII.GetBytes(r.Kind & " " & r.Name & " (seeded, no recording)")))
             Case Else : Note("can't export " & kind)
         End Select
     End Sub
-
-    ''' <summary>Bytes for a seeded sound (a short silent 8-bit WAV) or song (a header and its name).</summary>
-    Private Shared Function SeedBytes(ByVal r As Res) As Byte()
-        If r.Kind = "Music" Then Return Encoding.ASCII.GetBytes("IMPM" & r.Name.PadRight(26, ChrW(0)))
-        Dim n As Integer = 1102, ms As New MemoryStream, w As New BinaryWriter(ms)
-        w.Write(Encoding.ASCII.GetBytes("RIFF")) : w.Write(36 + n) : w.Write(Encoding.ASCII.GetBytes("WAVEfmt "))
-        w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(11025) : w.Write(11025) : w.Write(CShort(1)) : w.Write(CShort(8))
-        w.Write(Encoding.ASCII.GetBytes("data")) : w.Write(n)
-        For i As Integer = 1 To n : w.Write(CByte(128)) : Next
-        Return ms.ToArray()
-    End Function
 
     Private Shared Sub AudioCmd(ByVal c As Cmd)
         Dim name As String = c.A("NAME")
@@ -247,14 +233,10 @@ Partial Public Class UnInterfaceWrapper
                     If src IsNot Nothing Then r.Seqs.AddRange(src.Seqs)
                     AddRes(r)
                 End If
-            Case "MESH ORIGIN", "MESH NOTIFY", "MESHMAP SCALE", "MESHMAP SETTEXTURE"
-                If r IsNot Nothing Then r.Notes.Add(String.Join(" ", c.Words) & " " & String.Join(" ", c.Pairs.ConvertAll(Function(p) p.Key & "=" & Q(p.Value))))
         End Select
-        ' MESHSPRITE: logged only (the MESHMAP of each pair is kept).
+        ' ORIGIN, NOTIFY, SCALE, SETTEXTURE and MESHSPRITE: logged only (nothing is drawn).
     End Sub
-#End Region
 
-#Region "Queries"
     Private Shared Function ResQuery(ByVal topic As String, ByVal c As Cmd) As String
         Dim kind As String = NormKind(c.Any("CLASS", "TYPE"))
         Select Case c.W(0)
@@ -296,9 +278,7 @@ Partial Public Class UnInterfaceWrapper
         End Select
         Return ""
     End Function
-#End Region
 
-#Region "Images"
     ''' <summary>Width and height from a PCX (and its 256-colour palette) or BMP header; Nothing if unreadable.</summary>
     Private Shared Function ReadImage(ByVal f As String, ByRef pal As Byte()) As Integer()
         If Not File.Exists(f) Then Note("can't find file " & f) : Return Nothing
@@ -351,5 +331,4 @@ Partial Public Class UnInterfaceWrapper
             End If
         End Using
     End Sub
-#End Region
 End Class

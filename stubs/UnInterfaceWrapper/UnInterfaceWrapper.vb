@@ -20,11 +20,8 @@ Partial Public Class UnInterfaceWrapper
     Private Shared Texts As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     Private Shared Macros As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
     Private Shared Recording As String = ""
-    Private Shared Cameras As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     Private Shared LastScroll As Integer
-    Private Shared PolyMemory As New List(Of Poly)
 
-#Region "The four members"
     Public Shared Sub Init(ByVal hwndMain As Integer, ByVal hwndEdCallback As Integer)
         LoadWorld()
         CbHwnd = hwndEdCallback
@@ -33,58 +30,45 @@ Partial Public Class UnInterfaceWrapper
     Public Shared Sub Exec(ByVal cmd As String)
         cmd = If(cmd, "")
         Console.WriteLine(OneLine(cmd))
-        Enter()
-        Try
-            If Recording <> "" AndAlso New Cmd(cmd).W(0) <> "MACRO" Then Macros(Recording).Add(cmd)
-            Run(New Cmd(cmd))
-        Catch ex As Exception
-            Note("error in '" & OneLine(cmd) & "': " & ex.Message)
-        Finally
-            Leave()
-        End Try
+        Guard(cmd, Function()
+                       If Recording <> "" AndAlso New Cmd(cmd).W(0) <> "MACRO" Then Macros(Recording).Add(cmd)
+                       Run(New Cmd(cmd))
+                       Return ""
+                   End Function)
     End Sub
 
     Public Shared Function GetProp(ByVal topic As String, ByVal item As String) As String
-        Dim r As String = ""
-        Enter()
-        Try
-            r = Query(If(topic, "").Trim(), If(item, "").Trim())
-        Catch ex As Exception
-            Note("error in GetProp " & topic & " " & item & ": " & ex.Message)
-        Finally
-            Leave()
-        End Try
-        Return If(r, "")
+        Return Guard("GetProp " & topic & " " & item, Function() Query(If(topic, "").Trim(), If(item, "").Trim()))
     End Function
 
     Public Shared Sub SetProp(ByVal topic As String, ByVal item As String, ByVal value As String)
         topic = If(topic, "") : item = If(item, "") : value = If(value, "")
         Console.WriteLine(OneLine("SETPROP " & topic & " " & item & "=" & value))
-        Enter()
-        Try
-            Store(topic.Trim(), item.Trim(), value)
-        Catch ex As Exception
-            Note("error in SetProp " & topic & " " & item & ": " & ex.Message)
-        Finally
-            Leave()
-        End Try
+        Guard("SetProp " & topic & " " & item, Function()
+                                                   Store(topic.Trim(), item.Trim(), value)
+                                                   Return ""
+                                               End Function)
     End Sub
-#End Region
 
-#Region "Plumbing: state, log, callbacks, cursors"
-    Private Shared Sub Enter()
+    ''' <summary>Runs a call: loads the world on first use, keeps errors in the engine (noted, answer ""),
+    ''' and sends the callbacks once the outermost call is done, so the window reads a settled state.</summary>
+    Private Shared Function Guard(ByVal what As String, ByVal f As Func(Of String)) As String
         If Not Loaded Then LoadWorld()
         Depth += 1
-    End Sub
-
-    ''' <summary>Callbacks go out once the outermost call is done, so the window reads a settled state.</summary>
-    Private Shared Sub Leave()
-        Depth -= 1
-        If Depth > 0 OrElse Pending.Count = 0 Then Return
-        Dim codes As New List(Of Integer)(Pending)
-        Pending.Clear()
-        For Each c In codes : SendCallback(c) : Next
-    End Sub
+        Try
+            Return If(f(), "")
+        Catch ex As Exception
+            Note("error in '" & OneLine(what) & "': " & ex.Message)
+            Return ""
+        Finally
+            Depth -= 1
+            If Depth = 0 Then
+                Dim codes As New List(Of Integer)(Pending)
+                Pending.Clear()
+                For Each c In codes : SendCallback(c) : Next
+            End If
+        End Try
+    End Function
 
     Private Shared Sub Notify(ByVal code As Integer)
         If Not Pending.Contains(code) Then Pending.Add(code)
@@ -128,14 +112,12 @@ Partial Public Class UnInterfaceWrapper
         Classes.Clear() : Enums.Clear() : Resources.Clear() : Actors.Clear() : Brushes.Clear()
         CurBrush = New Brush With {.Op = "Builder"}
         CurClass = "" : CurTex = "" : AppHwnd = 0 : CbHwnd = 0 : LastScroll = 0 : Recording = ""
-        Pending.Clear() : Cursors.Clear() : Texts.Clear() : Macros.Clear() : Cameras.Clear() : PolyMemory.Clear()
+        Pending.Clear() : Cursors.Clear() : Texts.Clear() : Macros.Clear()
         Loaded = True
         Dim f As String = Path.Combine(Path.GetDirectoryName(GetType(UnInterfaceWrapper).Assembly.Location), "world.txt")
         If File.Exists(f) Then ReadLines(File.ReadAllLines(f)) Else Note("no world file at " & f)
     End Sub
-#End Region
 
-#Region "Dispatch"
     Private Shared Sub Run(ByVal c As Cmd)
         Select Case c.W(0)
             Case "APP"
@@ -172,12 +154,7 @@ Partial Public Class UnInterfaceWrapper
         End If
         Dim c As New Cmd(item)
         Select Case t
-            Case "ED"
-                Select Case it
-                    Case "CURCLASS" : Return CurClass
-                    Case "CURTEX" : Return CurTex
-                    Case "LASTSCROLL" : Return CStr(LastScroll)
-                End Select
+            Case "ED" : Return If(it = "CURCLASS", CurClass, If(it = "CURTEX", CurTex, If(it = "LASTSCROLL", CStr(LastScroll), "")))
             Case "TEXT", "SCRIPT"
                 If Array.Exists(Reserved, Function(r) Eq(r, item)) Then Return If(Texts.ContainsKey(item), Texts(item), "")
                 Dim k As UClass = FindClass(item)
@@ -221,20 +198,13 @@ Partial Public Class UnInterfaceWrapper
     End Sub
 
     Private Shared Sub CameraCmd(ByVal c As Cmd)
-        Select Case c.W(1)
-            Case "CLOSE"
-                If c.W(2) = "ALL" Then Cameras.Clear() Else Cameras.Remove(c.A("NAME"))
-            Case "OPEN", "UPDATE", "NEW"
-                Cameras(c.A("NAME")) = String.Join(" ", c.Words)
-                If c.Has("MISC1") Then
-                    ' Texture browser: the scroll range follows the textures shown and the thumbnail size.
-                    Dim pk As String = c.A("PACKAGE"), gr As String = c.A("GROUP")
-                    Dim n As Integer = OfKind("Texture").FindAll(Function(r) (pk = "" OrElse pk = "(All)" OrElse Eq(r.Package, pk) OrElse Eq(r.Family, pk) OrElse Eq(r.TSet, pk)) AndAlso (gr = "" OrElse Eq(r.Group, gr))).Count
-                    Dim cell As Double = Math.Max(2, Num(c.A("MISC1"), 64)) + 8
-                    Dim perRow As Integer = Math.Max(1, CInt(Math.Floor(Num(c.A("XR")) / cell)))
-                    LastScroll = Math.Max(0, CInt(Math.Ceiling(n / perRow) * (cell + 12) - Num(c.A("YR"))))
-                End If
-        End Select
+        ' Nothing is drawn. For the texture browser (MISC1 = thumbnail size) the scroll range follows the textures shown.
+        If c.W(1) = "CLOSE" OrElse Not c.Has("MISC1") Then Return
+        Dim pk As String = c.A("PACKAGE"), gr As String = c.A("GROUP")
+        Dim n As Integer = OfKind("Texture").FindAll(Function(r) (pk = "" OrElse pk = "(All)" OrElse Eq(r.Package, pk) OrElse Eq(r.Family, pk) OrElse Eq(r.TSet, pk)) AndAlso (gr = "" OrElse Eq(r.Group, gr))).Count
+        Dim cell As Double = Math.Max(2, Num(c.A("MISC1"), 64)) + 8
+        Dim perRow As Integer = Math.Max(1, CInt(Math.Floor(Num(c.A("XR")) / cell)))
+        LastScroll = Math.Max(0, CInt(Math.Ceiling(n / perRow) * (cell + 12) - Num(c.A("YR"))))
     End Sub
 
     Private Shared Sub MacroCmd(ByVal c As Cmd)
@@ -275,9 +245,7 @@ Partial Public Class UnInterfaceWrapper
                 End Try
         End Select
     End Sub
-#End Region
 
-#Region "Files: the line format of world.txt, packages, maps and brushes"
     Private Shared Sub ReadLines(ByVal lines As IEnumerable(Of String))
         Dim b As Brush = Nothing, scr As UClass = Nothing, sb As New StringBuilder
         For Each raw In lines
@@ -319,8 +287,8 @@ Partial Public Class UnInterfaceWrapper
                     Dim r As Res = FindRes("Mesh", name)
                     If r IsNot Nothing Then r.Seqs.Add(New String() {c.RW(2), CStr(CInt(Num(c.RW(3)))), CStr(CInt(Num(c.RW(4))))})
                 Case "DATA"
-                    Dim r As Res = FindRes(c.RW(1), c.RW(2))
-                    If r IsNot Nothing Then r.Data = Convert.FromBase64String(c.RW(3))
+                    Dim parts As String() = raw.Trim().Split(" "c), r As Res = FindRes(c.RW(1), c.RW(2))
+                    If r IsNot Nothing AndAlso parts.Length = 4 Then r.Data = Convert.FromBase64String(parts(3))
                 Case "ED"
                     If c.Has("CURCLASS") Then CurClass = c.A("CURCLASS")
                     If c.Has("CURTEX") Then CurTex = c.A("CURTEX")
@@ -340,9 +308,6 @@ Partial Public Class UnInterfaceWrapper
                         Dim xyz As String() = v.Split(","c)
                         If xyz.Length = 3 Then p.V.Add(New Double() {Num(xyz(0)), Num(xyz(1)), Num(xyz(2))})
                     Next
-                    Dim pan As String() = c.A("PAN").Split(","c), m As String() = c.A("MAT").Split(","c)
-                    If pan.Length = 2 Then p.PanU = Num(pan(0)) : p.PanV = Num(pan(1))
-                    If m.Length = 4 Then p.M = New Double() {Num(m(0)), Num(m(1)), Num(m(2)), Num(m(3))}
                     b.Polys.Add(p)
             End Select
         Next
@@ -385,9 +350,7 @@ Partial Public Class UnInterfaceWrapper
             Dim vs As New List(Of String)
             For Each v In p.V : vs.Add(D(v(0)) & "," & D(v(1)) & "," & D(v(2))) : Next
             l.Add("poly" & Pair("Texture", p.Tex) & Pair("Item", p.Item) & If(p.Flags <> 0, " Flags=" & p.Flags, "") &
-                  If(p.Sel, " Selected=True", "") & If(p.PanU <> 0 OrElse p.PanV <> 0, " Pan=" & D(p.PanU) & "," & D(p.PanV), "") &
-                  If(p.M(0) <> 1 OrElse p.M(1) <> 0 OrElse p.M(2) <> 0 OrElse p.M(3) <> 1, " Mat=" & String.Join(",", Array.ConvertAll(p.M, Function(x) D(x))), "") &
-                  " V=" & String.Join(";", vs))
+                  If(p.Sel, " Selected=True", "") & " V=" & String.Join(";", vs))
         Next
         Return l
     End Function
@@ -398,5 +361,4 @@ Partial Public Class UnInterfaceWrapper
         If a.Sel Then s.Append(" Selected=True")
         Return s.ToString()
     End Function
-#End Region
 End Class

@@ -12,7 +12,7 @@
 '   ed [CurClass=] [CurTex=]
 '   actor <Class> <Name> [<Property>=<Value> ...] [Selected=True]
 '   brush <Op> [Flags=] [Group=]                          (Op: Builder = the current brush; Add, Subtract, Mover, ...)
-'   poly [Texture=] [Item=] [Flags=] [Selected=True] [Pan=u,v] [Mat=uu,uv,vu,vv] V=x,y,z;x,y,z;...
+'   poly [Texture=] [Item=] [Flags=] [Selected=True] V=x,y,z;x,y,z;...
 Friend Class PropDef
     Public Cat As String, Type As String, Name As String, Value As String
 End Class
@@ -33,13 +33,10 @@ Friend Class Poly
     Public V As New List(Of Double())
     Public Tex As String = "", Item As String = ""
     Public Flags As UInteger, Sel As Boolean
-    Public PanU As Double, PanV As Double
-    Public M As Double() = {1, 0, 0, 1}
     Public Function Copy() As Poly
         Dim p As Poly = DirectCast(MemberwiseClone(), Poly)
         p.V = New List(Of Double())
         For Each pt In V : p.V.Add(CType(pt.Clone(), Double())) : Next
-        p.M = CType(M.Clone(), Double())
         Return p
     End Function
 End Class
@@ -56,7 +53,6 @@ Friend Class Res
     Public W As Integer, H As Integer, Cleared As Boolean
     Public Data As Byte()
     Public Seqs As New List(Of String())      ' mesh sequences: name, start frame, frames
-    Public Notes As New List(Of String)       ' mesh settings as sent
 End Class
 
 ''' <summary>One command line: words (no "="), KEY=value pairs in order, and the text after the first line.</summary>
@@ -73,30 +69,15 @@ Friend Class Cmd
             first = text.Substring(0, nl)
             Body = text.Substring(nl).TrimStart(ChrW(13), ChrW(10))
         End If
-        Dim tok As New StringBuilder, inQ As Boolean = False
-        For Each ch As Char In first & " "
-            If ch = """"c Then
-                inQ = Not inQ
-                tok.Append(ch)
-            ElseIf Char.IsWhiteSpace(ch) AndAlso Not inQ Then
-                If tok.Length > 0 Then AddToken(tok.ToString())
-                tok.Clear()
+        ' Tokens are runs of non-blanks, quoted stretches included; KEY=value splits at the first "=" outside quotes.
+        For Each m As RegularExpressions.Match In RegularExpressions.Regex.Matches(first, "(?:""[^""]*""?|[^\s""]+)+")
+            Dim kv As RegularExpressions.Match = RegularExpressions.Regex.Match(m.Value, "^([^=""]+)=(.*)$")
+            If kv.Success Then
+                Pairs.Add(New KeyValuePair(Of String, String)(kv.Groups(1).Value, H.Unq(kv.Groups(2).Value)))
             Else
-                tok.Append(ch)
+                Words.Add(H.Unq(m.Value))
             End If
         Next
-    End Sub
-
-    Private Sub AddToken(ByVal t As String)
-        Dim q As Boolean = False
-        For i As Integer = 0 To t.Length - 1
-            If t(i) = """"c Then q = Not q
-            If t(i) = "="c AndAlso Not q AndAlso i > 0 Then
-                Pairs.Add(New KeyValuePair(Of String, String)(t.Substring(0, i), H.Unq(t.Substring(i + 1))))
-                Return
-            End If
-        Next
-        Words.Add(H.Unq(t))
     End Sub
 
     ''' <summary>Word i in upper case, or "".</summary>
