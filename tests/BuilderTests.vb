@@ -84,7 +84,7 @@ Public Class BuilderTests
                    Ui.TakeLog()
                    ClickButton(name)
                    Dim log = Ui.TakeLog()
-                   Assert.Contains("BRUSH SET" & vbCrLf & vbCrLf & Builder(name).BuildT3D(), log, StringComparison.OrdinalIgnoreCase)
+                   Assert.Contains("BRUSH SET" & vbLf & vbLf & Builder(name).BuildT3D().Replace(vbCrLf, vbLf), log, StringComparison.OrdinalIgnoreCase)
                    Dim polys = LastBrush(log)
                    Assert.NotEmpty(polys)
                    If Not closed Then Return

@@ -59,10 +59,11 @@ Friend Module Ui
     End Property
 
     ''' <summary>
-    ''' The engine log written since the last call.
+    ''' The engine log written since the last call, with the line breaks inside a command (which
+    ''' the stand-in writes as \n) restored.
     ''' </summary>
     Public Function TakeLog() As String
-        Dim s = Log.ToString()
+        Dim s = Log.ToString().Replace("\n", vbLf)
         Log.GetStringBuilder().Clear()
         Return s
     End Function
