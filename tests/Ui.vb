@@ -12,7 +12,6 @@ Friend Module Ui
     Private ReadOnly Log As New StringWriter
 
     Private Sub Start()
-        Console.SetOut(Log)
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
                                 Anchor = New Form With {.ShowInTaskbar = False}
@@ -32,6 +31,9 @@ Friend Module Ui
     Public Sub Run(ByVal action As Action)
         If Anchor Is Nothing Then Start()
         Dim err As ExceptionDispatchInfo = Nothing
+        ' The runner shares standard output, so it is the log only while test code runs.
+        Dim runnerOut = Console.Out
+        Console.SetOut(Log)
         Anchor.Invoke(Sub()
                           Try
                               If Not Main.Visible Then Main.Show()
@@ -40,6 +42,7 @@ Friend Module Ui
                               err = ExceptionDispatchInfo.Capture(ex)
                           End Try
                       End Sub)
+        Console.SetOut(runnerOut)
         If err IsNot Nothing Then err.Throw()
     End Sub
 
