@@ -1,0 +1,294 @@
+''' <summary>
+''' The class browser, script editor, properties windows, surface properties, rebuild statistics
+''' and macros, each driven through its own window on the engine stand-in.
+''' </summary>
+Public Class ClassesAndPropertiesTests
+    Private Shared Counter As Integer
+
+    ''' <summary>A class name no other test uses.</summary>
+    Private Shared Function UniqueName(ByVal stem As String) As String
+        Counter += 1
+        Return stem & Counter & Guid.NewGuid().ToString("N").Substring(0, 6)
+    End Function
+
+    Private Shared Function Browser() As ClassBrowser
+        Forms.ClassBrowser.Show()
+        Return Forms.ClassBrowser
+    End Function
+
+    Private Shared Function Node(ByVal name As String) As TreeNode
+        Dim all As New List(Of TreeNode)
+        Dim walk As Action(Of TreeNodeCollection) = Sub(nodes)
+                                                        For Each n As TreeNode In nodes
+                                                            all.Add(n)
+                                                            walk(n.Nodes)
+                                                        Next
+                                                    End Sub
+        walk(Browser().MainTreeView.Nodes)
+        Return all.FirstOrDefault(Function(n) n.Text = name)
+    End Function
+
+    ''' <summary>Selects the class in the browser's tree, as a click on its node does.</summary>
+    Private Shared Sub SelectClass(ByVal name As String)
+        Browser().MainTreeView.SelectedNode = Node(name)
+    End Sub
+
+    ''' <summary>Answers a message box with the button of that text.</summary>
+    Private Shared Function Answer(ByVal button As String) As Action(Of Form)
+        Return Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
+    End Function
+
+    ''' <summary>Types a path into a file dialog and accepts it.</summary>
+    Private Shared Function AnswerFile(ByVal path As String) As Action(Of Form)
+        Return Sub(f)
+                   f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   CType(f.AcceptButton, Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>The texts of the message boxes that action shows (Mono's message box draws its text).</summary>
+    Private Shared Function Shown(ByVal action As Action) As String
+        Dim text = ""
+        WithDialogs(action, Sub(f)
+                                text &= CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)) & vbLf
+                                f.Close()
+                            End Sub)
+        Return text
+    End Function
+
+    ''' <summary>Creates a class below parent through the browser's New class window.</summary>
+    Private Shared Function NewClass(ByVal parent As String) As String
+        Dim name = UniqueName("TestClass")
+        SelectClass(parent)
+        Press(Browser().NewBelowSelectedToolStripMenuItem)
+        Forms.NewClassWindow.tbName.Text = name
+        Press(Forms.NewClassWindow.btnOK)
+        Return name
+    End Function
+
+    <Fact>
+    Public Sub SettingTheClassShowsItAndReachesTheEngine()
+        Ui.Run(Sub()
+                   Press(Browser().btnSetPathNode)
+                   Assert.Equal("Engine.PathNode", Browser().tbCurrentClass.Text)
+                   Assert.Equal("PathNode", UnDllLoader.GetProp("ED", "CURCLASS"))
+                   Assert.Equal("PathNode", Main.lbCurClass.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewClassAppearsInTheTreeAndDeleteRemovesIt()
+        Ui.Run(Sub()
+                   Dim name = NewClass("Decoration")
+                   Assert.Equal("Decoration", Node(name).Parent.Text)
+                   SelectClass(name)
+                   WithDialogs(Sub() Press(Browser().DeleteToolStripMenuItem), Answer("Yes"))
+                   Assert.Null(Node(name))
+                   Assert.Equal("0", UnDllLoader.GetProp("CLASS", "EXISTS NAME=" & name))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ScriptShowsTheClassAndAnEditReadsBack()
+        Ui.Run(Sub()
+                   Dim name = NewClass("Keypoint")
+                   SelectClass(name)
+                   Press(Browser().btnShowScript)
+                   Dim w = Forms.ScriptWindow
+                   Assert.True(w.Visible)
+                   Assert.Equal(name, w.lsbScriptList.SelectedItem)
+                   Assert.StartsWith("class " & name & " expands Keypoint;", w.rtbScript.Text)
+                   TakeLog()
+                   w.rtbScript.Text = "class " & name & " expands Keypoint;" & vbLf & "var int Edited;" & vbLf
+                   Dim log = TakeLog()
+                   Assert.Contains("SETPROP TEXT " & name & "=class", log)
+                   Assert.Contains("SETPROP SCRIPT " & name & "=class", log)
+                   Assert.Contains("var int Edited;", EdModule.UnrW.GetCode(name))
+                   w.Close()
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("}", "Error")>
+    <InlineData("", "no errors")>
+    Public Sub CompilingTheScriptShowsTheResult(ByVal extra As String, ByVal result As String)
+        Ui.Run(Sub()
+                   Dim name = NewClass("Keypoint")
+                   SelectClass(name)
+                   Press(Browser().btnShowScript)
+                   Dim w = Forms.ScriptWindow
+                   w.rtbScript.Text &= extra
+                   Assert.Contains(result, Shown(Sub() Press(w.CompileThisClassToolStripMenuItem)))
+                   w.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>The rows of a properties window: name to (value, type).</summary>
+    Private Shared Function Rows(ByVal w As PropertiesWindow) As Dictionary(Of String, String)
+        Return w.PropertiesListView.Items.Cast(Of ListViewItem).ToDictionary(Function(i) i.Text, Function(i) i.SubItems(1).Text)
+    End Function
+
+    ''' <summary>Selects the row and types or picks the value, as the user does.</summary>
+    Private Shared Sub Edit(ByVal w As PropertiesWindow, ByVal name As String, ByVal value As String)
+        Dim row = w.PropertiesListView.Items.Cast(Of ListViewItem).First(Function(i) i.Text = name)
+        row.Selected = True
+        If w.cmbValueList.Visible Then w.cmbValueList.SelectedItem = value Else w.tbValue.Text = value
+    End Sub
+
+    <Fact>
+    Public Sub DefaultPropertiesEditReadsBack()
+        Ui.Run(Sub()
+                   Dim name = NewClass("Light")
+                   SelectClass(name)
+                   Press(Browser().btnShowDefaultProps)
+                   Dim w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = name & " default properties")
+                   Assert.Equal("64", Rows(w)("LightRadius"))
+                   TakeLog()
+                   Edit(w, "LightRadius", "80.5")
+                   Assert.Contains("SETPROP Actor DefaultProperties CLASS=""" & name & """=LightRadius=80.5", TakeLog())
+                   w.Close()
+                   SelectClass(name)
+                   Press(Browser().btnShowDefaultProps)
+                   w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = name & " default properties")
+                   Assert.Equal("80.5", Rows(w)("LightRadius"))
+                   w.Close()
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("NumKeys", "INT", "3")>
+    <InlineData("bHidden", "BOOLEAN", "True")>
+    <InlineData("MoverEncroachType", "BYTE.EMoverEncroachType", "ME_CrushWhenEncroach")>
+    Public Sub ActorPropertiesEditReadsBack(ByVal prop As String, ByVal type As String, ByVal value As String)
+        Ui.Run(Sub()
+                   Press(Main.btnAddMover)
+                   Press(Main.btnPropActor)
+                   Dim w = Forms.PropertiesWindow
+                   Assert.Equal("Mover properties", w.Text)
+                   Dim row = w.PropertiesListView.Items.Cast(Of ListViewItem).First(Function(i) i.Text = prop)
+                   Assert.Equal(type, row.SubItems(2).Text)
+                   Assert.NotEqual(value, row.SubItems(1).Text)
+                   Edit(w, prop, value)
+                   w.Close()
+                   Press(Main.btnPropActor)
+                   Assert.Equal(value, Rows(Forms.PropertiesWindow)(prop))
+                   Forms.PropertiesWindow.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LevelPropertiesEditReadsBack()
+        Ui.Run(Sub()
+                   Press(Main.btnPropLevel)
+                   Dim w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = "Level properties")
+                   Dim title = Rows(w)("Title") & "!"
+                   TakeLog()
+                   Edit(w, "Title", title)
+                   Assert.Contains("SETPROP Actor levelproperties=Title=""" & title & """", TakeLog())
+                   w.Close()
+                   Press(Main.btnPropLevel)
+                   w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = "Level properties")
+                   Assert.Equal(title, Rows(w)("Title"))
+                   w.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LevelProperties082EditsEachFieldAndReadsBack()
+        Ui.Run(Sub()
+                   Forms.LevelProperties082.Show()
+                   Dim w = Forms.LevelProperties082
+                   Dim boxes = {w.tbLevelName, w.tbCreator, w.tbRelease, w.tbDesignNotes, w.tbProject}
+                   For i = 0 To 4
+                       Assert.Equal(UnDllLoader.GetProp("lev", CStr(i)), boxes(i).Text)
+                       boxes(i).Text &= "+" & i
+                   Next
+                   Dim edited = boxes.Select(Function(b) b.Text).ToArray()
+                   w.Close()
+                   Forms.LevelProperties082.Show()
+                   w = Forms.LevelProperties082
+                   Assert.Equal(edited, {w.tbLevelName, w.tbCreator, w.tbRelease, w.tbDesignNotes, w.tbProject}.Select(Function(b) b.Text).ToArray())
+                   w.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SurfaceFlagCheckedReachesTheEngineAndReadsBack()
+        Ui.Run(Sub()
+                   Press(Main.btnAdd)
+                   Press(Main.SelectAllSurfacesToolStripMenuItem)
+                   Press(Main.btnPropSurface)
+                   Dim w = Forms.PolyWindow
+                   Const bit = 11
+                   Dim was = w.clbFlags.GetItemCheckState(bit)
+                   Dim target = If(was = CheckState.Checked, CheckState.Unchecked, CheckState.Checked)
+                   w.clbFlags.ClearSelected()
+                   TakeLog()
+                   w.clbFlags.SetItemCheckState(bit, target)
+                   w.clbFlags.SelectedIndex = bit
+                   Dim sent = Text.RegularExpressions.Regex.Match(TakeLog(), "POLY SET SETFLAGS=(\d+) CLEARFLAGS=(\d+)")
+                   Assert.True(sent.Success)
+                   Assert.NotEqual(0UL, CULng(sent.Groups(If(target = CheckState.Checked, 1, 2)).Value) And (1UL << bit))
+                   Press(Main.SelectAllSurfacesToolStripMenuItem)
+                   Assert.Equal(target, w.clbFlags.GetItemCheckState(bit))
+                   w.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RebuildStatsFollowAnAddedBrush()
+        Ui.Run(Sub()
+                   Forms.RebuildOptions.Show()
+                   Dim w = Forms.RebuildOptions
+                   Press(w.btnRefresh)
+                   Dim brushes = CInt(w.lbBrushes.Text), adds = CInt(w.lbAdd.Text)
+                   Press(Main.btnAdd)
+                   Press(w.btnRefresh)
+                   Assert.Equal(brushes + 1, CInt(w.lbBrushes.Text))
+                   Assert.Equal(adds + 1, CInt(w.lbAdd.Text))
+                   w.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MacroIsRecordedSavedLoadedAndPlayed()
+        Dim file = Path.Combine(Path.GetTempPath(), UniqueName("macro") & ".mac")
+        Ui.Run(Sub()
+                   Press(Main.menuMacroRecord)
+                   Browser().SetClass("Pawn")
+                   WithDialogs(Sub() Press(Main.menuMacroRecord), AnswerFile(file))
+                   Assert.True(IO.File.Exists(file))
+                   Browser().SetClass("Light")
+                   WithDialogs(Sub() Press(Main.menuMacroPlay), AnswerFile(file))
+                   Assert.Equal("Pawn", EdModule.UnrW.GetCurrentClass())
+               End Sub)
+        IO.File.Delete(file)
+    End Sub
+
+    <Theory>
+    <InlineData(vbCr)>
+    <InlineData(vbCrLf)>
+    Public Sub PropertyLinesParse(ByVal eol As String)
+        Dim props = PropertiesWindow.ParseProperties("REAL LightRadius=+0064.000000" & eol & "STRING Tag=a=b" & eol & "REAL Speed=-12.500000" & eol & "REAL Zero=+0.000000" & eol & "BYTE.ELightType LightType=LT_Steady" & eol)
+        Assert.Equal({"REAL LightRadius 64", "STRING Tag a=b", "REAL Speed -12.5", "REAL Zero 0", "BYTE.ELightType LightType LT_Steady"},
+                     props.Select(Function(p) p.PropertyType & " " & p.PropertyName & " " & p.PropertyValue).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub DiffDefaultPropertiesKeepOnlyWhatDiffersFromTheParent()
+        Ui.Run(Sub()
+                   Dim lamp = GetDiffDefProps(UnClassTree.ClassTree.FindClass("Lamp"))
+                   Assert.Contains(vbTab & "LightType=LT_Flicker" & Environment.NewLine, lamp)
+                   Assert.Contains(vbTab & "DrawScale=0.5" & Environment.NewLine, lamp)
+                   Assert.DoesNotContain("bHidden", lamp)
+                   Dim orphan = GetDiffDefProps(New UnClassTree.UnClass("Lamp"))
+                   Assert.Contains(vbTab & "bHidden=False" & Environment.NewLine, orphan)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DefaultPropertiesBlockCutsByteValuesAfterTheLastSpace()
+        Dim text = PropListToDefProps(PropertiesWindow.ParseProperties("BYTE.ELightType LightType=3 - LT_Blink" & vbCrLf & "STRING Msg=You got it" & vbCrLf))
+        Assert.Equal(String.Join(Environment.NewLine, {"defaultproperties", "{", vbTab & "LightType=LT_Blink", vbTab & "Msg=You got it", "}", ""}), text)
+    End Sub
+End Class
