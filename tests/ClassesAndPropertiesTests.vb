@@ -269,8 +269,8 @@ Public Class ClassesAndPropertiesTests
     <InlineData(vbCr)>
     <InlineData(vbCrLf)>
     Public Sub PropertyLinesParse(ByVal eol As String)
-        Dim props = PropertiesWindow.ParseProperties("REAL LightRadius=+0064.000000" & eol & "STRING Tag=a=b" & eol & "REAL Speed=-12.500000" & eol & "REAL Zero=+0.000000" & eol & "BYTE.ELightType LightType=LT_Steady" & eol)
-        Assert.Equal({"REAL LightRadius 64", "STRING Tag a=b", "REAL Speed -12.5", "REAL Zero 0", "BYTE.ELightType LightType LT_Steady"},
+        Dim props = PropertiesWindow.ParseProperties("REAL LightRadius=+0064.000000" & eol & "STRING Tag=a=b" & eol & "REAL Speed=-0.500000" & eol & "REAL Zero=+0.000000" & eol & "BYTE.ELightType LightType=LT_Steady" & eol)
+        Assert.Equal({"REAL LightRadius 64", "STRING Tag a=b", "REAL Speed -0.5", "REAL Zero 0", "BYTE.ELightType LightType LT_Steady"},
                      props.Select(Function(p) p.PropertyType & " " & p.PropertyName & " " & p.PropertyValue).ToArray())
     End Sub
 

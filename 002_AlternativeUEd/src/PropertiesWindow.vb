@@ -78,6 +78,8 @@ Public Class PropertiesWindow
             floatVal = floatVal.Substring(0, floatVal.Length - 1)
         ElseIf floatVal.StartsWith(".") Then
             floatVal = "0" + floatVal
+        ElseIf floatVal.StartsWith("-.") Then
+            floatVal = "-0" + floatVal.Substring(1)
         End If
         Return floatVal
 
