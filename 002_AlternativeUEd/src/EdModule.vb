@@ -131,7 +131,6 @@ Public Module EdModule
         UnDllLoader.LoadDLL()
         BrushBuilderLoader.LoadBuilders()
         DockableWindows.MakeWindowDockable(ClassBrowser)
-        DockableWindows.MakeWindowDockable(TextureBrowser)
         UnDllLoader.Init(0, callbackWindow.Handle)
         UnClassTree.GenerateTree()
         UnDllLoader.Exec("APP SET HWND=" & callbackWindow.Handle.ToInt32)

@@ -2,6 +2,12 @@ Public Class TextureBrowser
 
     Dim isCameraOpen As Boolean = False
 
+    Public Sub New()
+        InitializeComponent()
+        ' Every instance gets the Window menu, also the one made after the browser was closed.
+        DockableWindows.MakeWindowDockable(Me)
+    End Sub
+
     Function CamUpdateKeyword() As String
         If isCameraOpen Then
             Return "Update"
@@ -315,6 +321,7 @@ Public Class TextureBrowser
 
     Private Sub TextureBrowser_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         If isCameraOpen Then
+            UnDllLoader.Exec("CAMERA CLOSE NAME=BrowserCam")
         End If
     End Sub
 

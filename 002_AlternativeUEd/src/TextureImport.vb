@@ -147,8 +147,8 @@ Public Class TextureImport
         Dim tex = ImportedTextures(idx)
 
         tex.Name = tbName.Text
-        tex.Remap = cbRemap.Checked
-        tex.Mipmaps = cbGenerateMipmaps.Checked
+        tex.Remap = cbRemap.CheckState
+        tex.Mipmaps = cbGenerateMipmaps.CheckState
         ' The designer limits both numeric controls to the Int32 range, so the Decimal-to-Integer
         ' conversion cannot overflow.
         tex.TexFlags = nuTexFlags.Value
@@ -173,8 +173,8 @@ Public Class TextureImport
             Dim tex = ImportedTextures(idx)
 
             tbName.Text = tex.Name
-            cbRemap.Checked = tex.Remap
-            cbGenerateMipmaps.Checked = tex.Mipmaps
+            cbRemap.CheckState = tex.Remap
+            cbGenerateMipmaps.CheckState = tex.Mipmaps
             nuTexFlags.Value = tex.TexFlags
             nuFlags.Value = tex.Flags
             tbPalette.Text = tex.Palette
@@ -311,11 +311,11 @@ Public Class TextureImport
         MaybeApplyCurTextureOptions()
     End Sub
 
-    Private Sub cbRemap_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRemap.CheckedChanged
+    Private Sub cbRemap_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRemap.CheckStateChanged
         MaybeApplyCurTextureOptions()
     End Sub
 
-    Private Sub cbGenerateMipmaps_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbGenerateMipmaps.CheckedChanged
+    Private Sub cbGenerateMipmaps_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbGenerateMipmaps.CheckStateChanged
         MaybeApplyCurTextureOptions()
     End Sub
 

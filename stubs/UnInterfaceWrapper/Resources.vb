@@ -98,7 +98,7 @@ Partial Public Class UnInterfaceWrapper
             Case "IMPORT"
                 If kind = "Texture" Then ImportTexture(c) Else ImportData(kind, c)
             Case "EXPORT" : ExportRes(kind, c.A("NAME"), c.A("FILE"))
-            Case "KILL", "DELETE" : KillRes(kind, c.A("NAME"))
+            Case "KILL" : KillRes(kind, c.A("NAME"))
             Case "LOAD" : LoadFile(c.A("FILE"))
             Case "SAVEPACKAGE"
                 Dim pk As String = c.A("PACKAGE"), out As New List(Of String)
@@ -119,8 +119,6 @@ Partial Public Class UnInterfaceWrapper
                        .Group = c.A("GROUP"), .Family = c.A("FAMILY"), .TSet = c.A("SET"),
                        .W = Math.Max(1, CInt(Num(c.A("USIZE"), 256))), .H = Math.Max(1, CInt(Num(c.A("VSIZE"), 256)))})
                 SetCurTex(name)
-            Case "TEXTURE SET"
-                If r IsNot Nothing Then SetCurTex(r.Name)
             Case "TEXTURE KILL" : KillRes("Texture", name)
             Case "TEXTURE EXPORT" : ExportRes("Texture", name, c.A("FILE"))
             Case "TEXTURE CLEAR"
@@ -216,7 +214,7 @@ Partial Public Class UnInterfaceWrapper
     End Sub
 
     Private Shared Sub MeshCmd(ByVal c As Cmd)
-        Dim name As String = c.Any("MESH", "MESHMAP", "SPRITE"), r As Res = FindRes("Mesh", name)
+        Dim name As String = c.Any("MESHMAP", "SPRITE", "MESH"), r As Res = FindRes("Mesh", name)
         Select Case c.W(0) & " " & c.W(1)
             Case "MESH IMPORT"
                 If name = "" Then Return
