@@ -66,6 +66,7 @@ Public Class ResourceBrowserTests
         Return Sub(f)
                    Dim tm As New Timer With {.Interval = 20}
                    AddHandler tm.Tick, Sub()
+                                           If f.IsDisposed Then tm.Dispose()
                                            If Not f.Visible OrElse Application.OpenForms.Cast(Of Form).Last() IsNot f Then Return
                                            tm.Dispose()
                                            If f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog") Then
@@ -217,19 +218,26 @@ Public Class ResourceBrowserTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A package without groups lists one blank group (from the empty comma list) and draws with
+    ''' GROUP="".
+    ''' </summary>
     <Fact>
     Public Sub DeletedTextureLeavesTheLists()
-        Ui.Run(Sub()
-                   Dim b = OpenTextureBrowser()
-                   Dim package = Unique("DelPkg")
-                   NewTexture(b, Unique("Del"), package, "", 16, 16)
-                   Assert.Contains(package, Items(b.cmbPackage.Items))
-                   WithDialogs(Sub() Click(b.btnDelete), Answer(""))
-                   b.RefreshPackagesOrFamilies()
-                   Assert.DoesNotContain(package, Items(b.cmbPackage.Items))
-                   Assert.Equal("", EdModule.UnrW.GetCurrentTexture())
-                   b.Close()
-               End Sub)
+        WithSetting("texbr", "packages", Sub()
+                                             Dim b = OpenTextureBrowser()
+                                             Dim package = Unique("DelPkg")
+                                             NewTexture(b, Unique("Del"), package, "", 16, 16)
+                                             TakeLog()
+                                             b.cmbPackage.SelectedItem = package
+                                             Assert.Equal({""}, Items(b.cmbGroup.Items))
+                                             Assert.Contains("PACKAGE=""" & package & """ GROUP=""""", TakeLog())
+                                             WithDialogs(Sub() Click(b.btnDelete), Answer(""))
+                                             b.RefreshPackagesOrFamilies()
+                                             Assert.DoesNotContain(package, Items(b.cmbPackage.Items))
+                                             Assert.Equal("", EdModule.UnrW.GetCurrentTexture())
+                                             b.Close()
+                                         End Sub)
     End Sub
 
     ''' <summary>
@@ -238,7 +246,7 @@ Public Class ResourceBrowserTests
     ''' </summary>
     <Fact>
     Public Sub U95TextureBrowserImportsExportsAndDeletes()
-        WithSetting("compat u95", "True", Sub()
+        WithSetting("compat u95", "on", Sub()
                                               If Forms.U95TextureBrowser.Visible Then Forms.U95TextureBrowser.Close()
                                               Press(Main.btnBrTexture)
                                               Dim b = Forms.U95TextureBrowser
@@ -333,6 +341,7 @@ Public Class ResourceBrowserTests
                    ImportMesh(b, name, name & "Map", "Walk", 12)
                    For Each m In {name, name & "Map"}
                        b.lbMeshes.SelectedItem = m
+                       Assert.Equal(m, b.lbMeshes.SelectedItem)
                        Assert.Equal({"Walk (12 frames)"}, Items(b.lbSequences.Items))
                    Next
                    b.Close()
