@@ -2,6 +2,12 @@ Imports System.IO
 
 Public Class ClassBrowser
 
+    Public Sub New()
+        InitializeComponent()
+        ' Every instance gets the Window menu, also the one made after the browser was closed.
+        DockableWindows.MakeWindowDockable(Me)
+    End Sub
+
     Private Sub ClassBrowser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RefreshClasses()
     End Sub

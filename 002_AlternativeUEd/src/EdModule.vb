@@ -130,7 +130,6 @@ Public Module EdModule
         ' The DLL must be loaded before Init and Exec can call into it.
         UnDllLoader.LoadDLL()
         BrushBuilderLoader.LoadBuilders()
-        DockableWindows.MakeWindowDockable(ClassBrowser)
         UnDllLoader.Init(0, callbackWindow.Handle)
         UnClassTree.GenerateTree()
         UnDllLoader.Exec("APP SET HWND=" & callbackWindow.Handle.ToInt32)
