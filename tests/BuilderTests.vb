@@ -32,19 +32,12 @@ Friend Module T3DLog
         Return Enumerable.Range(0, poly.Count).Sum(Function(i) poly(i)(0) * poly((i + 1) Mod poly.Count)(1) - poly((i + 1) Mod poly.Count)(0) * poly(i)(1)) / 2
     End Function
 
-    ''' <summary>
-    ''' Raises a control's Click as a mouse click does, through its protected OnClick.
-    ''' </summary>
-    Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
 End Module
 
 Public Class BuilderTests
-    ' First, not Single: under Mono LoadBuilders lists StandardBuilders.dll's builders twice (its
-    ' "o <> base" path check compares "BrushBuilders\/X.dll" with "BrushBuilders\X.dll").
+    ' Single: each builder is loaded once.
     Private Shared Function Builder(ByVal name As String) As BrushBuilder
-        Return BrushBuilderLoader.BrushBuilders.First(Function(b) b.Name = name)
+        Return BrushBuilderLoader.BrushBuilders.Single(Function(b) b.Name = name)
     End Function
 
     ''' <summary>
@@ -52,7 +45,7 @@ Public Class BuilderTests
     ''' </summary>
     Private Shared Sub ClickButton(ByVal name As String)
         Dim idx = BrushBuilderLoader.BrushBuilders.IndexOf(Builder(name))
-        Click(Ui.Main.flpBrushBuilders.Controls.Cast(Of Control).First(Function(c) CInt(c.Tag) = idx))
+        Press(Ui.Main.flpBrushBuilders.Controls.Cast(Of Control).First(Function(c) CInt(c.Tag) = idx))
     End Sub
 
     Private Shared Function VertexKey(ByVal v As Double()) As String
@@ -128,7 +121,7 @@ Public Class BuilderTests
                    Try
                        Ui.TakeLog()
                        Row(w, "Height").Text = "512"
-                       Click(w.btnBuild)
+                       Press(w.btnBuild)
                        Dim zs = LastBrush(Ui.TakeLog()).SelectMany(Function(p) p).Select(Function(v) v(2)).ToList()
                        Assert.Equal(512.0, zs.Max() - zs.Min())
                    Finally

@@ -3,14 +3,6 @@
 ''' and macros, each driven through its own window on the engine stand-in.
 ''' </summary>
 Public Class ClassesAndPropertiesTests
-    Private Shared Counter As Integer
-
-    ''' <summary>A class name no other test uses.</summary>
-    Private Shared Function UniqueName(ByVal stem As String) As String
-        Counter += 1
-        Return stem & Counter & Guid.NewGuid().ToString("N").Substring(0, 6)
-    End Function
-
     Private Shared Function Browser() As ClassBrowser
         Forms.ClassBrowser.Show()
         Return Forms.ClassBrowser
@@ -58,7 +50,7 @@ Public Class ClassesAndPropertiesTests
 
     ''' <summary>Creates a class below parent through the browser's New class window.</summary>
     Private Shared Function NewClass(ByVal parent As String) As String
-        Dim name = UniqueName("TestClass")
+        Dim name = Unique("TestClass")
         SelectClass(parent)
         Press(Browser().NewBelowSelectedToolStripMenuItem)
         Forms.NewClassWindow.tbName.Text = name
@@ -252,7 +244,7 @@ Public Class ClassesAndPropertiesTests
 
     <Fact>
     Public Sub MacroIsRecordedSavedLoadedAndPlayed()
-        Dim file = Path.Combine(Path.GetTempPath(), UniqueName("macro") & ".mac")
+        Dim file = Path.Combine(Path.GetTempPath(), Unique("macro") & ".mac")
         Ui.Run(Sub()
                    Press(Main.menuMacroRecord)
                    Browser().SetClass("Pawn")

@@ -3,15 +3,6 @@
 ''' own controls against the engine stand-in.
 ''' </summary>
 Public Class ResourceBrowserTests
-    Private Shared Counter As Integer
-
-    ''' <summary>
-    ''' A name no other test uses.
-    ''' </summary>
-    Private Shared Function Unique(ByVal prefix As String) As String
-        Counter += 1
-        Return prefix & Counter & "x" & Environment.TickCount Mod 100000
-    End Function
 
     ''' <summary>
     ''' Runs action with a setting changed, then puts the old value back.
@@ -232,7 +223,7 @@ Public Class ResourceBrowserTests
                                              b.cmbPackage.SelectedItem = package
                                              Assert.Equal({""}, Items(b.cmbGroup.Items))
                                              Assert.Contains("PACKAGE=""" & package & """ GROUP=""""", TakeLog())
-                                             WithDialogs(Sub() Click(b.btnDelete), Answer(""))
+                                             WithDialogs(Sub() Press(b.btnDelete), Answer(""))
                                              b.RefreshPackagesOrFamilies()
                                              Assert.DoesNotContain(package, Items(b.cmbPackage.Items))
                                              Assert.Equal("", EdModule.UnrW.GetCurrentTexture())
@@ -253,15 +244,15 @@ Public Class ResourceBrowserTests
                                               Assert.Contains("Brick", Items(b.lvTextures.Items))
                                               Assert.DoesNotContain("WindLoop1", Items(b.lvTextures.Items))
                                               Dim name = Unique("U95 tex ")
-                                              WithDialogs(Sub() Click(b.btnImport), Answer(MakePcx(name, 20, 10), Sub(f) CType(f, TextureImport).OK_Button.PerformClick()))
+                                              WithDialogs(Sub() Press(b.btnImport), Answer(MakePcx(name, 20, 10), Sub(f) CType(f, TextureImport).OK_Button.PerformClick()))
                                               Dim item = b.lvTextures.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = name)
                                               item.Selected = True
                                               Dim file = Path.Combine(Path.GetTempPath(), Unique("U95Exp") & ".pcx")
-                                              WithDialogs(Sub() Click(b.btnExport), Answer(file))
+                                              WithDialogs(Sub() Press(b.btnExport), Answer(file))
                                               Using bmp = PCXReader.ReadPCX(file)
                                                   Assert.Equal({20, 10}, {bmp.Width, bmp.Height})
                                               End Using
-                                              WithDialogs(Sub() Click(b.btnDelete), Answer(""))
+                                              WithDialogs(Sub() Press(b.btnDelete), Answer(""))
                                               Assert.DoesNotContain(name, Items(b.lvTextures.Items))
                                               b.Close()
                                           End Sub)
@@ -283,7 +274,7 @@ Public Class ResourceBrowserTests
                                          If mode = "packages" Then b.cmbGroup.SelectedItem = "Metal"
                                          Assert.Equal({name}, Items(b.lvSounds.Items))
                                          b.lvSounds.Items(0).Selected = True
-                                         WithDialogs(Sub() Click(b.btnDelete), Answer(""))
+                                         WithDialogs(Sub() Press(b.btnDelete), Answer(""))
                                          Assert.DoesNotContain(name, Items(b.lvSounds.Items))
                                          b.Close()
                                      End Sub)
@@ -304,7 +295,7 @@ Public Class ResourceBrowserTests
                                          WithDialogs(Sub() Press(b.ImportToolStripMenuItem), Answer(file))
                                          b.lbSongs.SelectedItem = name
                                          Assert.Equal(name, b.lbSongs.SelectedItem)
-                                         WithDialogs(Sub() Click(b.btnDelete), Answer(""))
+                                         WithDialogs(Sub() Press(b.btnDelete), Answer(""))
                                          Assert.DoesNotContain(name, Items(b.lbSongs.Items))
                                          b.Close()
                                      End Sub)
@@ -375,7 +366,7 @@ Public Class ResourceBrowserTests
                                        Select Case mode
                                            Case "u95"
                                                Dim t = Forms.U95ResourceTree
-                                               Click(t.btnQueryTree)
+                                               Press(t.btnQueryTree)
                                                Dim textures = t.tvMain.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text.EndsWith("Array Textures"))
                                                shown = textures.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text.Substring(n.Text.IndexOf(" "c)).Trim()).ToList()
                                                t.Close()

@@ -6,7 +6,7 @@ Public Class TwoDFormTests
     ''' The 2D shape editor as the main window's 2D button opens it, started over with one square.
     ''' </summary>
     Private Shared Function OpenEditor() As TwoDForm
-        Click(Ui.Main.btn2DS)
+        Press(Ui.Main.btn2DS)
         Dim f = Global.AlternativeUEd.My.MyProject.Forms.TwoDForm
         f.ResetShapes()
         Return f
@@ -20,7 +20,7 @@ Public Class TwoDFormTests
     ''' Clicks a build button, pressing OK in the build dialog if it opens; returns the dialogs shown.
     ''' </summary>
     Private Shared Function Build(ByVal f As TwoDForm, ByVal button As String) As String
-        Return Ui.WithDialogs(Sub() Click(f.Controls.Find(button, True).Single()),
+        Return Ui.WithDialogs(Sub() Press(f.Controls.Find(button, True).Single()),
                               Sub(d)
                                   If TypeOf d Is TwoDBuildProps Then CType(d, TwoDBuildProps).btnOK.PerformClick() Else d.Close()
                               End Sub)

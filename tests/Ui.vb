@@ -71,6 +71,16 @@ Friend Module Ui
         Return s
     End Function
 
+    Private Counter As Integer
+
+    ''' <summary>
+    ''' A name no other test uses: the stand-in keeps its state through the whole run.
+    ''' </summary>
+    Public Function Unique(ByVal prefix As String) As String
+        Counter += 1
+        Return prefix & Counter & "x" & Environment.TickCount Mod 100000
+    End Function
+
     ''' <summary>
     ''' Clicks a button or menu item as the user would.
     ''' </summary>
