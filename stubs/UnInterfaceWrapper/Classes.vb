@@ -290,16 +290,7 @@ Partial Public Class UnInterfaceWrapper
                     Case "ALL" : Actors.ForEach(Sub(a) a.Sel = True)
                     Case "NONE" : Actors.ForEach(Sub(a) a.Sel = False)
                     Case "OFCLASS" : Actors.ForEach(Sub(a) a.Sel = Eq(a.Cls, c.A("CLASS")))
-                    Case Else
-                        If Not c.Has("NAME") Then Return
-                        Actors.ForEach(Sub(a) a.Sel = a.Sel OrElse Eq(a.Name, c.A("NAME")))
                 End Select
-                Notify(EDC_SelActorChange)
-            Case "ADD"
-                Dim cls As String = If(c.Has("CLASS"), c.A("CLASS"), CurClass)
-                If FindClass(cls) Is Nothing Then Note("no class " & cls) : Return
-                Actors.ForEach(Sub(a) a.Sel = False)
-                Actors.Add(New Actor With {.Cls = FindClass(cls).Name, .Name = NewActorName(FindClass(cls).Name), .Sel = True})
                 Notify(EDC_SelActorChange)
             Case "DELETE"
                 Actors.RemoveAll(Function(a) a.Sel AndAlso Not IsKindOf(a.Cls, "LevelInfo"))
