@@ -53,6 +53,22 @@ Public Class TwoDFormTests
     End Sub
 
     <Fact>
+    Public Sub BrushWithTooManyVerticesIsSetAndWarnedOfWithCheckbrush()
+        Ui.Run(Sub()
+                   Dim f = OpenEditor()
+                   Dim s As New TwoDForm.Polygon
+                   For i = 0 To 15
+                       s.Verts.Add(New PointF(CSng(128 * Math.Cos(i * Math.PI / 8)), CSng(128 * Math.Sin(i * Math.PI / 8))))
+                   Next
+                   Shapes(f)(0) = s
+                   EdSettings.Settings.SetBool("checkbrush", True)
+                   Ui.TakeLog()
+                   Assert.Contains("Errors in brush", Build(f, "btnBuildFlat"))
+                   Assert.Equal(16, LastBrush(Ui.TakeLog()).Single().Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ConcaveShapeSplitsIntoConvexPiecesOfTheSameArea()
         Ui.Run(Sub()
                    Dim f = OpenEditor()

@@ -208,7 +208,9 @@ Public Module EdModule
     ' Macros
 
     Sub BrushWasBuilt(ByVal sender As Object, ByVal e As BuiltEventArgs)
+        ' The brush is sent first, so the integrity warning never stops it from being set.
         SetBrush(e.T3D)
+        If EdSettings.Settings.GetBool("checkbrush") Then CType(sender, BrushBuilder).CheckIntegrity()
     End Sub
 
 #Region "Functions for Default properties editing"
