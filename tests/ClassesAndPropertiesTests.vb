@@ -25,19 +25,6 @@ Public Class ClassesAndPropertiesTests
         Browser().MainTreeView.SelectedNode = Node(name)
     End Sub
 
-    ''' <summary>Answers a message box with the button of that text.</summary>
-    Private Shared Function Answer(ByVal button As String) As Action(Of Form)
-        Return Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
-    End Function
-
-    ''' <summary>Types a path into a file dialog and accepts it.</summary>
-    Private Shared Function AnswerFile(ByVal path As String) As Action(Of Form)
-        Return Sub(f)
-                   f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                   CType(f.AcceptButton, Button).PerformClick()
-               End Sub
-    End Function
-
     ''' <summary>The texts of the message boxes that action shows (Mono's message box draws its text).</summary>
     Private Shared Function Shown(ByVal action As Action) As String
         Dim text = ""
@@ -74,7 +61,7 @@ Public Class ClassesAndPropertiesTests
                    Dim name = NewClass("Decoration")
                    Assert.Equal("Decoration", Node(name).Parent.Text)
                    SelectClass(name)
-                   WithDialogs(Sub() Press(Browser().DeleteToolStripMenuItem), Answer("Yes"))
+                   WithDialogs(Sub() Press(Browser().DeleteToolStripMenuItem), Answer(""))
                    Assert.Null(Node(name))
                    Assert.Equal("0", UnDllLoader.GetProp("CLASS", "EXISTS NAME=" & name))
                End Sub)
@@ -248,10 +235,10 @@ Public Class ClassesAndPropertiesTests
         Ui.Run(Sub()
                    Press(Main.menuMacroRecord)
                    Browser().SetClass("Pawn")
-                   WithDialogs(Sub() Press(Main.menuMacroRecord), AnswerFile(file))
+                   WithDialogs(Sub() Press(Main.menuMacroRecord), Answer(file))
                    Assert.True(IO.File.Exists(file))
                    Browser().SetClass("Light")
-                   WithDialogs(Sub() Press(Main.menuMacroPlay), AnswerFile(file))
+                   WithDialogs(Sub() Press(Main.menuMacroPlay), Answer(file))
                    Assert.Equal("Pawn", EdModule.UnrW.GetCurrentClass())
                End Sub)
         IO.File.Delete(file)

@@ -94,6 +94,38 @@ Friend Module Ui
         End If
     End Sub
 
+    Private Sub ClickText(ByVal f As Form, ByVal ParamArray texts() As String)
+        f.Controls.OfType(Of Button).First(Function(b) texts.Contains(b.Text)).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Answers each dialog once it is the innermost window: a file dialog with file, a question
+    ''' with Yes, an input box with the next of inputs, and the program's own dialog through own.
+    ''' </summary>
+    Public Function Answer(ByVal file As String, Optional ByVal own As Action(Of Form) = Nothing, Optional ByVal inputs As String() = Nothing) As Action(Of Form)
+        Dim texts As New Queue(Of String)(If(inputs, {}))
+        Return Sub(f)
+                   Dim tm As New Windows.Forms.Timer With {.Interval = 20}
+                   AddHandler tm.Tick, Sub()
+                                           If f.IsDisposed Then tm.Dispose()
+                                           If Not f.Visible OrElse Application.OpenForms.Cast(Of Form).Last() IsNot f Then Return
+                                           tm.Dispose()
+                                           If f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog") Then
+                                               f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                               ClickText(f, "Open", "Save")
+                                           ElseIf f.Controls.OfType(Of Button).Any(Function(b) b.Text = "Yes") Then
+                                               ClickText(f, "Yes")
+                                           ElseIf f.GetType() Is GetType(Form) Then
+                                               f.Controls.OfType(Of TextBox).Single().Text = texts.Dequeue()
+                                               ClickText(f, "OK")
+                                           Else
+                                               own(f)
+                                           End If
+                                       End Sub
+                   tm.Start()
+               End Sub
+    End Function
+
     ''' <summary>
     ''' Runs action while answer handles each modal window it opens (a message box, a dialog);
     ''' returns the titles and texts of those windows.
