@@ -142,15 +142,72 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub StatusBarFollowsTheMapAndTheSelections()
+        Ui.Run(Sub()
+                   Dim file = Path.Combine(Path.GetTempPath(), Unique("status") & ".unr")
+                   WithDialogs(Sub() Press(Main.menuSaveAs), Answer(file))
+                   Assert.Equal(file, Main.lbFile.Text)
+                   WithDialogs(Sub() Press(Main.menuNew), Answer(file))
+                   Assert.Equal("", Main.lbFile.Text)
+                   UnDllLoader.Exec("ACTOR SELECT ALL")
+                   Assert.Equal(UnDllLoader.GetProp("ACTOR", "NUMSELECTED"), Main.lbActorsSelected.Text)
+                   UnDllLoader.Exec("POLY SELECT ALL")
+                   Assert.Equal(UnDllLoader.GetProp("POLYS", "NUMSELECTED"), Main.lbSurfacesSelected.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ActorMenuBringsUpTheOpenActorProperties()
+        Ui.Run(Sub()
+                   Press(Main.btnPropActor)
+                   Press(Main.ActorPropertiesToolStripMenuItem)
+                   Assert.True(Forms.PropertiesWindow.Visible)
+                   Forms.PropertiesWindow.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RenderModePickerStartsOnTheModeAndKeepsIt()
+        Ui.Run(Sub()
+                   Forms.NewCameraWindow.Show()
+                   Forms.NewCameraWindow.nuRen.Value = 13
+                   Dim selected As String = Nothing
+                   WithDialogs(Sub() Press(Forms.NewCameraWindow.btnRen), Sub(d)
+                                                                             selected = String.Join(",", CType(d, FlagSelector).ListBox1.SelectedItems.Cast(Of String))
+                                                                             CType(d, FlagSelector).btnOK.PerformClick()
+                                                                         End Sub)
+                   Assert.Equal("REN_ORTHXY", selected)
+                   Assert.Equal(13, Forms.NewCameraWindow.nuRen.Value)
+                   Forms.NewCameraWindow.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Whether the X server shows the control's window: it and every window above it are mapped.
+    ''' </summary>
+    Private Shared Function OnScreen(ByVal c As Control) As Boolean
+        Application.DoEvents()
+        Dim p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xwininfo", "-id " & c.Handle.ToInt64()) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim info = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return info.Contains("Map State: IsViewable")
+    End Function
+
+    <Fact>
     Public Sub BrowsersDockAndUndockThroughTheirWindowMenu()
         Ui.Run(Sub()
                    For Each browser As Form In {CType(Forms.ClassBrowser, Form), Forms.TextureBrowser}
                        Dim windowMenu = browser.MainMenuStrip.Items.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = "Window")
                        browser.Show()
-                       Press(windowMenu.DropDownItems.OfType(Of ToolStripItem).First(Function(i) i.Text = "Dock"))
-                       Assert.Same(Main.SplitContainer1.Panel2, browser.Parent)
-                       Press(windowMenu.DropDownItems.OfType(Of ToolStripItem).First(Function(i) i.Text = "Undock"))
-                       Assert.Null(browser.Parent)
+                       ' Twice: docking works again after undocking.
+                       For round = 1 To 2
+                           Press(windowMenu.DropDownItems.OfType(Of ToolStripItem).First(Function(i) i.Text = "Dock"))
+                           Assert.Same(Main.SplitContainer1.Panel2, browser.Parent)
+                           Assert.True(browser.Visible AndAlso browser.MainMenuStrip.Visible)
+                           Press(windowMenu.DropDownItems.OfType(Of ToolStripItem).First(Function(i) i.Text = "Undock"))
+                           Assert.Null(browser.Parent)
+                           Assert.True(browser.Visible AndAlso browser.TopLevel AndAlso OnScreen(browser))
+                       Next
                        browser.Close()
                    Next
                End Sub)

@@ -248,6 +248,31 @@ Public Class ResourceBrowserTests
                                      End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SoundBrowserListsALoadedFamilyAndDrawsItsName()
+        WithSetting("soundbr", "families", Sub()
+                                               If Forms.SoundBrowser.Visible Then Forms.SoundBrowser.Close()
+                                               Press(Main.btnBrSound)
+                                               Dim b = Forms.SoundBrowser
+                                               Dim family = Unique("Fam")
+                                               Dim file = Path.Combine(Path.GetTempPath(), family & ".uax")
+                                               ' A family file as the stand-in writes it.
+                                               IO.File.WriteAllText(file, "sound " & Unique("Snd") & " Package=" & family & " Family=" & family & vbLf)
+                                               WithDialogs(Sub() Press(b.LoadFamilyToolStripMenuItem), Answer(file))
+                                               Assert.Contains(family, Items(b.cmbPackage.Items))
+                                               ' The open list's rows, inside their frame, hold the names' dark pixels.
+                                               b.cmbPackage.DroppedDown = True
+                                               Application.DoEvents()
+                                               Dim rows = b.cmbPackage.RectangleToScreen(New Drawing.Rectangle(2, b.cmbPackage.Height + 2, b.cmbPackage.Width - 4, b.cmbPackage.Items.Count * 13 - 4))
+                                               Using shot As New Drawing.Bitmap(rows.Width, rows.Height)
+                                                   Drawing.Graphics.FromImage(shot).CopyFromScreen(rows.Location, Drawing.Point.Empty, rows.Size)
+                                                   b.cmbPackage.DroppedDown = False
+                                                   Assert.Contains(Enumerable.Range(0, rows.Width * rows.Height), Function(i) shot.GetPixel(i Mod rows.Width, i \ rows.Width).GetBrightness() < 0.3)
+                                               End Using
+                                               b.Close()
+                                           End Sub)
+    End Sub
+
     <Theory>
     <InlineData("0.867")>
     <InlineData("99")>

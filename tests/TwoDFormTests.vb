@@ -53,6 +53,26 @@ Public Class TwoDFormTests
     End Sub
 
     <Fact>
+    Public Sub RevolveWithANonNumberBuildsNothingAndKeepsItsValues()
+        Ui.Run(Sub()
+                   Dim f = OpenEditor()
+                   Dim shown As New List(Of String)
+                   Ui.TakeLog()
+                   For i = 1 To 2
+                       Ui.WithDialogs(Sub() Press(f.Controls.Find("btnBuildRevolve", True).Single()),
+                                      Sub(d)
+                                          Dim props = CType(d, TwoDBuildProps)
+                                          shown.Add(props.tbProp1.Text)
+                                          props.tbProp1.Text = "many"
+                                          props.btnOK.PerformClick()
+                                      End Sub)
+                   Next
+                   Assert.Null(LastBrush(Ui.TakeLog()))
+                   Assert.Equal({"8", "8"}, shown)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BrushWithTooManyVerticesIsSetAndWarnedOfWithCheckbrush()
         Ui.Run(Sub()
                    Dim f = OpenEditor()

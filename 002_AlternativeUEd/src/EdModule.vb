@@ -94,6 +94,7 @@ Public Module EdModule
         ' on.
         EdSettings.settings.SetProp("startup lastmappath", file)
         UnClassTree.GenerateTree()
+        My.Forms.SingleWindowInterface.RefreshStatusBar()
     End Sub
 
     Private h As Integer

@@ -5,17 +5,18 @@ Public Class FlagSelector
     ''' </summary>
     Public Function ShowSelector(ByVal flagList() As FlagLists.FlagInfo, ByVal flagValues As ULong, ByVal multiSelect As Boolean) As ULong
         Dim frm As New FlagSelector
-        For i As Integer = 0 To flagList.GetUpperBound(0)
-            frm.ListBox1.Items.Add(flagList(i).Name)
-            ' An item starts selected when any of its bits is set in flagValues. For example,
-            ' values 1, 2 and 4 with flagValues 5 preselect the first and third items.
-            frm.ListBox1.SetSelected(i, (flagValues And flagList(i).Value) <> 0UL)
-        Next i
         If multiSelect Then
             frm.ListBox1.SelectionMode = SelectionMode.MultiExtended
         Else
             frm.ListBox1.SelectionMode = SelectionMode.One
         End If
+        For i As Integer = 0 To flagList.GetUpperBound(0)
+            frm.ListBox1.Items.Add(flagList(i).Name)
+            ' With multiSelect an item starts selected when any of its bits is set in flagValues. For
+            ' example, values 1, 2 and 4 with flagValues 5 preselect the first and third items.
+            ' Without it, flagValues is one value, and only the item equal to it starts selected.
+            frm.ListBox1.SetSelected(i, If(multiSelect, (flagValues And flagList(i).Value) <> 0UL, flagList(i).Value = flagValues))
+        Next i
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The result is the OR of the selected values, so bits in flagValues that no list item
             ' covers are lost.

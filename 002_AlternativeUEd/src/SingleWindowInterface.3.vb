@@ -23,10 +23,7 @@ Partial Public Class SingleWindowInterface
             Case "four" : centerThing = New FourViewports
             Case "one" : centerThing = New ViewportForm
         End Select
-        If centerThing IsNot Nothing Then
-            Utils.PutFormInside(centerThing, centerPanel)
-            centerThing.Show()
-        End If
+        If centerThing IsNot Nothing Then Utils.PutFormInside(centerThing, centerPanel)
     End Sub
 
     ''' <summary>
@@ -79,10 +76,12 @@ Partial Public Class SingleWindowInterface
                 RefreshStatusBar()
             Case EUnrealEdCallbacks.EDC_SelActorChange
                 RefreshStatusBar()
+                lbActorsSelected.Text = CStr(EdModule.UnrW.GetSelectedActorCount())
                 If EdSettings.Settings.GetBool("editing actormove cameramove on actorselection") Then
                     EdModule.UnrW.SetMode(If(EdModule.UnrW.GetSelectedActorCount() > 0, EMode.ActorMove, EMode.CameraMove))
                 End If
             Case EUnrealEdCallbacks.EDC_SelPolyChange
+                lbSurfacesSelected.Text = CStr(EdModule.UnrW.GetSelectedPolyCount())
                 If EdSettings.Settings.GetBool("editing deselect actors on polyselect") Then EdModule.UnrW.ActorSelectNone()
             Case EUnrealEdCallbacks.EDC_RtClickActor
                 If rtClickMenu Then ActorContextMenu.Show(Cursor.Position)
@@ -476,7 +475,7 @@ Partial Public Class SingleWindowInterface
     End Sub
 
     Private Sub ActorPropertiesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ActorPropertiesToolStripMenuItem.Click
-        PropertiesWindow.ShowDialog()
+        Utils.ShowOrFocusForm(PropertiesWindow)
     End Sub
 
     Private Sub Key0baseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Key0baseToolStripMenuItem.Click

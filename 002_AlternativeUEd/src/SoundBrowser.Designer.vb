@@ -104,7 +104,6 @@ Partial Class SoundBrowser
         '
         Me.cmbPackage.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPackage.FormattingEnabled = True
-        Me.cmbPackage.ItemHeight = 13
         Me.cmbPackage.Location = New System.Drawing.Point(56, 27)
         Me.cmbPackage.Name = "cmbPackage"
         Me.cmbPackage.Size = New System.Drawing.Size(135, 21)

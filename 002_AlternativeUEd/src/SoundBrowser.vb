@@ -119,6 +119,7 @@ Public Class SoundBrowser
         If OpenFamilyDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
             UnDllLoader.Exec("AUDIO LOADFAMILY FILE=" & Utils.Quotes(OpenFamilyDlg.FileName))
             UnDllLoader.Exec("OBJ LOAD FILE=" & Utils.Quotes(OpenFamilyDlg.FileName))
+            RefreshFamiliesOrPackages()
         End If
     End Sub
 

@@ -16,15 +16,18 @@ Public Class TwoDBuildProps
         labProp1.Text = prop1
         tbProp1.Text = NumToStr(value1)
         Dim res As DialogResult = Me.ShowDialog()
-        ' Read back even after a cancel, so the caller's values are overwritten either way.
-        value1 = StrToNum(tbProp1.Text)
+        Dim new1 As Double = StrToNum(tbProp1.Text), new2 As Double = value2
         If prop2 <> "" Then
-            value2 = StrToNum(tbProp2.Text)
+            new2 = StrToNum(tbProp2.Text)
         End If
-        ' And binds tighter than Or, so value2 counts only when a second name was given.
-        If [Double].IsNaN(value1) Or prop2 <> "" And [Double].IsNaN(value2) Then
+        ' And binds tighter than Or, so value2 counts only when a second name was given. A value
+        ' that is not a number leaves the caller's values as they were.
+        If [Double].IsNaN(new1) Or prop2 <> "" And [Double].IsNaN(new2) Then
             Return False
         Else
+            ' Read back even after a cancel, so the caller's values are overwritten either way.
+            value1 = new1
+            value2 = new2
             Return (res = DialogResult.OK)
         End If
     End Function

@@ -92,6 +92,7 @@ Friend Module Utils
         form.Location = Point.Empty
         form.Parent = container
         form.Dock = DockStyle.Fill
+        form.Show()
     End Sub
     Public Sub FreeForm(ByVal form As Form)
         ' Parent is cleared before TopLevel is set back, because a parented control cannot become
@@ -100,6 +101,9 @@ Friend Module Utils
         form.Parent = Nothing
         form.TopLevel = True
         form.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
+        ' Mono keeps the freed form's window under its hidden parent, where it can't be seen; a
+        ' new window handle makes it a top-level window again.
+        GetType(Control).GetMethod("RecreateHandle", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, Nothing)
     End Sub
 #End Region
 
