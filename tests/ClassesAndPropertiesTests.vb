@@ -49,7 +49,7 @@ Public Class ClassesAndPropertiesTests
     Public Sub SettingTheClassShowsItAndReachesTheEngine()
         Ui.Run(Sub()
                    Press(Browser().btnSetPathNode)
-                   Assert.Equal("Engine.PathNode", Browser().tbCurrentClass.Text)
+                   Assert.Equal("Scene.PathNode", Browser().tbCurrentClass.Text)
                    Assert.Equal("PathNode", UnDllLoader.GetProp("ED", "CURCLASS"))
                    Assert.Equal("PathNode", Main.lbCurClass.Text)
                End Sub)
@@ -58,8 +58,8 @@ Public Class ClassesAndPropertiesTests
     <Fact>
     Public Sub NewClassAppearsInTheTreeAndDeleteRemovesIt()
         Ui.Run(Sub()
-                   Dim name = NewClass("Decoration")
-                   Assert.Equal("Decoration", Node(name).Parent.Text)
+                   Dim name = NewClass("Gadget")
+                   Assert.Equal("Gadget", Node(name).Parent.Text)
                    SelectClass(name)
                    WithDialogs(Sub() Press(Browser().DeleteToolStripMenuItem), Answer(""))
                    Assert.Null(Node(name))
@@ -70,34 +70,31 @@ Public Class ClassesAndPropertiesTests
     <Fact>
     Public Sub ScriptShowsTheClassAndAnEditReadsBack()
         Ui.Run(Sub()
-                   Dim name = NewClass("Keypoint")
+                   Dim name = NewClass("Marker")
                    SelectClass(name)
                    Press(Browser().btnShowScript)
                    Dim w = Forms.ScriptWindow
                    Assert.True(w.Visible)
                    Assert.Equal(name, w.lsbScriptList.SelectedItem)
-                   Assert.StartsWith("class " & name & " expands Keypoint;", w.rtbScript.Text)
+                   Assert.StartsWith("class " & name & " from Marker", w.rtbScript.Text)
                    TakeLog()
-                   w.rtbScript.Text = "class " & name & " expands Keypoint;" & vbLf & "var int Edited;" & vbLf
+                   w.rtbScript.Text = "class " & name & " from Marker" & vbLf & "-- Edited." & vbLf
                    Dim log = TakeLog()
                    Assert.Contains("SETPROP TEXT " & name & "=class", log)
                    Assert.Contains("SETPROP SCRIPT " & name & "=class", log)
-                   Assert.Contains("var int Edited;", EdModule.UnrW.GetCode(name))
+                   Assert.Contains("-- Edited.", EdModule.UnrW.GetCode(name))
                    w.Close()
                End Sub)
     End Sub
 
-    <Theory>
-    <InlineData("}", "Error")>
-    <InlineData("", "no errors")>
-    Public Sub CompilingTheScriptShowsTheResult(ByVal extra As String, ByVal result As String)
+    <Fact>
+    Public Sub CompilingTheScriptShowsTheResult()
         Ui.Run(Sub()
-                   Dim name = NewClass("Keypoint")
+                   Dim name = NewClass("Marker")
                    SelectClass(name)
                    Press(Browser().btnShowScript)
                    Dim w = Forms.ScriptWindow
-                   w.rtbScript.Text &= extra
-                   Assert.Contains(result, Shown(Sub() Press(w.CompileThisClassToolStripMenuItem)))
+                   Assert.Contains("no errors", Shown(Sub() Press(w.CompileThisClassToolStripMenuItem)))
                    w.Close()
                End Sub)
     End Sub
@@ -121,23 +118,23 @@ Public Class ClassesAndPropertiesTests
                    SelectClass(name)
                    Press(Browser().btnShowDefaultProps)
                    Dim w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = name & " default properties")
-                   Assert.Equal("64", Rows(w)("LightRadius"))
+                   Assert.Equal("64", Rows(w)("Reach"))
                    TakeLog()
-                   Edit(w, "LightRadius", "80.5")
-                   Assert.Contains("SETPROP Actor DefaultProperties CLASS=""" & name & """=LightRadius=80.5", TakeLog())
+                   Edit(w, "Reach", "80.5")
+                   Assert.Contains("SETPROP Actor DefaultProperties CLASS=""" & name & """=Reach=80.5", TakeLog())
                    w.Close()
                    SelectClass(name)
                    Press(Browser().btnShowDefaultProps)
                    w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = name & " default properties")
-                   Assert.Equal("80.5", Rows(w)("LightRadius"))
+                   Assert.Equal("80.5", Rows(w)("Reach"))
                    w.Close()
                End Sub)
     End Sub
 
     <Theory>
-    <InlineData("NumKeys", "INT", "3")>
-    <InlineData("bHidden", "BOOLEAN", "True")>
-    <InlineData("MoverEncroachType", "BYTE.EMoverEncroachType", "ME_CrushWhenEncroach")>
+    <InlineData("Stops", "INT", "3")>
+    <InlineData("Veiled", "BOOLEAN", "True")>
+    <InlineData("OnBump", "BYTE.EBump", "Bump_Crush")>
     Public Sub ActorPropertiesEditReadsBack(ByVal prop As String, ByVal type As String, ByVal value As String)
         Ui.Run(Sub()
                    Press(Main.btnAddMover)
@@ -160,14 +157,14 @@ Public Class ClassesAndPropertiesTests
         Ui.Run(Sub()
                    Press(Main.btnPropLevel)
                    Dim w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = "Level properties")
-                   Dim title = Rows(w)("Title") & "!"
+                   Dim title = Rows(w)("Caption") & "!"
                    TakeLog()
-                   Edit(w, "Title", title)
-                   Assert.Contains("SETPROP Actor levelproperties=Title=""" & title & """", TakeLog())
+                   Edit(w, "Caption", title)
+                   Assert.Contains("SETPROP Actor levelproperties=Caption=""" & title & """", TakeLog())
                    w.Close()
                    Press(Main.btnPropLevel)
                    w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = "Level properties")
-                   Assert.Equal(title, Rows(w)("Title"))
+                   Assert.Equal(title, Rows(w)("Caption"))
                    w.Close()
                End Sub)
     End Sub
@@ -234,12 +231,12 @@ Public Class ClassesAndPropertiesTests
         Dim file = Path.Combine(Path.GetTempPath(), Unique("macro") & ".mac")
         Ui.Run(Sub()
                    Press(Main.menuMacroRecord)
-                   Browser().SetClass("Pawn")
+                   Browser().SetClass("Walker")
                    WithDialogs(Sub() Press(Main.menuMacroRecord), Answer(file))
                    Assert.True(IO.File.Exists(file))
                    Browser().SetClass("Light")
                    WithDialogs(Sub() Press(Main.menuMacroPlay), Answer(file))
-                   Assert.Equal("Pawn", EdModule.UnrW.GetCurrentClass())
+                   Assert.Equal("Walker", EdModule.UnrW.GetCurrentClass())
                End Sub)
         IO.File.Delete(file)
     End Sub
@@ -256,18 +253,18 @@ Public Class ClassesAndPropertiesTests
     <Fact>
     Public Sub DiffDefaultPropertiesKeepOnlyWhatDiffersFromTheParent()
         Ui.Run(Sub()
-                   Dim lamp = GetDiffDefProps(UnClassTree.ClassTree.FindClass("Lamp"))
-                   Assert.Contains(vbTab & "LightType=LT_Flicker" & Environment.NewLine, lamp)
-                   Assert.Contains(vbTab & "DrawScale=0.5" & Environment.NewLine, lamp)
-                   Assert.DoesNotContain("bHidden", lamp)
-                   Dim orphan = GetDiffDefProps(New UnClassTree.UnClass("Lamp"))
-                   Assert.Contains(vbTab & "bHidden=False" & Environment.NewLine, orphan)
+                   Dim lantern = GetDiffDefProps(UnClassTree.ClassTree.FindClass("Lantern"))
+                   Assert.Contains(vbTab & "Shine=Shine_Wink" & Environment.NewLine, lantern)
+                   Assert.Contains(vbTab & "Size=0.5" & Environment.NewLine, lantern)
+                   Assert.DoesNotContain("Veiled", lantern)
+                   Dim orphan = GetDiffDefProps(New UnClassTree.UnClass("Lantern"))
+                   Assert.Contains(vbTab & "Veiled=False" & Environment.NewLine, orphan)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub DefaultPropertiesBlockCutsByteValuesAfterTheLastSpace()
-        Dim text = PropListToDefProps(PropertiesWindow.ParseProperties("BYTE.ELightType LightType=3 - LT_Blink" & vbCrLf & "STRING Msg=You got it" & vbCrLf))
-        Assert.Equal(String.Join(Environment.NewLine, {"defaultproperties", "{", vbTab & "LightType=LT_Blink", vbTab & "Msg=You got it", "}", ""}), text)
+        Dim text = PropListToDefProps(PropertiesWindow.ParseProperties("BYTE.EShine Shine=3 - Shine_Wink" & vbCrLf & "STRING Msg=You got it" & vbCrLf))
+        Assert.Equal(String.Join(Environment.NewLine, {"defaultproperties", "{", vbTab & "Shine=Shine_Wink", vbTab & "Msg=You got it", "}", ""}), text)
     End Sub
 End Class

@@ -83,9 +83,9 @@ Public Class ResourceBrowserTests
     End Function
 
     <Theory>
-    <InlineData("packages", "Skies")>
-    <InlineData("families", "Skies")>
-    <InlineData("sets", "Ancient")>
+    <InlineData("packages", "Skyline")>
+    <InlineData("families", "Skyline")>
+    <InlineData("sets", "Outdoor")>
     Public Sub TextureBrowserListsItsModesCollectionsAndDrawsTheChosenOne(ByVal mode As String, ByVal collection As String)
         WithSetting("texbr", mode, Sub()
                                        Dim b = OpenTextureBrowser()
@@ -95,8 +95,8 @@ Public Class ResourceBrowserTests
                                        Dim log = TakeLog()
                                        Assert.Contains("NAME=BrowserCam PACKAGE=""" & collection & """", log)
                                        If mode = "packages" Then
-                                           Assert.Equal({"Sky"}, Items(b.cmbGroup.Items))
-                                           Assert.Contains("GROUP=""Sky""", log)
+                                           Assert.Equal({"Clouds"}, Items(b.cmbGroup.Items))
+                                           Assert.Contains("GROUP=""Clouds""", log)
                                        End If
                                        b.Close()
                                    End Sub)
@@ -209,8 +209,8 @@ Public Class ResourceBrowserTests
                                               If Forms.U95TextureBrowser.Visible Then Forms.U95TextureBrowser.Close()
                                               Press(Main.btnBrTexture)
                                               Dim b = Forms.U95TextureBrowser
-                                              Assert.Contains("Brick", Items(b.lvTextures.Items))
-                                              Assert.DoesNotContain("WindLoop1", Items(b.lvTextures.Items))
+                                              Assert.Contains("Slate1", Items(b.lvTextures.Items))
+                                              Assert.DoesNotContain("Hum1", Items(b.lvTextures.Items))
                                               Dim name = Unique("U95 tex ")
                                               WithDialogs(Sub() Press(b.btnImport), Answer(MakePcx(name, 20, 10), Sub(f) CType(f, TextureImport).OK_Button.PerformClick()))
                                               Dim item = b.lvTextures.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = name)
@@ -226,6 +226,10 @@ Public Class ResourceBrowserTests
                                           End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The starting sounds are in packages only, so both modes list the packages; once a sound is
+    ''' imported into a family, the families are listed.
+    ''' </summary>
     <Theory>
     <InlineData("families")>
     <InlineData("packages")>
@@ -234,12 +238,14 @@ Public Class ResourceBrowserTests
                                          If Forms.SoundBrowser.Visible Then Forms.SoundBrowser.Close()
                                          Press(Main.btnBrSound)
                                          Dim b = Forms.SoundBrowser
+                                         Assert.Contains("Noises", Items(b.cmbPackage.Items))
                                          Dim name = Unique("Snd"), package = Unique("SndPkg")
                                          Dim file = Path.Combine(Path.GetTempPath(), name & ".wav")
                                          IO.File.WriteAllBytes(file, {1, 2, 3, 4})
-                                         WithDialogs(Sub() Press(b.ImportSoundToolStripMenuItem), Answer(file, inputs:={package, "Metal"}))
+                                         WithDialogs(Sub() Press(b.ImportSoundToolStripMenuItem), Answer(file, inputs:={package, "Squeaks"}))
+                                         If mode = "families" Then Assert.Equal({package}, Items(b.cmbPackage.Items))
                                          b.cmbPackage.SelectedItem = package
-                                         If mode = "packages" Then b.cmbGroup.SelectedItem = "Metal"
+                                         If mode = "packages" Then b.cmbGroup.SelectedItem = "Squeaks"
                                          Assert.Equal({name}, Items(b.lvSounds.Items))
                                          b.lvSounds.Items(0).Selected = True
                                          WithDialogs(Sub() Press(b.btnDelete), Answer(""))
@@ -256,7 +262,7 @@ Public Class ResourceBrowserTests
                                          If Forms.MusicBrowser.Visible Then Forms.MusicBrowser.Close()
                                          Press(Main.btnBrMusic)
                                          Dim b = Forms.MusicBrowser
-                                         Assert.Contains("Credits", Items(b.lbSongs.Items))
+                                         Assert.Contains("TuneA", Items(b.lbSongs.Items))
                                          Dim name = Unique("Song")
                                          Dim file = Path.Combine(Path.GetTempPath(), name & ".it")
                                          IO.File.WriteAllBytes(file, {1, 2, 3})
@@ -297,11 +303,11 @@ Public Class ResourceBrowserTests
         Ui.Run(Sub()
                    Dim b = OpenMeshBrowser()
                    Dim name = Unique("Mesh")
-                   ImportMesh(b, name, name & "Map", "Walk", 12)
+                   ImportMesh(b, name, name & "Map", "Open", 12)
                    For Each m In {name, name & "Map"}
                        b.lbMeshes.SelectedItem = m
                        Assert.Equal(m, b.lbMeshes.SelectedItem)
-                       Assert.Equal({"Walk (12 frames)"}, Items(b.lbSequences.Items))
+                       Assert.Equal({"Open (12 frames)"}, Items(b.lbSequences.Items))
                    Next
                    b.Close()
                End Sub)
@@ -316,8 +322,8 @@ Public Class ResourceBrowserTests
                    Dim b = OpenMeshBrowser()
                    Dim before = Items(b.lbMeshes.Items)
                    Dim name = Unique("After")
-                   ImportMesh(b, "Mesh", "", "Still", 1)
-                   ImportMesh(b, name, "", "Still", 1)
+                   ImportMesh(b, "Mesh", "", "Shut", 1)
+                   ImportMesh(b, name, "", "Shut", 1)
                    Assert.Equal(before.Concat({name}), Items(b.lbMeshes.Items))
                    b.Close()
                End Sub)
@@ -347,13 +353,13 @@ Public Class ResourceBrowserTests
                                                t.Close()
                                            Case "u98"
                                                Dim t = Forms.U98ResourceBrowser
-                                               t.lbPackages.SelectedItem = "Ancient"
+                                               t.lbPackages.SelectedItem = "Stones"
                                                t.lbGroups.SelectedItem = "Walls"
                                                shown = Items(t.lbObjects.Items).Select(Function(s) "Texture " & s).ToList()
                                                t.Close()
                                        End Select
-                                       Assert.Contains("Texture Brick", shown)
-                                       Assert.Contains("Texture Wall", shown)
+                                       Assert.Contains("Texture Slate1", shown)
+                                       Assert.Contains("Texture Slate2", shown)
                                    End Sub)
     End Sub
 End Class

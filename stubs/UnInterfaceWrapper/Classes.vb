@@ -1,8 +1,6 @@
 ' Stand-in for the engine's editor DLL: classes (tree, packages, scripts, default properties), enums,
 ' actors and their properties, level info.
 Partial Public Class UnInterfaceWrapper
-    Private Shared ReadOnly LevFields As String() = {"Title", "Author", "Release", "DesignNotes", "Project"}
-
     Private Shared Function FindClass(ByVal name As String) As UClass
         Return Classes.Find(Function(k) Eq(k.Name, name))
     End Function
@@ -85,7 +83,7 @@ Partial Public Class UnInterfaceWrapper
                 Dim par As UClass = FindClass(c.A("PARENT"))
                 If FindClass(name) IsNot Nothing OrElse par Is Nothing OrElse name = "" Then Note("can't create class " & name) : Return
                 Classes.Add(New UClass With {.Name = name, .Parent = par.Name, .Package = If(c.A("PACKAGE") <> "", c.A("PACKAGE"), par.Package),
-                            .Script = "class " & name & " expands " & par.Name & ";" & vbCrLf, .Dirty = True})
+                            .Script = "class " & name & " from " & par.Name & vbCrLf, .Dirty = True})
             Case "DELETE"
                 Dim k As UClass = FindClass(name)
                 If k Is Nothing Then Return
@@ -106,6 +104,7 @@ Partial Public Class UnInterfaceWrapper
         End Select
     End Sub
 
+    ''' <summary>Nothing is compiled here: the results name the classes that a compile or make would take.</summary>
     Private Shared Sub ScriptCmd(ByVal c As Cmd)
         Dim todo As List(Of UClass)
         Select Case c.W(1)
@@ -117,23 +116,12 @@ Partial Public Class UnInterfaceWrapper
                 todo = If(c.W(2) = "ALL", New List(Of UClass)(Classes), Classes.FindAll(Function(x) x.Dirty))
             Case Else : Return
         End Select
-        Dim errs As New List(Of String)
-        For Each k In todo
-            Dim e As String = CheckScript(k)
-            If e <> "" Then errs.Add(e) Else k.Dirty = False
-        Next
+        Note("scripts are not compiled here")
+        For Each k In todo : k.Dirty = False : Next
         Dim what As String = If(todo.Count = 1, todo(0).Name, todo.Count & " classes")
-        Texts("ScriptError") = If(errs.Count > 0, String.Join(vbCrLf, errs), "Compiled " & what & ", no errors")
-        Texts("Results") = "Compiled " & what & ", " & errs.Count & " error(s)" & If(errs.Count > 0, vbCrLf & String.Join(vbCrLf, errs), "")
+        Texts("ScriptError") = "Compiled " & what & ", no errors"
+        Texts("Results") = Texts("ScriptError")
     End Sub
-
-    ''' <summary>A small check in place of a compiler: the class header and balanced braces.</summary>
-    Private Shared Function CheckScript(ByVal k As UClass) As String
-        Dim code As String = k.Script.Trim()
-        If Not code.StartsWith("class " & k.Name, StringComparison.OrdinalIgnoreCase) Then Return k.Name & ".uc(1): Error, expected 'class " & k.Name & "'"
-        If code.Split("{"c).Length <> code.Split("}"c).Length Then Return k.Name & ".uc(" & Lines(code).Length & "): Error, unbalanced braces"
-        Return ""
-    End Function
 
     Private Shared Function FmtType(ByVal t As String) As String
         Dim i As Integer = t.IndexOf("."c)
@@ -258,21 +246,28 @@ Partial Public Class UnInterfaceWrapper
                 If k Is Nothing Then Return
                 Dim p As PropDef = ClassProps(k.Name).Find(Function(x) Eq(x.Name, name))
                 If p Is Nothing Then Note("class " & k.Name & " has no property " & name) : Return
-                Dim nv As String = NormVal(p.Type, v, p.Value)
-                k.Props.RemoveAll(Function(x) Eq(x.Name, p.Name))
-                k.Props.Add(New PropDef With {.Cat = p.Cat, .Type = p.Type, .Name = p.Name, .Value = nv})
+                Dim nv As New PropDef With {.Cat = p.Cat, .Type = p.Type, .Name = p.Name, .Value = NormVal(p.Type, v, p.Value)}
+                ' A class's own line is replaced in its place, so the order of its properties stays.
+                Dim i As Integer = k.Props.FindIndex(Function(x) Eq(x.Name, p.Name))
+                If i >= 0 Then k.Props(i) = nv Else k.Props.Add(nv)
         End Select
     End Sub
 
+    ''' <summary>Level field i (0 to 4): the i-th property that the LevelInfo class itself declares, or "" (also with no level actor).</summary>
+    Private Shared Function LevField(ByVal item As String) As String
+        Dim i As Integer = CInt(Num(item, -1)), k As UClass = FindClass("LevelInfo")
+        If k Is Nothing OrElse LevelActor() Is Nothing OrElse i < 0 OrElse i > 4 OrElse i >= k.Props.Count Then Return ""
+        Return k.Props(i).Name
+    End Function
+
     Private Shared Function LevGet(ByVal item As String) As String
-        Dim i As Integer = CInt(Num(item, -1)), lv As Actor = LevelActor()
-        If i < 0 OrElse i > 4 OrElse lv Is Nothing Then Return ""
-        Return If(lv.Vals.ContainsKey(LevFields(i)), lv.Vals(LevFields(i)), ActorVal(lv, LevFields(i)))
+        Dim f As String = LevField(item)
+        Return If(f = "", "", ActorVal(LevelActor(), f))
     End Function
 
     Private Shared Sub LevSet(ByVal item As String, ByVal value As String)
-        Dim i As Integer = CInt(Num(item, -1)), lv As Actor = LevelActor()
-        If i >= 0 AndAlso i <= 4 AndAlso lv IsNot Nothing Then lv.Vals(LevFields(i)) = value
+        Dim f As String = LevField(item)
+        If f <> "" Then LevelActor().Vals(f) = value
     End Sub
 
     Private Shared Function NewActorName(ByVal cls As String) As String

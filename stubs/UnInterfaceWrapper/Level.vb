@@ -1,5 +1,5 @@
 ' Stand-in for the engine's editor DLL: the map (brushes, surfaces, actors), CSG, map and brush files,
-' T3D text, surface selection and flags, map statistics, validation and links.
+' T3D text, surface selection and flags, the map's counts, validation and links.
 Partial Public Class UnInterfaceWrapper
     Private Shared Sub MapCmd(ByVal c As Cmd)
         Dim f As String = FixPath(c.A("FILE"))
@@ -178,18 +178,6 @@ Partial Public Class UnInterfaceWrapper
         Return VKey(n) & "/" & If(p.V.Count > 0, D(Math.Round(n(0) * p.V(0)(0) + n(1) * p.V(0)(1) + n(2) * p.V(0)(2), 2)), "0")
     End Function
 
-    ''' <summary>Light-mesh size of a surface at 32 units a meshel: the two largest extents.</summary>
-    Private Shared Function MeshDims(ByVal p As Poly) As Integer()
-        Dim ext As New List(Of Double)
-        For ax As Integer = 0 To 2
-            Dim lo As Double = Double.MaxValue, hi As Double = Double.MinValue
-            For Each v In p.V : lo = Math.Min(lo, v(ax)) : hi = Math.Max(hi, v(ax)) : Next
-            ext.Add(If(p.V.Count = 0, 0, hi - lo))
-        Next
-        ext.Sort() : ext.Reverse()
-        Return New Integer() {CInt(Math.Floor(ext(0) / 32)) + 1, CInt(Math.Floor(ext(1) / 32)) + 1}
-    End Function
-
     Private Shared Sub PolyCmd(ByVal c As Cmd)
         Dim surfs As List(Of Poly) = AllSurfs(), sel As List(Of Poly) = surfs.FindAll(Function(p) p.Sel)
         Select Case c.W(1)
@@ -224,8 +212,8 @@ Partial Public Class UnInterfaceWrapper
 
     Private Shared Function PolyQuery(ByVal item As String) As String
         Dim sel As List(Of Poly) = AllSurfs().FindAll(Function(p) p.Sel)
-        Dim lights As List(Of Actor) = Actors.FindAll(Function(a) IsKindOf(a.Cls, "Light") OrElse Eq(ActorVal(a, "bDynamicLight"), "True"))
-        Dim dyn As Integer = lights.FindAll(Function(a) Eq(ActorVal(a, "bDynamicLight"), "True")).Count
+        Dim lights As List(Of Actor) = Actors.FindAll(Function(a) IsKindOf(a.Cls, "Light"))
+        Dim dyn As Integer = lights.FindAll(Function(a) Eq(ActorVal(a, "Moving"), "True")).Count
         Select Case item
             Case "NUMSELECTED" : Return CStr(sel.Count)
             Case "SELECTEDSETFLAGS", "SELECTEDCLEARFLAGS"
@@ -235,13 +223,7 @@ Partial Public Class UnInterfaceWrapper
                 Return acc.ToString(Inv)
             Case "DYNAMICLIGHTS" : Return CStr(dyn)
             Case "STATICLIGHTS" : Return CStr(lights.Count - dyn)
-            Case "MESHELS"
-                Dim n As Integer = 0
-                For Each p In sel : n += MeshDims(p)(0) * MeshDims(p)(1) : Next
-                Return CStr(n)
-            Case "MESHSIZE"
-                If sel.Count = 0 Then Return ""
-                Return MeshDims(sel(0))(0) & "x" & MeshDims(sel(0))(1)
+            ' MESHELS, MESHSIZE: only a lighting build has them.
         End Select
         Return ""
     End Function
@@ -255,12 +237,9 @@ Partial Public Class UnInterfaceWrapper
         Dim surfs As List(Of Poly) = AllSurfs(), np As Integer = surfs.Count, nb As Integer = Brushes.Count
         Dim pts As New HashSet(Of String), norms As New HashSet(Of String), planes As New HashSet(Of String), sides As Integer = 0
         Dim lo As Double() = {0, 0, 0}, hi As Double() = {0, 0, 0}, first As Boolean = True
-        Dim meshPts As Integer = 0, maxMesh As Integer = 0
         For Each p In surfs
             sides += p.V.Count
             norms.Add(VKey(Normal(p))) : planes.Add(PlaneKey(p))
-            Dim md As Integer() = MeshDims(p)
-            meshPts += md(0) * md(1) : maxMesh = Math.Max(maxMesh, md(0) * md(1))
             For Each v In p.V
                 pts.Add(VKey(v))
                 For ax As Integer = 0 To 2
@@ -272,7 +251,6 @@ Partial Public Class UnInterfaceWrapper
         Dim adds As Integer = Brushes.FindAll(Function(b) Eq(b.Op, "Add") AndAlso b.Flags = 0).Count
         Dim subs As Integer = Brushes.FindAll(Function(b) Eq(b.Op, "Subtract")).Count
         Dim lights As Integer = Actors.FindAll(Function(a) IsKindOf(a.Cls, "Light")).Count
-        Dim depth As Double = If(np = 0, 0, Math.Log(np + 1, 2))
         Select Case topic & " " & item
             Case "MAP BRUSHES" : Return CStr(nb)
             Case "MAP ADD" : Return CStr(adds)
@@ -284,23 +262,11 @@ Partial Public Class UnInterfaceWrapper
             Case "MAP VECTORS" : Return CStr(norms.Count)
             Case "MAP SIDES" : Return CStr(sides)
             Case "MAP BOUNDS" : Return D(hi(0) - lo(0)) & "x" & D(hi(1) - lo(1)) & "x" & D(hi(2) - lo(2))
-            Case "MAP ZONES" : Return CStr(1 + Actors.FindAll(Function(a) IsKindOf(a.Cls, "ZoneInfo")).Count)
+            Case "MAP ZONES" : Return CStr(1 + Actors.FindAll(Function(a) IsKindOf(a.Cls, "Area")).Count)
             Case "MAP PLANES" : Return CStr(planes.Count)
-            Case "BSP NODES" : Return CStr(planes.Count)
-            Case "BSP MAXDEPTH" : Return CStr(CInt(Math.Ceiling(depth)))
-            Case "BSP AVGDEPTH" : Return depth.ToString("0.0", Inv)
-            Case "BSP BRANCHES" : Return CStr(Math.Max(0, planes.Count - 1))
-            Case "BSP COPLANARS" : Return CStr(np - planes.Count)
-            Case "BSP FRONTS" : Return CStr(Brushes.FindAll(Function(b) Not Eq(b.Op, "Subtract")).ConvertAll(Function(b) b.Polys.Count).Sum())
-            Case "BSP BACKS" : Return CStr(Brushes.FindAll(Function(b) Eq(b.Op, "Subtract")).ConvertAll(Function(b) b.Polys.Count).Sum())
-            Case "BSP LEAVES" : Return CStr(If(np = 0, 0, planes.Count + 1))
             Case "LIGHT COUNT" : Return CStr(lights)
-            Case "LIGHT MESHES" : Return CStr(np)
-            Case "LIGHT MESHPTS" : Return CStr(meshPts)
-            Case "LIGHT CACHESIZE" : Return CStr(meshPts * lights \ 8) & "K"
-            Case "LIGHT AVGSIZE" : Return If(np = 0, 0.0, meshPts / np).ToString("0.0", Inv)
-            Case "LIGHT MAXSIZE" : Return CStr(maxMesh)
-            Case "LIGHT METERS" : Return CStr(lights * np)
+            ' The other BSP and LIGHT figures (nodes, depths, branches, coplanars, fronts, backs, leaves;
+            ' meshes, mesh points, cache, sizes, meters): only a BSP or lighting build has them.
         End Select
         Return ""
     End Function
@@ -322,10 +288,10 @@ Partial Public Class UnInterfaceWrapper
             out.Add(Actors.Count & " actors, " & Brushes.Count & " brushes: " & errs & " error(s), " & warns & " warning(s)")
         ElseIf c.W(1) = "LINKS" Then
             For Each a In Actors
-                Dim ev As String = ActorVal(a, "Event")
+                Dim ev As String = ActorVal(a, "Signal")
                 If ev = "" OrElse Eq(ev, "None") Then Continue For
-                Dim targets As List(Of String) = Actors.FindAll(Function(x) Eq(ActorVal(x, "Tag"), ev)).ConvertAll(Function(x) x.Name)
-                out.Add(a.Name & " -> " & ev & ": " & If(targets.Count = 0, "(no actor has this tag)", String.Join(", ", targets)))
+                Dim targets As List(Of String) = Actors.FindAll(Function(x) Eq(ActorVal(x, "Label"), ev)).ConvertAll(Function(x) x.Name)
+                out.Add(a.Name & " -> " & ev & ": " & If(targets.Count = 0, "(no actor has this label)", String.Join(", ", targets)))
             Next
             If out.Count = 0 Then out.Add("No links in the level")
         Else

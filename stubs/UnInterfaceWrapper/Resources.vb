@@ -1,6 +1,9 @@
 ' Stand-in for the engine's editor DLL: textures, palettes, fonts, sounds, music and meshes; their
 ' packages, groups, families and sets; import/export (PCX written on texture export); resource queries.
 Partial Public Class UnInterfaceWrapper
+    ''' <summary>The package of what is made or imported without one.</summary>
+    Private Const LoosePackage As String = "Loose"
+
     Private Shared ReadOnly ArrayDefs As String()() = {New String() {"Textures", "Texture"}, New String() {"Sounds", "Sound"},
         New String() {"Music", "Music"}, New String() {"Meshes", "Mesh"}, New String() {"Palettes", "Palette"},
         New String() {"Fonts", "Font"}, New String() {"Classes", "Class"}}
@@ -10,7 +13,7 @@ Partial Public Class UnInterfaceWrapper
             Case "TEXTURE", "TEX" : Return "Texture"
             Case "SOUND", "AUDIO" : Return "Sound"
             Case "MUSIC" : Return "Music"
-            Case "MESH", "MESHMAP", "LODMESH" : Return "Mesh"
+            Case "MESH", "MESHMAP" : Return "Mesh"
             Case "PALETTE" : Return "Palette"
             Case "FONT" : Return "Font"
             Case "CLASS" : Return "Class"
@@ -110,19 +113,17 @@ Partial Public Class UnInterfaceWrapper
     End Sub
 
     Private Shared Sub TexCmd(ByVal c As Cmd)
-        Dim name As String = c.A("NAME"), r As Res = FindRes("Texture", name)
+        Dim name As String = c.A("NAME")
         Select Case c.W(0) & " " & c.W(1)
             Case "TEXTURE IMPORT" : ImportTexture(c)
             Case "TEXTURE NEW"
                 If name = "" Then Return
-                AddRes(New Res With {.Kind = "Texture", .Name = name, .Package = If(c.Any("PACKAGE", "FAMILY", "SET") <> "", c.Any("PACKAGE", "FAMILY", "SET"), "MyLevel"),
+                AddRes(New Res With {.Kind = "Texture", .Name = name, .Package = If(c.Any("PACKAGE", "FAMILY", "SET") <> "", c.Any("PACKAGE", "FAMILY", "SET"), LoosePackage),
                        .Group = c.A("GROUP"), .Family = c.A("FAMILY"), .TSet = c.A("SET"),
                        .W = Math.Max(1, CInt(Num(c.A("USIZE"), 256))), .H = Math.Max(1, CInt(Num(c.A("VSIZE"), 256)))})
                 SetCurTex(name)
             Case "TEXTURE KILL" : KillRes("Texture", name)
             Case "TEXTURE EXPORT" : ExportRes("Texture", name, c.A("FILE"))
-            Case "TEXTURE CLEAR"
-                If r IsNot Nothing Then r.Cleared = True
             Case "TEXTURE QUERY" : SetCursor("TEX QUERYFAM", Distinct(OfKind("Texture").ConvertAll(Function(x) x.Family)))
             Case "TEXTURE LOADFAMILY", "TEXTURE LOADSET" : LoadFile(c.A("FILE"))
             Case "TEXTURE SAVEFAMILY", "TEXTURE SAVESET"
@@ -131,17 +132,18 @@ Partial Public Class UnInterfaceWrapper
             Case "PALETTE IMPORT"
                 Dim pal As Byte() = Nothing
                 If ReadImage(FixPath(c.A("FILE")), pal) Is Nothing Then Return
-                AddRes(New Res With {.Kind = "Palette", .Name = If(name <> "", name, Path.GetFileNameWithoutExtension(FixPath(c.A("FILE")))), .Package = "MyLevel", .Data = pal})
+                AddRes(New Res With {.Kind = "Palette", .Name = If(name <> "", name, Path.GetFileNameWithoutExtension(FixPath(c.A("FILE")))), .Package = LoosePackage, .Data = pal})
             Case "FONT IMPORT"
                 Dim pal As Byte() = Nothing, wh As Integer() = ReadImage(FixPath(c.A("FILE")), pal)
                 If wh Is Nothing Then Return
                 AddRes(New Res With {.Kind = "Font", .Name = If(name <> "", name, Path.GetFileNameWithoutExtension(FixPath(c.A("FILE")))),
-                       .Package = If(c.A("PACKAGE") <> "", c.A("PACKAGE"), "MyLevel"), .W = wh(0), .H = wh(1), .Data = pal})
+                       .Package = If(c.A("PACKAGE") <> "", c.A("PACKAGE"), LoosePackage), .W = wh(0), .H = wh(1), .Data = pal})
             Case "FONT BUILD"
                 Dim t As Res = FindRes("Texture", c.A("TEXTURE"))
                 If t Is Nothing Then Note("no texture " & c.A("TEXTURE")) : Return
                 AddRes(New Res With {.Kind = "Font", .Name = t.Name, .Package = t.Package, .W = t.W, .H = t.H, .Data = t.Data})
         End Select
+        ' TEXTURE CLEAR: logged only (no pixels are kept).
     End Sub
 
     Private Shared Sub ImportTexture(ByVal c As Cmd)
@@ -151,7 +153,7 @@ Partial Public Class UnInterfaceWrapper
         If wh Is Nothing Then Return
         Dim old As Res = FindRes("Texture", name), pr As Res = FindRes("Palette", c.A("PALETTE"))
         Dim r As New Res With {.Kind = "Texture", .Name = name, .W = wh(0), .H = wh(1), .Data = If(pr IsNot Nothing, pr.Data, pal)}
-        r.Package = If(c.Any("PACKAGE", "FAMILY", "SET") <> "", c.Any("PACKAGE", "FAMILY", "SET"), If(old?.Package, "MyLevel"))
+        r.Package = If(c.Any("PACKAGE", "FAMILY", "SET") <> "", c.Any("PACKAGE", "FAMILY", "SET"), If(old?.Package, LoosePackage))
         r.Group = If(c.Has("GROUP"), c.A("GROUP"), If(old?.Group, ""))
         r.Family = If(c.Has("FAMILY"), c.A("FAMILY"), If(old?.Family, ""))
         r.TSet = If(c.Has("SET"), c.A("SET"), If(old?.TSet, ""))
@@ -165,7 +167,7 @@ Partial Public Class UnInterfaceWrapper
         If name = "" Then name = Path.GetFileNameWithoutExtension(f).Replace(" ", "_")
         Dim old As Res = FindRes(kind, name)
         Dim r As New Res With {.Kind = kind, .Name = name, .Data = File.ReadAllBytes(f), .Ext = Path.GetExtension(f).TrimStart("."c).ToLowerInvariant()}
-        r.Package = If(c.Any("PACKAGE", "FAMILY") <> "", c.Any("PACKAGE", "FAMILY"), If(old?.Package, If(kind = "Music", name, "MyLevel")))
+        r.Package = If(c.Any("PACKAGE", "FAMILY") <> "", c.Any("PACKAGE", "FAMILY"), If(old?.Package, If(kind = "Music", name, LoosePackage)))
         r.Group = If(c.Has("GROUP"), c.A("GROUP"), If(old?.Group, ""))
         r.Family = If(c.Has("FAMILY"), c.A("FAMILY"), If(old?.Family, ""))
         AddRes(r)
@@ -177,7 +179,7 @@ Partial Public Class UnInterfaceWrapper
         file = FixPath(file)
         Select Case r.Kind
             Case "Texture", "Font" : WritePcx(file, r)
-            Case "Sound", "Music" : IO.File.WriteAllBytes(file, If(r.Data, Encoding.ASCII.GetBytes(r.Kind & " " & r.Name & " (seeded, no recording)")))
+            Case "Sound", "Music" : IO.File.WriteAllBytes(file, If(r.Data, New Byte() {}))
             Case Else : Note("can't export " & kind)
         End Select
     End Sub
@@ -221,13 +223,13 @@ Partial Public Class UnInterfaceWrapper
                 For Each f In {c.A("ANIVFILE"), c.A("DATAFILE")}
                     If f <> "" AndAlso Not File.Exists(FixPath(f)) Then Note("can't find file " & f & "; mesh kept without geometry")
                 Next
-                AddRes(New Res With {.Kind = "Mesh", .Name = name, .Package = If(c.A("PACKAGE") <> "", c.A("PACKAGE"), "MyLevel")})
+                AddRes(New Res With {.Kind = "Mesh", .Name = name, .Package = If(c.A("PACKAGE") <> "", c.A("PACKAGE"), LoosePackage)})
             Case "MESH SEQUENCE"
                 If r IsNot Nothing Then r.Seqs.Add(New String() {c.A("SEQ"), CStr(CInt(Num(c.A("STARTFRAME")))), CStr(CInt(Num(c.A("NUMFRAMES"))))})
             Case "MESHMAP NEW"
                 Dim src As Res = FindRes("Mesh", c.A("MESH"))
                 If r Is Nothing AndAlso name <> "" Then
-                    r = New Res With {.Kind = "Mesh", .Name = name, .Package = If(src?.Package, "MyLevel")}
+                    r = New Res With {.Kind = "Mesh", .Name = name, .Package = If(src?.Package, LoosePackage)}
                     If src IsNot Nothing Then r.Seqs.AddRange(src.Seqs)
                     AddRes(r)
                 End If
@@ -293,11 +295,11 @@ Partial Public Class UnInterfaceWrapper
         Return Nothing
     End Function
 
-    ''' <summary>Writes an 8-bit run-length PCX of the texture's size: a checkerboard (blank once cleared),
-    ''' the texture's palette or a grey ramp.</summary>
+    ''' <summary>Writes an 8-bit run-length PCX of the texture's size in one plain colour (index 0; no pixels
+    ''' are kept), with the texture's palette or a grey ramp.</summary>
     Private Shared Sub WritePcx(ByVal file As String, ByVal r As Res)
         Dim w As Integer = Math.Min(4096, Math.Max(1, r.W)), h As Integer = Math.Min(4096, Math.Max(1, r.H))
-        Dim bpl As Integer = w + (w Mod 2), c1 As Byte = CByte(16 + (r.Name.Length * 37) Mod 160), c2 As Byte = 200
+        Dim bpl As Integer = w + (w Mod 2)
         Using fs As New FileStream(file, FileMode.Create), bw As New BinaryWriter(fs)
             Dim hdr(127) As Byte
             hdr(0) = 10 : hdr(1) = 5 : hdr(2) = 1 : hdr(3) = 8 : hdr(65) = 1 : hdr(68) = 1
@@ -307,18 +309,12 @@ Partial Public Class UnInterfaceWrapper
             BitConverter.GetBytes(CUShort(72)).CopyTo(hdr, 14)
             BitConverter.GetBytes(CUShort(bpl)).CopyTo(hdr, 66)
             bw.Write(hdr)
-            Dim line(bpl - 1) As Byte
             For y As Integer = 0 To h - 1
-                For x As Integer = 0 To bpl - 1
-                    line(x) = If(x >= w OrElse r.Cleared, CByte(0), If(((x \ 8) + (y \ 8)) Mod 2 = 0, c1, c2))
-                Next
-                Dim i As Integer = 0
-                While i < bpl
-                    Dim n As Integer = 1
-                    While i + n < bpl AndAlso n < 63 AndAlso line(i + n) = line(i) : n += 1 : End While
-                    If n > 1 OrElse line(i) >= &HC0 Then bw.Write(CByte(&HC0 Or n))
-                    bw.Write(line(i))
-                    i += n
+                Dim left As Integer = bpl
+                While left > 0
+                    Dim n As Integer = Math.Min(63, left)
+                    bw.Write(New Byte() {CByte(&HC0 Or n), 0})
+                    left -= n
                 End While
             Next
             bw.Write(CByte(12))

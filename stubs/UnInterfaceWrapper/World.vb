@@ -50,7 +50,7 @@ End Class
 Friend Class Res
     Public Kind As String, Name As String, Package As String = "", Group As String = ""
     Public Family As String = "", TSet As String = "", Ext As String = ""
-    Public W As Integer, H As Integer, Cleared As Boolean
+    Public W As Integer, H As Integer
     Public Data As Byte()
     Public Seqs As New List(Of String())      ' mesh sequences: name, start frame, frames
 End Class
