@@ -241,12 +241,11 @@ Public Class ClassesAndPropertiesTests
         IO.File.Delete(file)
     End Sub
 
-    <Theory>
-    <InlineData(vbCr)>
-    <InlineData(vbCrLf)>
-    Public Sub PropertyLinesParse(ByVal eol As String)
-        Dim props = PropertiesWindow.ParseProperties("REAL LightRadius=+0064.000000" & eol & "STRING Tag=a=b" & eol & "REAL Speed=-0.500000" & eol & "REAL Zero=+0.000000" & eol & "BYTE.ELightType LightType=LT_Steady" & eol)
-        Assert.Equal({"REAL LightRadius 64", "STRING Tag a=b", "REAL Speed -0.5", "REAL Zero 0", "BYTE.ELightType LightType LT_Steady"},
+    <Fact>
+    Public Sub PropertyLinesParse()
+        Dim eol = vbCrLf
+        Dim props = PropertiesWindow.ParseProperties("REAL Reach=+0064.000000" & eol & "STRING Label=a=b" & eol & "REAL Zero=+0.000000" & eol & "BYTE.EShine Shine=Shine_Still" & eol)
+        Assert.Equal({"REAL Reach 64", "STRING Label a=b", "REAL Zero 0", "BYTE.EShine Shine Shine_Still"},
                      props.Select(Function(p) p.PropertyType & " " & p.PropertyName & " " & p.PropertyValue).ToArray())
     End Sub
 

@@ -213,7 +213,7 @@ Class PropWindow
                 textboxes(ind - 1).Focus()
             End If
         ElseIf (e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right) AndAlso IsTextBoxBool(tb) Then
-            BoolTextBox_MouseDoubleClick(tb, Nothing)
+            SwitchTextBoxBool(tb)
         End If
 
 

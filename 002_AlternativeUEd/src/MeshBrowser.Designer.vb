@@ -20,7 +20,6 @@ Partial Class MeshBrowser
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ImportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.LoadToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.lbMeshes = New System.Windows.Forms.ListBox
         Me.lbSequences = New System.Windows.Forms.ListBox
         Me.MenuStrip1.SuspendLayout()
@@ -35,7 +34,7 @@ Partial Class MeshBrowser
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportToolStripMenuItem, Me.LoadToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Text = "File"
         '
@@ -43,11 +42,6 @@ Partial Class MeshBrowser
         '
         Me.ImportToolStripMenuItem.Name = "ImportToolStripMenuItem"
         Me.ImportToolStripMenuItem.Text = "Import..."
-        '
-        'LoadToolStripMenuItem
-        '
-        Me.LoadToolStripMenuItem.Name = "LoadToolStripMenuItem"
-        Me.LoadToolStripMenuItem.Text = "Load..."
         '
         'lbMeshes
         '
@@ -83,7 +77,6 @@ Partial Class MeshBrowser
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ImportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LoadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lbMeshes As System.Windows.Forms.ListBox
     Friend WithEvents lbSequences As System.Windows.Forms.ListBox
 End Class

@@ -27,11 +27,4 @@ Public Class MeshBrowser
         MeshImport.ShowDialog()
         RefreshMeshes()
     End Sub
-
-    Private Sub LoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadToolStripMenuItem.Click
-        Dim file As String = ShowOpenDialog("All files|*.*", "Load package", "")
-        If file = "" Then Return
-        UnDllLoader.Exec("OBJ LOAD FILE=" & Quotes(file))
-        RefreshMeshes()
-    End Sub
 End Class

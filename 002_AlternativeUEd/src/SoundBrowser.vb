@@ -47,9 +47,9 @@ Public Class SoundBrowser
 
     Sub RefreshFamiliesOrPackages()
         cmbPackage.Items.Clear()
-        ' In family mode families are tried first, and packages are listed when no family comes
-        ' back.
-        Dim list As String() = If(UseFamilies(), EdModule.UnrW.GetSoundFamilies084(), New String() {})
+        ' Families are tried first, and packages are listed only when no family comes back, so
+        ' this list does not follow the "soundbr" setting.
+        Dim list As String() = EdModule.UnrW.GetSoundFamilies084()
         If (list.GetLength(0) = 0) Then
             list = EdModule.UnrW.GetSoundPackages088()
         End If
