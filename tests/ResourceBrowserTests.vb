@@ -255,17 +255,17 @@ Public Class ResourceBrowserTests
     End Sub
 
     <Fact>
-    Public Sub SoundBrowserListsALoadedFamilyAndDrawsItsName()
-        WithSetting("soundbr", "families", Sub()
+    Public Sub SoundBrowserListsALoadedPackageAndDrawsItsName()
+        WithSetting("soundbr", "packages", Sub()
                                                If Forms.SoundBrowser.Visible Then Forms.SoundBrowser.Close()
                                                Press(Main.btnBrSound)
                                                Dim b = Forms.SoundBrowser
-                                               Dim family = Unique("Fam")
-                                               Dim file = Path.Combine(Path.GetTempPath(), family & ".uax")
-                                               ' A family file as the stand-in writes it.
-                                               IO.File.WriteAllText(file, "sound " & Unique("Snd") & " Package=" & family & " Family=" & family & vbLf)
+                                               Dim package = Unique("SndPkg")
+                                               Dim file = Path.Combine(Path.GetTempPath(), package & ".uax")
+                                               ' A package file as the stand-in writes it.
+                                               IO.File.WriteAllText(file, "sound " & Unique("Snd") & " Package=" & package & " Group=Squeaks" & vbLf)
                                                WithDialogs(Sub() Press(b.LoadFamilyToolStripMenuItem), Answer(file))
-                                               Assert.Contains(family, Items(b.cmbPackage.Items))
+                                               Assert.Contains(package, Items(b.cmbPackage.Items))
                                                ' The open list's rows, inside their frame, hold the names' dark pixels.
                                                b.cmbPackage.DroppedDown = True
                                                Application.DoEvents()

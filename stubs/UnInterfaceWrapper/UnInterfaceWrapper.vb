@@ -20,7 +20,6 @@ Partial Public Class UnInterfaceWrapper
     Private Shared Texts As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     Private Shared Macros As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
     Private Shared Recording As String = ""
-    Private Shared LastScroll As Integer
 
     Public Shared Sub Init(ByVal hwndMain As Integer, ByVal hwndEdCallback As Integer)
         LoadWorld()
@@ -111,7 +110,7 @@ Partial Public Class UnInterfaceWrapper
     Private Shared Sub LoadWorld()
         Classes.Clear() : Enums.Clear() : Resources.Clear() : Actors.Clear() : Brushes.Clear()
         CurBrush = New Brush With {.Op = "Builder"}
-        CurClass = "" : CurTex = "" : AppHwnd = 0 : CbHwnd = 0 : LastScroll = 0 : Recording = ""
+        CurClass = "" : CurTex = "" : AppHwnd = 0 : CbHwnd = 0 : Recording = ""
         Pending.Clear() : Cursors.Clear() : Texts.Clear() : Macros.Clear()
         Loaded = True
         Dim f As String = Path.Combine(Path.GetDirectoryName(GetType(UnInterfaceWrapper).Assembly.Location), "world.txt")
@@ -122,7 +121,6 @@ Partial Public Class UnInterfaceWrapper
         Select Case c.W(0)
             Case "APP"
                 If c.W(1) = "SET" AndAlso c.Has("HWND") Then AppHwnd = CInt(Num(c.A("HWND")))
-            Case "CAMERA" : CameraCmd(c)
             Case "MAP" : MapCmd(c)
             Case "BRUSH" : BrushCmd(c)
             Case "ACTOR" : ActorCmd(c)
@@ -139,7 +137,7 @@ Partial Public Class UnInterfaceWrapper
             Case "DELETE"
                 If c.Has("CLASS") Then KillRes(c.A("CLASS"), c.Any("OBJECT", "NAME"))
             Case Else
-                ' MODE, REND, CUTAWAY, PATHS, BSP, LIGHT, TRANSACTION, EDIT, DUPLICATE, LAUNCH, EXIT: logged only.
+                ' CAMERA, MODE, REND, CUTAWAY, PATHS, BSP, LIGHT, TRANSACTION, EDIT, DUPLICATE, LAUNCH, EXIT: logged only.
         End Select
     End Sub
 
@@ -154,7 +152,9 @@ Partial Public Class UnInterfaceWrapper
         End If
         Dim c As New Cmd(item)
         Select Case t
-            Case "ED" : Return If(it = "CURCLASS", CurClass, If(it = "CURTEX", CurTex, If(it = "LASTSCROLL", CStr(LastScroll), "")))
+            Case "ED"
+                ' Nothing is drawn, so the texture browser has nothing to scroll.
+                Return If(it = "CURCLASS", CurClass, If(it = "CURTEX", CurTex, If(it = "LASTSCROLL", "0", "")))
             Case "TEXT", "SCRIPT"
                 If Array.Exists(Reserved, Function(r) Eq(r, item)) Then Return If(Texts.ContainsKey(item), Texts(item), "")
                 Dim k As UClass = FindClass(item)
@@ -195,16 +195,6 @@ Partial Public Class UnInterfaceWrapper
             Case "ACTOR" : ActorSet(New Cmd(item), value)
             Case "LEV" : LevSet(item, value)
         End Select
-    End Sub
-
-    Private Shared Sub CameraCmd(ByVal c As Cmd)
-        ' Nothing is drawn. For the texture browser (MISC1 = thumbnail size) the scroll range follows the textures shown.
-        If c.W(1) = "CLOSE" OrElse Not c.Has("MISC1") Then Return
-        Dim pk As String = c.A("PACKAGE"), gr As String = c.A("GROUP")
-        Dim n As Integer = OfKind("Texture").FindAll(Function(r) (pk = "" OrElse pk = "(All)" OrElse Eq(r.Package, pk) OrElse Eq(r.Family, pk) OrElse Eq(r.TSet, pk)) AndAlso (gr = "" OrElse Eq(r.Group, gr))).Count
-        Dim cell As Double = Math.Max(2, Num(c.A("MISC1"), 64)) + 8
-        Dim perRow As Integer = Math.Max(1, CInt(Math.Floor(Num(c.A("XR")) / cell)))
-        LastScroll = Math.Max(0, CInt(Math.Ceiling(n / perRow) * (cell + 12) - Num(c.A("YR"))))
     End Sub
 
     Private Shared Sub MacroCmd(ByVal c As Cmd)
