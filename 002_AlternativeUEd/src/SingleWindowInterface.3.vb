@@ -76,9 +76,10 @@ Partial Public Class SingleWindowInterface
                 RefreshStatusBar()
             Case EUnrealEdCallbacks.EDC_SelActorChange
                 RefreshStatusBar()
-                lbActorsSelected.Text = CStr(EdModule.UnrW.GetSelectedActorCount())
+                Dim selectedActors As Integer = EdModule.UnrW.GetSelectedActorCount()
+                lbActorsSelected.Text = CStr(selectedActors)
                 If EdSettings.Settings.GetBool("editing actormove cameramove on actorselection") Then
-                    EdModule.UnrW.SetMode(If(EdModule.UnrW.GetSelectedActorCount() > 0, EMode.ActorMove, EMode.CameraMove))
+                    EdModule.UnrW.SetMode(If(selectedActors > 0, EMode.ActorMove, EMode.CameraMove))
                 End If
             Case EUnrealEdCallbacks.EDC_SelPolyChange
                 lbSurfacesSelected.Text = CStr(EdModule.UnrW.GetSelectedPolyCount())
