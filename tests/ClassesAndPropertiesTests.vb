@@ -25,16 +25,6 @@ Public Class ClassesAndPropertiesTests
         Browser().MainTreeView.SelectedNode = Node(name)
     End Sub
 
-    ''' <summary>The texts of the message boxes that action shows (Mono's message box draws its text).</summary>
-    Private Shared Function Shown(ByVal action As Action) As String
-        Dim text = ""
-        WithDialogs(action, Sub(f)
-                                text &= CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)) & vbLf
-                                f.Close()
-                            End Sub)
-        Return text
-    End Function
-
     ''' <summary>Creates a class below parent through the browser's New class window.</summary>
     Private Shared Function NewClass(ByVal parent As String) As String
         Dim name = Unique("TestClass")
@@ -228,17 +218,33 @@ Public Class ClassesAndPropertiesTests
 
     <Fact>
     Public Sub MacroIsRecordedSavedLoadedAndPlayed()
-        Dim file = Path.Combine(Path.GetTempPath(), Unique("macro") & ".mac")
+        Dim file = Path.Combine(TempDir, Unique("macro") & ".mac")
         Ui.Run(Sub()
                    Press(Main.menuMacroRecord)
+                   Assert.True(Main.menuMacroRecord.Checked)
                    Browser().SetClass("Walker")
                    WithDialogs(Sub() Press(Main.menuMacroRecord), Answer(file))
+                   Assert.False(Main.menuMacroRecord.Checked)
                    Assert.True(IO.File.Exists(file))
                    Browser().SetClass("Light")
                    WithDialogs(Sub() Press(Main.menuMacroPlay), Answer(file))
                    Assert.Equal("Walker", EdModule.UnrW.GetCurrentClass())
                End Sub)
         IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub CheckedClassPackageIsSavedToItsFile()
+        Ui.Run(Sub()
+                   Press(Browser().SavePackageToolStripMenuItem1)
+                   Dim w = Forms.ClassPackagesWindow
+                   w.clbPackages.SetItemChecked(w.clbPackages.Items.IndexOf("Scene"), True)
+                   IO.File.Delete("Scene.u")
+                   Press(w.btnSave)
+                   Assert.Contains("class PathNode", IO.File.ReadAllText("Scene.u"))
+                   IO.File.Delete("Scene.u")
+                   w.Close()
+               End Sub)
     End Sub
 
     <Fact>

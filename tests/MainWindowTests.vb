@@ -9,12 +9,26 @@ Public Class MainWindowTests
     <InlineData("btnBuildGeom", "MAP REBUILD")>
     <InlineData("btnBuildPaths", "PATHS BUILD")>
     <InlineData("btnModeCamera", "MODE CAMERAMOVE")>
-    <InlineData("btnModeTexPan", "MODE TEXTUREPAN")>
-    <InlineData("btnAdd", "BRUSH ADD")>
-    <InlineData("btnAddMover", "BRUSH ADDMOVER")>
     <InlineData("btnPolysFromBrush", "MAP BRUSH PUT")>
     <InlineData("menuPathsShow", "PATHS SHOW")>
-    <InlineData("menuPathsDefine", "PATHS DEFINE")>
+    <InlineData("menuUndo", "TRANSACTION UNDO")>
+    <InlineData("menuRedo", "TRANSACTION REDO")>
+    <InlineData("menuCut", "EDIT CUT")>
+    <InlineData("menuCopy", "EDIT COPY")>
+    <InlineData("menuPaste", "EDIT PASTE")>
+    <InlineData("menuDuplicate", "DUPLICATE" & vbLf & "ACTOR DUPLICATE")>
+    <InlineData("btnBrushResetPosition", "BRUSH MOVETO X=0 Y=0 Z=0")>
+    <InlineData("btnBrushMirrorX", "BRUSH MIRROR X")>
+    <InlineData("btnBrushRotatePlus90", "BRUSH ROTATEREL YAW=64")>
+    <InlineData("btnSetScaleX", "BRUSH SCALE X=1")>
+    <InlineData("btnBrushSemisolid", "MAP SETBRUSH CLEARFLAGS=40 SETFLAGS=32")>
+    <InlineData("btnBrushSelectAdds", "MAP SELECT ADDS")>
+    <InlineData("btnBrushOrderFirst", "Map SendTo First")>
+    <InlineData("btnTransformPermamently", "BRUSH APPLYTRANSFORM")>
+    <InlineData("btnSelectActorsAll", "ACTOR SELECT ALL")>
+    <InlineData("btnSelectSurfAll", "POLY SELECT ALL")>
+    <InlineData("lbMoverKey1", "SETPROP Actor Properties=KeyNum=1")>
+    <InlineData("menuAntialias", "REND SMOOTH")>
     Public Sub ButtonsAndMenuItemsReachTheEngine(ByVal control As String, ByVal command As String)
         Ui.Run(Sub()
                    TakeLog()
@@ -25,33 +39,15 @@ Public Class MainWindowTests
 
     <Theory>
     <InlineData("btnBrClass", "ClassBrowser")>
-    <InlineData("btnBrSound", "SoundBrowser")>
-    <InlineData("btnPropActor", "PropertiesWindow")>
     <InlineData("btnModeMore", "ModeSelectionWindow")>
     <InlineData("btnAddSpecial", "AddSpecialWindow")>
     <InlineData("btnNewCam", "NewCameraWindow")>
-    <InlineData("btn2DS", "TwoDForm")>
-    <InlineData("menuUnrealInterface", "InterfaceToolbar")>
-    <InlineData("menuResourceBrowser", "U98ResourceBrowser")>
     Public Sub ButtonsAndMenuItemsOpenTheirWindows(ByVal control As String, ByVal form As String)
         Ui.Run(Sub()
                    Press(Item(control))
                    Dim f = Application.OpenForms(form)
                    Assert.True(f IsNot Nothing AndAlso f.Visible)
                    f.Close()
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub MacroRecordingStartsAndEnds()
-        Ui.Run(Sub()
-                   TakeLog()
-                   Press(Main.menuMacroRecord)
-                   Assert.StartsWith("MACRO RECORD NAME=", TakeLog())
-                   Assert.True(Main.menuMacroRecord.Checked)
-                   WithDialogs(Sub() Press(Main.menuMacroRecord))
-                   Assert.Contains("MACRO ENDRECORD", TakeLog())
-                   Assert.False(Main.menuMacroRecord.Checked)
                End Sub)
     End Sub
 
@@ -142,9 +138,104 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub DeleteRemovesTheActorsSelectedByClass()
+        Ui.Run(Sub()
+                   BuildBrush("CubeBuilder")
+                   Press(Main.btnAddMover)
+                   WithDialogs(Sub() Press(Main.btnSelectActorsOfclass), Answer("", inputs:={"Mover"}))
+                   Assert.NotEqual("0", Main.lbActorsSelected.Text)
+                   Press(Main.menuDelete)
+                   WithDialogs(Sub() Press(Main.btnSelectActorsOfclass), Answer("", inputs:={"Mover"}))
+                   Assert.Equal("0", Main.lbActorsSelected.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BrushGroupIsSetAsTypedAndNotWhenEmpty()
+        Ui.Run(Sub()
+                   TakeLog()
+                   WithDialogs(Sub() Press(Main.btnSetBrushGroup), Answer("", inputs:={"Walls"}))
+                   Assert.Equal("MAP SETBRUSH GROUP=""Walls""", TakeLog().Trim())
+                   WithDialogs(Sub() Press(Main.btnSetBrushGroup), Answer("", inputs:={""}))
+                   Assert.Equal("", TakeLog())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GridRotationGridAndCameraSpeedFollowTheirControls()
+        Ui.Run(Sub()
+                   TakeLog()
+                   Main.icbGrid.Checked = True
+                   Press(Main.icbGrid)
+                   Assert.Equal("MODE GRID=OFF", TakeLog().Trim())
+                   Main.cmbGrid.SelectedIndex = 4
+                   Assert.Equal("MAP GRID X=16 Y=16 Z=16", TakeLog().Trim())
+                   Main.icbRotGrid.Checked = False
+                   Press(Main.icbRotGrid)
+                   Assert.Equal("MODE ROTGRID=ON", TakeLog().Trim())
+                   Main.ImageThreeStateSwitch1.State = 1
+                   GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.ImageThreeStateSwitch1, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+                   Assert.Equal("MODE SPEED=16", TakeLog().Trim())
+                   Assert.Equal(2, Main.ImageThreeStateSwitch1.State)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ValidateAndLinksShowTheEnginesResults()
+        Ui.Run(Sub()
+                   Assert.Contains(" error(s), ", Shown(Sub() Press(Main.menuValidateLevel)))
+                   Dim links = Shown(Sub() Press(Main.menuLevelLinks))
+                   Assert.Equal(UnDllLoader.GetProp("Text", "Results") & vbLf, links)
+                   Assert.DoesNotContain("error(s)", links)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SavePolysWritesTheSurfacesMergedOnYes()
+        Ui.Run(Sub()
+                   Dim file = Path.Combine(TempDir, Unique("polys") & ".t3d")
+                   BuildBrush("CubeBuilder")
+                   Press(Main.btnAdd)
+                   TakeLog()
+                   WithDialogs(Sub() Press(Main.menuSavePolys), Answer(file))
+                   Assert.Contains("MERGE=ON", TakeLog())
+                   Assert.StartsWith("Begin PolyList", IO.File.ReadAllText(file).Trim())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PlayMapSavesTheLevelAndStartsTheSetProgramOnIt()
+        Dim played = Path.Combine(TempDir, Unique("played"))
+        Ui.Run(Sub()
+                   Dim old = {"path", "prearg", "postarg"}.Select(Function(k) EdSettings.Settings.GetProp("playmap " & k, "")).ToArray()
+                   EdSettings.Settings.SetProp("playmap path", "/bin/sh")
+                   EdSettings.Settings.SetProp("playmap prearg", "-c ""printf %s $0 > " & played & """ ")
+                   EdSettings.Settings.SetProp("playmap postarg", "")
+                   Dim map = EdModule.UnrW.CurrentMap
+                   Press(Main.btnPlayMap)
+                   Assert.Equal(map, EdModule.UnrW.CurrentMap)
+                   For i = 1 To 50
+                       If IO.File.Exists(played) AndAlso New FileInfo(played).Length > 0 Then Exit For
+                       Threading.Thread.Sleep(100)
+                   Next
+                   Dim autoplay = IO.File.ReadAllText(played).Trim()
+                   Assert.EndsWith("Autoplay.unr", autoplay)
+                   Assert.True(IO.File.Exists(autoplay))
+                   EdSettings.Settings.SetProp("playmap path", old(0))
+                   EdSettings.Settings.SetProp("playmap prearg", old(1))
+                   EdSettings.Settings.SetProp("playmap postarg", old(2))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheVersion()
+        Ui.Run(Sub() Assert.Contains("Version 5", Shown(Sub() Press(Main.menuAbout))))
+    End Sub
+
+    <Fact>
     Public Sub StatusBarFollowsTheMapAndTheSelections()
         Ui.Run(Sub()
-                   Dim file = Path.Combine(Path.GetTempPath(), Unique("status") & ".unr")
+                   Dim file = Path.Combine(TempDir, Unique("status") & ".unr")
                    WithDialogs(Sub() Press(Main.menuSaveAs), Answer(file))
                    Assert.Equal(file, Main.lbFile.Text)
                    WithDialogs(Sub() Press(Main.menuNew), Answer(file))

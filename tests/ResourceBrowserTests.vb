@@ -21,7 +21,7 @@ Public Class ResourceBrowserTests
     ''' Writes an 8-bit run-length PCX of the given size under the temp folder.
     ''' </summary>
     Private Shared Function MakePcx(ByVal name As String, ByVal w As Integer, ByVal h As Integer) As String
-        Dim f = Path.Combine(Path.GetTempPath(), name & ".pcx")
+        Dim f = Path.Combine(TempDir, name & ".pcx")
         Dim bpl = w + w Mod 2
         Using bw As New BinaryWriter(File.Create(f))
             Dim hdr(127) As Byte
@@ -168,7 +168,7 @@ Public Class ResourceBrowserTests
                    Dim b = OpenTextureBrowser()
                    Dim name = Unique("Exp")
                    NewTexture(b, name, Unique("ExpPkg"), "", 48, 20)
-                   Dim file = Path.Combine(Path.GetTempPath(), name & ".pcx")
+                   Dim file = Path.Combine(TempDir, name & ".pcx")
                    WithDialogs(Sub() Press(b.ExportToolStripMenuItem), Answer(file))
                    Using bmp = PCXReader.ReadPCX(file)
                        Assert.Equal({48, 20}, {bmp.Width, bmp.Height})
@@ -199,6 +199,23 @@ Public Class ResourceBrowserTests
                                          End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PaletteAndFontAreImportedUnderTheFilesName()
+        Ui.Run(Sub()
+                   Dim b = OpenTextureBrowser()
+                   Dim file = MakePcx(Unique("Pal"), 8, 8), name = Path.GetFileNameWithoutExtension(file)
+                   WithDialogs(Sub() Press(b.ImportPaletteToolStripMenuItem), Answer(file, Sub(f) CType(f, PaletteImport).btnOK.PerformClick()))
+                   Assert.Contains(name, UnDllLoader.GetProp("Obj", "Query Type=Palette").Split(" "c))
+                   WithDialogs(Sub() Press(b.ImportFontToolStripMenuItem), Answer(file, Sub(f)
+                                                                                            Dim d = CType(f, FontImport)
+                                                                                            d.cmbPackage.SelectedItem = "Skyline"
+                                                                                            d.OK_Button.PerformClick()
+                                                                                        End Sub))
+                   Assert.Contains(name, UnDllLoader.GetProp("Obj", "Query Type=Font Package=Skyline").Split(" "c))
+                   b.Close()
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' The U95 browser lists textures from the fixed-layout resource query: a name with a space
     ''' keeps it, other types stay out.
@@ -215,7 +232,7 @@ Public Class ResourceBrowserTests
                                               WithDialogs(Sub() Press(b.btnImport), Answer(MakePcx(name, 20, 10), Sub(f) CType(f, TextureImport).OK_Button.PerformClick()))
                                               Dim item = b.lvTextures.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = name)
                                               item.Selected = True
-                                              Dim file = Path.Combine(Path.GetTempPath(), Unique("U95Exp") & ".pcx")
+                                              Dim file = Path.Combine(TempDir, Unique("U95Exp") & ".pcx")
                                               WithDialogs(Sub() Press(b.btnExport), Answer(file))
                                               Using bmp = PCXReader.ReadPCX(file)
                                                   Assert.Equal({20, 10}, {bmp.Width, bmp.Height})
@@ -240,7 +257,7 @@ Public Class ResourceBrowserTests
                                          Dim b = Forms.SoundBrowser
                                          Assert.Contains("Noises", Items(b.cmbPackage.Items))
                                          Dim name = Unique("Snd"), package = Unique("SndPkg")
-                                         Dim file = Path.Combine(Path.GetTempPath(), name & ".wav")
+                                         Dim file = Path.Combine(TempDir, name & ".wav")
                                          IO.File.WriteAllBytes(file, {1, 2, 3, 4})
                                          WithDialogs(Sub() Press(b.ImportSoundToolStripMenuItem), Answer(file, inputs:={package, "Squeaks"}))
                                          If mode = "families" Then Assert.Equal({package}, Items(b.cmbPackage.Items))
@@ -261,7 +278,7 @@ Public Class ResourceBrowserTests
                                                Press(Main.btnBrSound)
                                                Dim b = Forms.SoundBrowser
                                                Dim package = Unique("SndPkg")
-                                               Dim file = Path.Combine(Path.GetTempPath(), package & ".uax")
+                                               Dim file = Path.Combine(TempDir, package & ".uax")
                                                ' A package file as the stand-in writes it.
                                                IO.File.WriteAllText(file, "sound " & Unique("Snd") & " Package=" & package & " Group=Squeaks" & vbLf)
                                                WithDialogs(Sub() Press(b.LoadFamilyToolStripMenuItem), Answer(file))
@@ -289,7 +306,7 @@ Public Class ResourceBrowserTests
                                          Dim b = Forms.MusicBrowser
                                          Assert.Contains("TuneA", Items(b.lbSongs.Items))
                                          Dim name = Unique("Song")
-                                         Dim file = Path.Combine(Path.GetTempPath(), name & ".it")
+                                         Dim file = Path.Combine(TempDir, name & ".it")
                                          IO.File.WriteAllBytes(file, {1, 2, 3})
                                          WithDialogs(Sub() Press(b.ImportToolStripMenuItem), Answer(file))
                                          b.lbSongs.SelectedItem = name

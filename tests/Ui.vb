@@ -71,6 +71,16 @@ Friend Module Ui
         Return s
     End Function
 
+    ''' <summary>
+    ''' The folder the tests write their files in. Mono's file dialog opens in the folder of the
+    ''' last file chosen, and hangs when it closes while it still draws pictures found there.
+    ''' </summary>
+    Public ReadOnly Property TempDir As String
+        Get
+            Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "AlternativeUEd.Tests")).FullName
+        End Get
+    End Property
+
     Private Counter As Integer
 
     ''' <summary>
@@ -125,6 +135,21 @@ Friend Module Ui
                    tm.Start()
                End Sub
     End Function
+
+    ''' <summary>The texts of the message boxes that action shows (Mono's message box draws its text).</summary>
+    Public Function Shown(ByVal action As Action) As String
+        Dim text = ""
+        WithDialogs(action, Sub(f)
+                                text &= CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)) & vbLf
+                                f.Close()
+                            End Sub)
+        Return text
+    End Function
+
+    ''' <summary>Makes the named builder's brush the current brush, as its button does.</summary>
+    Public Sub BuildBrush(ByVal name As String)
+        BrushBuilderLoader.BrushBuilders.First(Function(b) b.Name = name).BuildPressed()
+    End Sub
 
     ''' <summary>
     ''' Runs action while answer handles each modal window it opens (a message box, a dialog);

@@ -788,7 +788,7 @@ Partial Public Class SingleWindowInterface
         Dim playmapPath As String = EdSettings.Settings.GetProp("playmap path", "")
         If playmapPath = "" Then Return
 
-        Dim fileName As String = Utils.InMyDir("Temp\Autoplay.unr")
+        Dim fileName As String = Utils.InMyDir(Path.Combine("Temp", "Autoplay.unr"))
         ' This is the only MapSave call in this window that passes True.
         EdModule.UnrW.MapSave(fileName, True)
 
