@@ -35,11 +35,6 @@ Friend Module T3DLog
 End Module
 
 Public Class BuilderTests
-    ' Single: each builder is loaded once.
-    Private Shared Function Builder(ByVal name As String) As BrushBuilder
-        Return BrushBuilderLoader.BrushBuilders.Single(Function(b) b.Name = name)
-    End Function
-
     ''' <summary>
     ''' Left-clicks the builder's button in the main window's builder panel.
     ''' </summary>

@@ -140,7 +140,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub DeleteRemovesTheActorsSelectedByClass()
         Ui.Run(Sub()
-                   BuildBrush("CubeBuilder")
+                   Builder("CubeBuilder").BuildPressed()
                    Press(Main.btnAddMover)
                    WithDialogs(Sub() Press(Main.btnSelectActorsOfclass), Answer("", inputs:={"Mover"}))
                    Assert.NotEqual("0", Main.lbActorsSelected.Text)
@@ -194,7 +194,7 @@ Public Class MainWindowTests
     Public Sub SavePolysWritesTheSurfacesMergedOnYes()
         Ui.Run(Sub()
                    Dim file = Path.Combine(TempDir, Unique("polys") & ".t3d")
-                   BuildBrush("CubeBuilder")
+                   Builder("CubeBuilder").BuildPressed()
                    Press(Main.btnAdd)
                    TakeLog()
                    WithDialogs(Sub() Press(Main.menuSavePolys), Answer(file))

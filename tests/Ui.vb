@@ -146,10 +146,10 @@ Friend Module Ui
         Return text
     End Function
 
-    ''' <summary>Makes the named builder's brush the current brush, as its button does.</summary>
-    Public Sub BuildBrush(ByVal name As String)
-        BrushBuilderLoader.BrushBuilders.First(Function(b) b.Name = name).BuildPressed()
-    End Sub
+    ''' <summary>The loaded brush builder of that name (Single: each builder is loaded once).</summary>
+    Public Function Builder(ByVal name As String) As BrushBuilder
+        Return BrushBuilderLoader.BrushBuilders.Single(Function(b) b.Name = name)
+    End Function
 
     ''' <summary>
     ''' Runs action while answer handles each modal window it opens (a message box, a dialog);
