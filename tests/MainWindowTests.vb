@@ -206,25 +206,20 @@ Public Class MainWindowTests
     <Fact>
     Public Sub PlayMapSavesTheLevelAndStartsTheSetProgramOnIt()
         Dim played = Path.Combine(TempDir, Unique("played"))
-        Ui.Run(Sub()
-                   Dim old = {"path", "prearg", "postarg"}.Select(Function(k) EdSettings.Settings.GetProp("playmap " & k, "")).ToArray()
-                   EdSettings.Settings.SetProp("playmap path", "/bin/sh")
-                   EdSettings.Settings.SetProp("playmap prearg", "-c ""printf %s $0 > " & played & """ ")
-                   EdSettings.Settings.SetProp("playmap postarg", "")
-                   Dim map = EdModule.UnrW.CurrentMap
-                   Press(Main.btnPlayMap)
-                   Assert.Equal(map, EdModule.UnrW.CurrentMap)
-                   For i = 1 To 50
-                       If IO.File.Exists(played) AndAlso New FileInfo(played).Length > 0 Then Exit For
-                       Threading.Thread.Sleep(100)
-                   Next
-                   Dim autoplay = IO.File.ReadAllText(played).Trim()
-                   Assert.EndsWith("Autoplay.unr", autoplay)
-                   Assert.True(IO.File.Exists(autoplay))
-                   EdSettings.Settings.SetProp("playmap path", old(0))
-                   EdSettings.Settings.SetProp("playmap prearg", old(1))
-                   EdSettings.Settings.SetProp("playmap postarg", old(2))
-               End Sub)
+        Dim play As Action = Sub()
+                                 Dim map = EdModule.UnrW.CurrentMap
+                                 Press(Main.btnPlayMap)
+                                 Assert.Equal(map, EdModule.UnrW.CurrentMap)
+                             End Sub
+        ' Run from the main window's thread, the inner WithSetting calls run their action at once.
+        WithSetting("playmap path", "/bin/sh", Sub() WithSetting("playmap prearg", "-c ""printf %s $0 > " & played & """ ", Sub() WithSetting("playmap postarg", "", play)))
+        For i = 1 To 50
+            If IO.File.Exists(played) AndAlso New FileInfo(played).Length > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Dim autoplay = IO.File.ReadAllText(played).Trim()
+        Assert.EndsWith("Autoplay.unr", autoplay)
+        Assert.True(IO.File.Exists(autoplay))
     End Sub
 
     <Fact>

@@ -5,26 +5,21 @@ Public Class MapAndSettingsTests
 
     <Fact>
     Public Sub MapSavedThenOpenedThroughTheMenuComesBackFromItsFile()
-        Ui.Run(Sub()
-                   Dim file = Path.Combine(TempDir, Unique("roundtrip") & ".unr")
-                   EdSettings.Settings.SetBool("asksave", False)
-                   Try
-                       Builder("CubeBuilder").BuildPressed()
-                       Press(Main.btnAdd)
-                       WithDialogs(Sub() Press(Main.menuSaveAs), Answer(file))
-                       Press(Main.btnAdd)
-                       Dim added = Brushes()
-                       ' Save writes over the map's own file without a dialog.
-                       Assert.Equal("", WithDialogs(Sub() Press(Main.menuSave)))
-                       Press(Main.menuNew)
-                       Assert.Equal("0", Brushes())
-                       WithDialogs(Sub() Press(Main.menuOpen), Answer(file))
-                       Assert.Equal(added, Brushes())
-                       Assert.Equal(file, Main.lbFile.Text)
-                   Finally
-                       EdSettings.Settings.SetBool("asksave", True)
-                   End Try
-               End Sub)
+        WithSetting("asksave", "off", Sub()
+                                          Dim file = Path.Combine(TempDir, Unique("roundtrip") & ".unr")
+                                          Builder("CubeBuilder").BuildPressed()
+                                          Press(Main.btnAdd)
+                                          WithDialogs(Sub() Press(Main.menuSaveAs), Answer(file))
+                                          Press(Main.btnAdd)
+                                          Dim added = Brushes()
+                                          ' Save writes over the map's own file without a dialog.
+                                          Assert.Equal("", WithDialogs(Sub() Press(Main.menuSave)))
+                                          Press(Main.menuNew)
+                                          Assert.Equal("0", Brushes())
+                                          WithDialogs(Sub() Press(Main.menuOpen), Answer(file))
+                                          Assert.Equal(added, Brushes())
+                                          Assert.Equal(file, Main.lbFile.Text)
+                                      End Sub)
     End Sub
 
     <Fact>

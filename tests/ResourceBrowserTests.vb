@@ -5,19 +5,6 @@
 Public Class ResourceBrowserTests
 
     ''' <summary>
-    ''' Runs action with a setting changed, then puts the old value back.
-    ''' </summary>
-    Private Shared Sub WithSetting(ByVal name As String, ByVal value As String, ByVal action As Action)
-        Dim old = EdSettings.Settings.GetProp(name, "")
-        EdSettings.Settings.SetProp(name, value)
-        Try
-            Ui.Run(action)
-        Finally
-            EdSettings.Settings.SetProp(name, old)
-        End Try
-    End Sub
-
-    ''' <summary>
     ''' Writes an 8-bit run-length PCX of the given size under the temp folder.
     ''' </summary>
     Private Shared Function MakePcx(ByVal name As String, ByVal w As Integer, ByVal h As Integer) As String

@@ -47,6 +47,19 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
+    ''' Runs action as Run does, with a setting changed, then puts the old value back.
+    ''' </summary>
+    Public Sub WithSetting(ByVal name As String, ByVal value As String, ByVal action As Action)
+        Dim old = EdSettings.Settings.GetProp(name, "")
+        EdSettings.Settings.SetProp(name, value)
+        Try
+            Run(action)
+        Finally
+            EdSettings.Settings.SetProp(name, old)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The program's default form instances (its My.Forms).
     ''' </summary>
     Public ReadOnly Property Forms As Global.AlternativeUEd.My.MyProject.MyForms
