@@ -160,22 +160,26 @@ Public Class ClassesAndPropertiesTests
     End Sub
 
     <Fact>
-    Public Sub LevelProperties082EditsEachFieldAndReadsBack()
-        Ui.Run(Sub()
-                   Forms.LevelProperties082.Show()
-                   Dim w = Forms.LevelProperties082
-                   Dim boxes = {w.tbLevelName, w.tbCreator, w.tbRelease, w.tbDesignNotes, w.tbProject}
-                   For i = 0 To 4
-                       Assert.Equal(UnDllLoader.GetProp("lev", CStr(i)), boxes(i).Text)
-                       boxes(i).Text &= "+" & i
-                   Next
-                   Dim edited = boxes.Select(Function(b) b.Text).ToArray()
-                   w.Close()
-                   Forms.LevelProperties082.Show()
-                   w = Forms.LevelProperties082
-                   Assert.Equal(edited, {w.tbLevelName, w.tbCreator, w.tbRelease, w.tbDesignNotes, w.tbProject}.Select(Function(b) b.Text).ToArray())
-                   w.Close()
-               End Sub)
+    Public Sub LevelWithoutLevelInfoOpensThe082WindowThatKeepsItsEdits()
+        Dim file = Path.Combine(TempDir, Unique("old") & ".unr")
+        IO.File.WriteAllText(file, "actor Light Light0" & vbLf)
+        WithSetting("asksave", "off", Sub()
+                                          WithDialogs(Sub() Press(Main.menuOpen), Answer(file))
+                                          Press(Main.btnPropLevel)
+                                          Dim w = Forms.LevelProperties082
+                                          Assert.True(w.Visible)
+                                          Dim boxes = {w.tbLevelName, w.tbCreator, w.tbRelease, w.tbDesignNotes, w.tbProject}
+                                          For i = 0 To 4
+                                              boxes(i).Text = "field " & i
+                                          Next
+                                          w.Close()
+                                          Press(Main.btnPropLevel)
+                                          w = Forms.LevelProperties082
+                                          Assert.Equal({"field 0", "field 1", "field 2", "field 3", "field 4"}, {w.tbLevelName, w.tbCreator, w.tbRelease, w.tbDesignNotes, w.tbProject}.Select(Function(b) b.Text).ToArray())
+                                          w.Close()
+                                          Press(Main.menuNew)
+                                      End Sub)
+        IO.File.Delete(file)
     End Sub
 
     <Fact>
@@ -197,6 +201,24 @@ Public Class ClassesAndPropertiesTests
                    Assert.NotEqual(0UL, CULng(sent.Groups(If(target = CheckState.Checked, 1, 2)).Value) And (1UL << bit))
                    Press(Main.SelectAllSurfacesToolStripMenuItem)
                    Assert.Equal(target, w.clbFlags.GetItemCheckState(bit))
+                   w.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SurfaceFlagsKeepTheirStatesWhenTheirNamesChange()
+        Ui.Run(Sub()
+                   Press(Main.btnAdd)
+                   Press(Main.SelectAllSurfacesToolStripMenuItem)
+                   Press(Main.btnPropSurface)
+                   Dim w = Forms.PolyWindow
+                   w.clbFlags.SetItemCheckState(8, CheckState.Checked)
+                   w.clbFlags.SetItemCheckState(15, CheckState.Indeterminate)
+                   Dim states = Enumerable.Range(0, 28).Select(Function(i) w.clbFlags.GetItemCheckState(i)).ToArray()
+                   Press(w.rbFlagNamesU95)
+                   Assert.Equal("4 Environment", w.clbFlags.Items(4))
+                   Assert.Equal(states, Enumerable.Range(0, 28).Select(Function(i) w.clbFlags.GetItemCheckState(i)).ToArray())
+                   Press(w.rbFlagNames226f)
                    w.Close()
                End Sub)
     End Sub

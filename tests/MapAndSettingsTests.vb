@@ -23,6 +23,23 @@ Public Class MapAndSettingsTests
     End Sub
 
     <Fact>
+    Public Sub SelectionCountersFollowANewOrOpenedMap()
+        WithSetting("asksave", "off", Sub()
+                                          Dim file = Path.Combine(TempDir, Unique("selected") & ".unr")
+                                          Builder("CubeBuilder").BuildPressed()
+                                          Press(Main.btnAdd)
+                                          Press(Main.btnSelectActorsAll)
+                                          Press(Main.btnSelectSurfAll)
+                                          Dim counters = {Main.lbActorsSelected.Text, Main.lbSurfacesSelected.Text}
+                                          WithDialogs(Sub() Press(Main.menuSaveAs), Answer(file))
+                                          Press(Main.menuNew)
+                                          Assert.Equal({"0", "0"}, {Main.lbActorsSelected.Text, Main.lbSurfacesSelected.Text})
+                                          WithDialogs(Sub() Press(Main.menuOpen), Answer(file))
+                                          Assert.Equal(counters, {Main.lbActorsSelected.Text, Main.lbSurfacesSelected.Text})
+                                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SaveQuestionStopsOnCancelAndSavesOnYes()
         Ui.Run(Sub()
                    Dim file = Path.Combine(TempDir, Unique("asked") & ".unr")

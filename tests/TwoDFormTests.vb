@@ -53,6 +53,18 @@ Public Class TwoDFormTests
     End Sub
 
     <Fact>
+    Public Sub BuildDialogClosedWithoutOKAfterAnOKBuildsNothing()
+        Ui.Run(Sub()
+                   Dim f = OpenEditor()
+                   Ui.TakeLog()
+                   Build(f, "btnBuildExtrude")
+                   Assert.NotNull(LastBrush(Ui.TakeLog()))
+                   Ui.WithDialogs(Sub() Press(f.Controls.Find("btnBuildExtrude", True).Single()), Sub(d) d.Close())
+                   Assert.Null(LastBrush(Ui.TakeLog()))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RevolveWithANonNumberBuildsNothingAndKeepsItsValues()
         Ui.Run(Sub()
                    Dim f = OpenEditor()

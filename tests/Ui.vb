@@ -47,16 +47,19 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs action as Run does, with a setting changed, then puts the old value back.
+    ''' Runs action as Run does, with a setting changed, then puts the old value back. The change
+    ''' is made once the main window has loaded the settings file.
     ''' </summary>
     Public Sub WithSetting(ByVal name As String, ByVal value As String, ByVal action As Action)
-        Dim old = EdSettings.Settings.GetProp(name, "")
-        EdSettings.Settings.SetProp(name, value)
-        Try
-            Run(action)
-        Finally
-            EdSettings.Settings.SetProp(name, old)
-        End Try
+        Run(Sub()
+                Dim old = EdSettings.Settings.GetProp(name, "")
+                EdSettings.Settings.SetProp(name, value)
+                Try
+                    action()
+                Finally
+                    EdSettings.Settings.SetProp(name, old)
+                End Try
+            End Sub)
     End Sub
 
     ''' <summary>

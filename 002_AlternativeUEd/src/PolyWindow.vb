@@ -164,9 +164,12 @@ Public Class PolyWindow
 
     Sub ApplyFlagNames(ByVal names() As String)
         ' Only indices present in both the list and the name array are renamed. An empty name
-        ' leaves just the number, such as "24 ".
+        ' leaves just the number, such as "24 ". Mono drops a renamed row's check state, so it is
+        ' put back.
         For i As Integer = 0 To Math.Min(clbFlags.Items.Count - 1, names.GetUpperBound(0))
+            Dim state As CheckState = clbFlags.GetItemCheckState(i)
             clbFlags.Items(i) = CStr(i) & " " & names(i)
+            clbFlags.SetItemCheckState(i, state)
         Next
     End Sub
 

@@ -72,8 +72,13 @@ Partial Public Class SingleWindowInterface
     Private Sub OnEngineCallback(ByVal num As EUnrealEdCallbacks)
         Dim rtClickMenu As Boolean = EdSettings.Settings.GetBool("editing rtclick menu")
         Select Case num
-            Case EUnrealEdCallbacks.EDC_CurClassChange, EUnrealEdCallbacks.EDC_CurTexChange, EUnrealEdCallbacks.EDC_MapChange
+            Case EUnrealEdCallbacks.EDC_CurClassChange, EUnrealEdCallbacks.EDC_CurTexChange
                 RefreshStatusBar()
+            Case EUnrealEdCallbacks.EDC_MapChange
+                ' A new map brings its own selection.
+                RefreshStatusBar()
+                lbActorsSelected.Text = CStr(EdModule.UnrW.GetSelectedActorCount())
+                lbSurfacesSelected.Text = CStr(EdModule.UnrW.GetSelectedPolyCount())
             Case EUnrealEdCallbacks.EDC_SelActorChange
                 RefreshStatusBar()
                 Dim selectedActors As Integer = EdModule.UnrW.GetSelectedActorCount()

@@ -15,6 +15,8 @@ Public Class TwoDBuildProps
         End If
         labProp1.Text = prop1
         tbProp1.Text = NumToStr(value1)
+        ' The form is reused, and Mono keeps the last result when it is shown again.
+        Me.DialogResult = DialogResult.None
         Dim res As DialogResult = Me.ShowDialog()
         Dim new1 As Double = StrToNum(tbProp1.Text), new2 As Double = value2
         If prop2 <> "" Then

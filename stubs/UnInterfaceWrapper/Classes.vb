@@ -253,20 +253,25 @@ Partial Public Class UnInterfaceWrapper
         End Select
     End Sub
 
-    ''' <summary>Level field i (0 to 4): the i-th property that the LevelInfo class itself declares, or "" (also with no level actor).</summary>
+    ''' <summary>Level field i (0 to 4): the i-th property that the LevelInfo class itself declares, or "" (also with no level actor, whose fields are kept in LevText).</summary>
     Private Shared Function LevField(ByVal item As String) As String
         Dim i As Integer = CInt(Num(item, -1)), k As UClass = FindClass("LevelInfo")
         If k Is Nothing OrElse LevelActor() Is Nothing OrElse i < 0 OrElse i > 4 OrElse i >= k.Props.Count Then Return ""
         Return k.Props(i).Name
     End Function
 
+    ''' <summary>The five level fields of a level with no LevelInfo actor; MAP NEW, LOAD and IMPORT clear them.</summary>
+    Private Shared ReadOnly LevText(4) As String
+
     Private Shared Function LevGet(ByVal item As String) As String
-        Dim f As String = LevField(item)
+        Dim i As Integer = CInt(Num(item, -1)), f As String = LevField(item)
+        If LevelActor() Is Nothing Then Return If(i >= 0 AndAlso i <= 4, LevText(i) & "", "")
         Return If(f = "", "", ActorVal(LevelActor(), f))
     End Function
 
     Private Shared Sub LevSet(ByVal item As String, ByVal value As String)
-        Dim f As String = LevField(item)
+        Dim i As Integer = CInt(Num(item, -1)), f As String = LevField(item)
+        If LevelActor() Is Nothing AndAlso i >= 0 AndAlso i <= 4 Then LevText(i) = value
         If f <> "" Then LevelActor().Vals(f) = value
     End Sub
 

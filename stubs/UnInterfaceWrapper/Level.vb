@@ -5,13 +5,13 @@ Partial Public Class UnInterfaceWrapper
         Dim f As String = FixPath(c.A("FILE"))
         Select Case c.W(1)
             Case "NEW"
-                Actors.Clear() : Brushes.Clear()
+                Actors.Clear() : Brushes.Clear() : Array.Clear(LevText, 0, 5)
                 EnsureLevelInfo()
                 Notify(EDC_MapChange)
             Case "LOAD", "IMPORT"
                 If Not File.Exists(f) Then Note("can't find map " & f) : Return
                 Dim text As String = File.ReadAllText(f)
-                Actors.Clear() : Brushes.Clear()
+                Actors.Clear() : Brushes.Clear() : Array.Clear(LevText, 0, 5)
                 If text.TrimStart().StartsWith("Begin", StringComparison.OrdinalIgnoreCase) Then
                     Dim loose As New List(Of Poly)
                     ParseT3D(text, Actors, Brushes, loose)
@@ -19,7 +19,7 @@ Partial Public Class UnInterfaceWrapper
                 Else
                     ReadLines(Lines(text))
                 End If
-                EnsureLevelInfo()
+                ' A level loaded without a LevelInfo actor (an older level) keeps none.
                 Notify(EDC_MapChange)
             Case "SAVE"
                 Dim out As New List(Of String)
