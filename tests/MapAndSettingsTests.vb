@@ -36,6 +36,7 @@ Public Class MapAndSettingsTests
                                           Assert.Equal({"0", "0"}, {Main.lbActorsSelected.Text, Main.lbSurfacesSelected.Text})
                                           WithDialogs(Sub() Press(Main.menuOpen), Answer(file))
                                           Assert.Equal(counters, {Main.lbActorsSelected.Text, Main.lbSurfacesSelected.Text})
+                                          IO.File.Delete(file)
                                       End Sub)
     End Sub
 
