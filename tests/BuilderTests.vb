@@ -95,11 +95,16 @@ Public Class BuilderTests
     Public Sub ButtonWarnsOfABadValueAndSendsNothing(ByVal name As String, ByVal field As String, ByVal value As Integer)
         Ui.Run(Sub()
                    Dim b = Builder(name), f = b.GetType().GetField(field), old = f.GetValue(b)
+                   ' Built once with good values, so the old brush is there to be sent again.
+                   Assert.NotEqual("", b.BuildT3D())
                    f.SetValue(b, value)
                    Try
                        Ui.TakeLog()
                        Assert.StartsWith("Warning", Ui.WithDialogs(Sub() ClickButton(name)))
                        Assert.DoesNotContain("BRUSH SET", Ui.TakeLog(), StringComparison.OrdinalIgnoreCase)
+                       Dim t3d As String = Nothing
+                       Ui.WithDialogs(Sub() t3d = b.BuildT3D())
+                       Assert.Equal("", t3d)
                    Finally
                        f.SetValue(b, old)
                    End Try

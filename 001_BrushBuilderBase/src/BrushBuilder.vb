@@ -152,11 +152,10 @@ Public MustInherit Class BrushBuilder
 
 
     ''' <summary>
-    ''' Build's result is not used. If it returns before BeginBrush, the lists still hold the
-    ''' previous build and that is what gets written.
+    ''' Builds and returns the brush's T3D text, or "" when Build fails.
     ''' </summary>
     Public Function BuildT3D() As String
-        Build()
+        If Not Build() Then Return ""
         Return GetT3D(UseU95Syntax)
     End Function
 
