@@ -144,19 +144,22 @@ Public Class ClassesAndPropertiesTests
 
     <Fact>
     Public Sub LevelPropertiesEditReadsBack()
-        Ui.Run(Sub()
-                   Press(Main.btnPropLevel)
-                   Dim w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = "Level properties")
-                   Dim title = Rows(w)("Caption") & "!"
-                   TakeLog()
-                   Edit(w, "Caption", title)
-                   Assert.Contains("SETPROP Actor levelproperties=Caption=""" & title & """", TakeLog())
-                   w.Close()
-                   Press(Main.btnPropLevel)
-                   w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = "Level properties")
-                   Assert.Equal(title, Rows(w)("Caption"))
-                   w.Close()
-               End Sub)
+        ' A new level, with its LevelInfo actor: at the start the program opened the runner's first
+        ' argument as a map, which holds none.
+        WithSetting("asksave", "off", Sub()
+                                          Press(Main.menuNew)
+                                          Press(Main.btnPropLevel)
+                                          Dim w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = "Level properties")
+                                          Dim title = Rows(w)("Caption") & "!"
+                                          TakeLog()
+                                          Edit(w, "Caption", title)
+                                          Assert.Contains("SETPROP Actor levelproperties=Caption=""" & title & """", TakeLog())
+                                          w.Close()
+                                          Press(Main.btnPropLevel)
+                                          w = Application.OpenForms.OfType(Of PropertiesWindow).First(Function(f) f.Text = "Level properties")
+                                          Assert.Equal(title, Rows(w)("Caption"))
+                                          w.Close()
+                                      End Sub)
     End Sub
 
     <Fact>
