@@ -111,6 +111,25 @@ Public Class BuilderTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A library of interfaces beside the builders (they have no base type) is passed over.
+    ''' </summary>
+    <Fact>
+    Public Sub LoaderPassesOverALibraryOfInterfaces()
+        Ui.Run(Sub()
+                   Dim names = BrushBuilderLoader.BrushBuilders.Select(Function(b) b.Name).ToList()
+                   Dim extra = Path.Combine(InMyDir("BrushBuilders"), "Interfaces.dll")
+                   File.Copy(GetType(Xunit.Abstractions.ITest).Assembly.Location, extra, True)
+                   Try
+                       BrushBuilderLoader.LoadBuilders()
+                       Assert.Equal(names, BrushBuilderLoader.BrushBuilders.Select(Function(b) b.Name))
+                   Finally
+                       File.Delete(extra)
+                       BrushBuilderLoader.LoadBuilders()
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PropertiesWindowEditsTheBuildersFieldsAndBuilds()
         Ui.Run(Sub()

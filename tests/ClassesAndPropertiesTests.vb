@@ -275,7 +275,8 @@ Public Class ClassesAndPropertiesTests
     <Fact>
     Public Sub PropertyLinesParse()
         Dim eol = vbCrLf
-        Dim props = PropertiesWindow.ParseProperties("REAL Reach=+0064.000000" & eol & "STRING Label=a=b" & eol & "REAL Zero=+0.000000" & eol & "BYTE.EShine Shine=Shine_Still" & eol)
+        ' With an empty line, and a bare CR at the end.
+        Dim props = PropertiesWindow.ParseProperties("REAL Reach=+0064.000000" & eol & "STRING Label=a=b" & eol & vbCr & "REAL Zero=+0.000000" & eol & "BYTE.EShine Shine=Shine_Still" & vbCr)
         Assert.Equal({"REAL Reach 64", "STRING Label a=b", "REAL Zero 0", "BYTE.EShine Shine Shine_Still"},
                      props.Select(Function(p) p.PropertyType & " " & p.PropertyName & " " & p.PropertyValue).ToArray())
     End Sub

@@ -27,6 +27,8 @@ Public Class MainWindowTests
     <InlineData("btnTransformPermamently", "BRUSH APPLYTRANSFORM")>
     <InlineData("btnSelectActorsAll", "ACTOR SELECT ALL")>
     <InlineData("btnSelectSurfAll", "POLY SELECT ALL")>
+    <InlineData("OrWithMemoryToolStripMenuItem", "POLY SELECT MEMORY UNION")>
+    <InlineData("AndWithMemoryToolStripMenuItem", "POLY SELECT MEMORY INTERSECTION")>
     <InlineData("lbMoverKey1", "SETPROP Actor Properties=KeyNum=1")>
     <InlineData("menuAntialias", "REND SMOOTH")>
     Public Sub ButtonsAndMenuItemsReachTheEngine(ByVal control As String, ByVal command As String)

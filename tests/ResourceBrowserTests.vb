@@ -77,10 +77,14 @@ Public Class ResourceBrowserTests
         WithSetting("texbr", mode, Sub()
                                        Dim b = OpenTextureBrowser()
                                        Assert.Contains(collection, Items(b.cmbPackage.Items))
+                                       ' Scrolled down in another collection first: the chosen one
+                                       ' opens at the top.
+                                       b.VScrollBar1.Value = 30
                                        TakeLog()
                                        b.cmbPackage.SelectedItem = collection
                                        Dim log = TakeLog()
-                                       Assert.Contains("NAME=BrowserCam PACKAGE=""" & collection & """", log)
+                                       Assert.Contains("MISC2=0 REN=17 NAME=BrowserCam PACKAGE=""" & collection & """", log)
+                                       Assert.Equal(0, b.VScrollBar1.Value)
                                        If mode = "packages" Then
                                            Assert.Equal({"Clouds"}, Items(b.cmbGroup.Items))
                                            Assert.Contains("GROUP=""Clouds""", log)
@@ -190,15 +194,15 @@ Public Class ResourceBrowserTests
     Public Sub PaletteAndFontAreImportedUnderTheFilesName()
         Ui.Run(Sub()
                    Dim b = OpenTextureBrowser()
-                   Dim file = MakePcx(Unique("Pal"), 8, 8), name = Path.GetFileNameWithoutExtension(file)
+                   Dim file = MakePcx(Unique("Pal"), 8, 8), name = Path.GetFileNameWithoutExtension(file), package = Unique("Fonts")
                    WithDialogs(Sub() Press(b.ImportPaletteToolStripMenuItem), Answer(file, Sub(f) CType(f, PaletteImport).btnOK.PerformClick()))
                    Assert.Contains(name, UnDllLoader.GetProp("Obj", "Query Type=Palette").Split(" "c))
                    WithDialogs(Sub() Press(b.ImportFontToolStripMenuItem), Answer(file, Sub(f)
                                                                                             Dim d = CType(f, FontImport)
-                                                                                            d.cmbPackage.SelectedItem = "Skyline"
+                                                                                            d.cmbPackage.Text = package
                                                                                             d.OK_Button.PerformClick()
                                                                                         End Sub))
-                   Assert.Contains(name, UnDllLoader.GetProp("Obj", "Query Type=Font Package=Skyline").Split(" "c))
+                   Assert.Contains(name, UnDllLoader.GetProp("Obj", "Query Type=Font Package=" & package).Split(" "c))
                    b.Close()
                End Sub)
     End Sub
@@ -314,6 +318,7 @@ Public Class ResourceBrowserTests
                                                                            d.tbMeshspriteName.Text = map
                                                                            d.dgvAnimations.Rows.Clear()
                                                                            d.dgvAnimations.Rows.Add(sequence, "0", CStr(frames))
+                                                                           d.dgvTextures.Rows.Add("1", "Slate1")
                                                                            d.btnOK.PerformClick()
                                                                        End Sub))
     End Sub
@@ -332,7 +337,9 @@ Public Class ResourceBrowserTests
         Ui.Run(Sub()
                    Dim b = OpenMeshBrowser()
                    Dim name = Unique("Mesh")
+                   TakeLog()
                    ImportMesh(b, name, name & "Map", "Open", 12)
+                   Assert.Contains("MESHMAP SETTEXTURE MESHMAP=""" & name & "Map"" NUM=1 TEXTURE=""Slate1""", TakeLog())
                    For Each m In {name, name & "Map"}
                        b.lbMeshes.SelectedItem = m
                        Assert.Equal(m, b.lbMeshes.SelectedItem)
@@ -376,9 +383,15 @@ Public Class ResourceBrowserTests
                                            Case "0.86"
                                                Dim t = Forms.ResourceTree
                                                t.cmbName.SelectedIndex = 0
-                                               t.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Array Textures").Selected = True
-                                               GetType(ListView).GetMethod("OnItemActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t.ListView1, {EventArgs.Empty})
+                                               Dim activate = Sub(item As String)
+                                                                  t.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = item).Selected = True
+                                                                  GetType(ListView).GetMethod("OnItemActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t.ListView1, {EventArgs.Empty})
+                                                              End Sub
+                                               activate("Array Textures")
                                                shown = Items(t.ListView1.Items)
+                                               ' A texture holds nothing: no blank entry is listed.
+                                               activate("Texture Slate1")
+                                               Assert.Empty(t.ListView1.Items)
                                                t.Close()
                                            Case "u98"
                                                Dim t = Forms.U98ResourceBrowser

@@ -26,6 +26,12 @@ Public Class StartTests
                        Dim inside = w.centerPanel.Controls.Cast(Of Control).SingleOrDefault()
                        Assert.Equal(held, inside?.GetType())
                        If inside IsNot Nothing Then Assert.True(inside.Visible)
+                       If TypeOf inside Is ViewportForm Then
+                           ' Resized, its camera takes the whole new size, as when it opened.
+                           TakeLog()
+                           w.Height += 40
+                           Assert.Contains(" XR=" & inside.Width & " YR=" & inside.Height & " ", TakeLog())
+                       End If
                    Finally
                        w.Dispose()
                        EdSettings.Settings.SetProp("viewports", "four")

@@ -59,8 +59,18 @@ Public Class TwoDFormTests
                    Ui.TakeLog()
                    Build(f, "btnBuildExtrude")
                    Assert.NotNull(LastBrush(Ui.TakeLog()))
-                   Ui.WithDialogs(Sub() Press(f.Controls.Find("btnBuildExtrude", True).Single()), Sub(d) d.Close())
+                   ' A depth typed and then closed without OK is not kept for the next time.
+                   Dim shown As New List(Of String)
+                   For i = 1 To 2
+                       Ui.WithDialogs(Sub() Press(f.Controls.Find("btnBuildExtrude", True).Single()),
+                                      Sub(d)
+                                          shown.Add(CType(d, TwoDBuildProps).tbProp1.Text)
+                                          CType(d, TwoDBuildProps).tbProp1.Text = "999"
+                                          d.Close()
+                                      End Sub)
+                   Next
                    Assert.Null(LastBrush(Ui.TakeLog()))
+                   Assert.Equal({shown(0), shown(0)}, shown)
                End Sub)
     End Sub
 
@@ -97,6 +107,35 @@ Public Class TwoDFormTests
                    Ui.TakeLog()
                    Assert.Contains("Errors in brush", Build(f, "btnBuildFlat"))
                    Assert.Equal(16, LastBrush(Ui.TakeLog()).Single().Count)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A side's new vertex dragged out across the opposite side: the shape crosses itself, and no
+    ''' cut can be made.
+    ''' </summary>
+    <Fact>
+    Public Sub ShapeThatCrossesItselfIsReportedInsideOut()
+        Ui.Run(Sub()
+                   Dim f = OpenEditor()
+                   Dim s As New TwoDForm.Polygon
+                   For Each p In {New PointF(128, 128), New PointF(-128, 128), New PointF(-128, -128), New PointF(128, -128), New PointF(128, 0), New PointF(-192, 0)}
+                       s.Verts.Add(p)
+                   Next
+                   Shapes(f)(0) = s
+                   Assert.Equal("Found inside-out polygon.", Ui.Shown(Sub() Press(f.Controls.Find("btnBuildFlat", True).Single())).Trim())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackgroundFileThatIsNotAPcxIsRefusedAndLeftFree()
+        Ui.Run(Sub()
+                   Dim f = OpenEditor()
+                   Dim file = Path.Combine(TempDir, Unique("Bad") & ".pcx")
+                   IO.File.WriteAllBytes(file, {10, 5, 0, 8})
+                   Assert.ThrowsAny(Of Exception)(Sub() f.LoadImage(file))
+                   IO.File.WriteAllBytes(file, {10})
+                   IO.File.Delete(file)
                End Sub)
     End Sub
 

@@ -7,9 +7,9 @@ Module BrushBuilderLoader
         Dim asmbl = Assembly.LoadFrom(file)
         Dim t As Type, bb As BrushBuilder
         For Each t In asmbl.GetExportedTypes
-            ' Only types whose direct base is named BrushBuilder qualify; deeper subclasses are
-            ' skipped.
-            If t.BaseType.Name <> "BrushBuilder" Then Continue For
+            ' Only types whose direct base is named BrushBuilder qualify; deeper subclasses and
+            ' interfaces (which have no base type) are skipped.
+            If t.BaseType Is Nothing OrElse t.BaseType.Name <> "BrushBuilder" Then Continue For
             bb = Activator.CreateInstance(t)
             AddHandler bb.Built, AddressOf EdModule.BrushWasBuilt
             BrushBuilders.Add(bb)

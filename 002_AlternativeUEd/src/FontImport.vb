@@ -4,8 +4,8 @@ Public Class FontImport
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Dim cmd As String = "FONT IMPORT"
-        ' PACKAGE is omitted entirely when no package is selected.
-        If cmbPackage.SelectedItem IsNot Nothing Then cmd += " PACKAGE=" + Utils.Quotes(CStr(cmbPackage.SelectedItem))
+        ' PACKAGE is omitted entirely when no package is picked or typed.
+        If cmbPackage.Text <> "" Then cmd += " PACKAGE=" + Utils.Quotes(cmbPackage.Text)
         cmd += " NAME=" + Utils.Quotes(tbName.Text) + " FILE=" + Utils.Quotes(tbFile.Text)
         UnDllLoader.Exec(cmd)
         DialogResult = Windows.Forms.DialogResult.OK

@@ -66,7 +66,7 @@ Public Class MeshImport
         'Replace textures
         For i = 0 To dgvTextures.Rows.Count - 1
             If Not dgvTextures.Rows.Item(i).IsNewRow Then
-                MeshMapCommand("SETTEXTURE", strLongMapname, "NUM=" & Quotes(dgvTextures.Rows(i).Cells(0).Value) & " TEXTURE=" & dgvTextures.Rows(i).Cells(1).Value)
+                MeshMapCommand("SETTEXTURE", strLongMapname, "NUM=" & dgvTextures.Rows(i).Cells(0).Value & " TEXTURE=" & Quotes(dgvTextures.Rows(i).Cells(1).Value))
             End If
         Next
 

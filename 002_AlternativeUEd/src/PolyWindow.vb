@@ -27,7 +27,7 @@ Public Class PolyWindow
         ' An empty property gives an empty set mask, so no box is checked from it.
         Dim Selected_SetFlags As ULong = If(intFlagsON <> "", Convert.ToUInt64(intFlagsON), 0)
         Dim intFlagsOFF As String = UnDllLoader.GetProp("POLYS", "SELECTEDCLEARFLAGS")
-        Dim Selected_ClearFlags As ULong = If(intFlagsOFF <> "", Convert.ToUInt64(intFlagsOFF), -1L)
+        Dim Selected_ClearFlags As ULong = If(intFlagsOFF <> "", Convert.ToUInt64(intFlagsOFF), ULong.MaxValue)
         Dim NumSelected As String = UnDllLoader.GetProp("POLYS", "NUMSELECTED")
         Text = "Surface properties"
         If NumSelected <> "" Then Text &= " (" & NumSelected & " selected)"

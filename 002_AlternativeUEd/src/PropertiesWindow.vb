@@ -95,7 +95,7 @@ Public Class PropertiesWindow
         Dim lines() As String = props.Split(Chr(13))
         Dim I As Integer
         For I = 0 To lines.GetUpperBound(0)
-            If lines(I).Chars(0) = Chr(10) Then lines(I) = lines(I).Substring(1)
+            If lines(I).StartsWith(Chr(10)) Then lines(I) = lines(I).Substring(1)
             If lines(I) = "" Then
                 Continue For
             End If

@@ -7,7 +7,7 @@ Public Class ResourceTree
 
         ' name must be "type name", so "Array Root" queries "name=Root type=Array". Without a
         ' space, index 1 throws, and words after the second are ignored.
-        Dim names As String() = UnDllLoader.GetProp("res", "query name=" + name.Split(New Char() {" "c})(1) + " type=" + name.Split(New Char() {" "c})(0)).Split(New Char() {","c})
+        Dim names As String() = UnDllLoader.GetProp("res", "query name=" + name.Split(New Char() {" "c})(1) + " type=" + name.Split(New Char() {" "c})(0)).Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
         Dim i As Integer = 0
         While (i <= names.GetUpperBound(0))
             ' Each entry keeps only the text before its first "|".

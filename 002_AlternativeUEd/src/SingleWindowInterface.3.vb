@@ -437,11 +437,11 @@ Partial Public Class SingleWindowInterface
     End Sub
 
     Private Sub OrWithMemoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OrWithMemoryToolStripMenuItem.Click
-        UnDllLoader.Exec("POLY SELECT MEMORY INTERSECTION")
+        UnDllLoader.Exec("POLY SELECT MEMORY UNION")
     End Sub
 
     Private Sub AndWithMemoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AndWithMemoryToolStripMenuItem.Click
-        UnDllLoader.Exec("POLY SELECT MEMORY UNION")
+        UnDllLoader.Exec("POLY SELECT MEMORY INTERSECTION")
     End Sub
 
     Private Sub XorWithMemoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles XorWithMemoryToolStripMenuItem.Click

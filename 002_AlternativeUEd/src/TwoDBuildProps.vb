@@ -23,11 +23,10 @@ Public Class TwoDBuildProps
             new2 = StrToNum(tbProp2.Text)
         End If
         ' And binds tighter than Or, so value2 counts only when a second name was given. A value
-        ' that is not a number leaves the caller's values as they were.
-        If [Double].IsNaN(new1) Or prop2 <> "" And [Double].IsNaN(new2) Then
+        ' that is not a number, or a close without OK, leaves the caller's values as they were.
+        If [Double].IsNaN(new1) Or prop2 <> "" And [Double].IsNaN(new2) Or res <> DialogResult.OK Then
             Return False
         Else
-            ' Read back even after a cancel, so the caller's values are overwritten either way.
             value1 = new1
             value2 = new2
             Return (res = DialogResult.OK)

@@ -312,7 +312,7 @@ Public Class TwoDForm
                 If s.Verts(j).IsBezier Then
                     Dim h1 As Pen = handle1
                     Dim h2 As Pen = handle1
-                    If (Me.SelectedThing.Kind = ThingAtPointKind.BezierHandle) And (Me.SelectedThing.VertNum = j) Then
+                    If (Me.SelectedThing.Kind = ThingAtPointKind.BezierHandle) And (Me.SelectedThing.ShapeNum = i) And (Me.SelectedThing.VertNum = j) Then
                         If Me.SelectedThing.BezierHandleNum = 1 Then
                             h1 = handle2
                         Else
@@ -471,6 +471,8 @@ LabelSideLoop:
                                         left0 = False
                                         GoTo LabelSideLoop
                                     Else
+                                        ' No cut from j, so j no longer counts as the cut's start.
+                                        initialGeneratorSide = -1
                                         Continue For
                                     End If
                                 End If
@@ -737,41 +739,41 @@ LabelSideLoop:
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click, OpenToolStripMenuItem.Click
         If Me.OpenDlg.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim r As New System.IO.BinaryReader(New System.IO.FileStream(Me.OpenDlg.FileName, System.IO.FileMode.Open))
+            Using r As New System.IO.BinaryReader(New System.IO.FileStream(Me.OpenDlg.FileName, System.IO.FileMode.Open))
 
-            ' Shapes are cleared before reading, so a short file ends in EndOfStreamException with
-            ' only the shapes read so far.
-            Me.Shapes.Clear()
+                ' Shapes are cleared before reading, so a short file ends in EndOfStreamException with
+                ' only the shapes read so far.
+                Me.Shapes.Clear()
 
-            TwoDForm.GlobalOrigin.X = CSng(r.ReadSingle)
-            TwoDForm.GlobalOrigin.Y = CSng(r.ReadSingle)
+                TwoDForm.GlobalOrigin.X = CSng(r.ReadSingle)
+                TwoDForm.GlobalOrigin.Y = CSng(r.ReadSingle)
 
-            Dim numShapes As UShort = CUShort(r.ReadUInt16)
-            ' numShapes - 1 widens to Integer, so a count of 0 gives an empty loop rather than
-            ' wrapping around.
-            For i As Integer = 0 To numShapes - 1
-                Dim currentPoly As New Polygon
-                currentPoly.Origin.X = CSng(r.ReadSingle)
-                currentPoly.Origin.Y = CSng(r.ReadSingle)
-                Dim numVerts As UShort = CUShort(r.ReadUInt16)
-                For j As Integer = 0 To numVerts - 1
-                    Dim v As New Vert
-                    v.i.X = CSng(r.ReadSingle)
-                    v.i.Y = CSng(r.ReadSingle)
-                    v.IsBezier = r.ReadByte <> 0
-                    If v.IsBezier Then
-                        v.BezierHandle1.X = CSng(r.ReadSingle)
-                        v.BezierHandle1.Y = CSng(r.ReadSingle)
-                        v.BezierHandle2.X = CSng(r.ReadSingle)
-                        v.BezierHandle2.Y = CSng(r.ReadSingle)
-                        v.BezierDetail = CInt(r.ReadUInt16)
-                    End If
-                    currentPoly.Verts.Add(v)
+                Dim numShapes As UShort = CUShort(r.ReadUInt16)
+                ' numShapes - 1 widens to Integer, so a count of 0 gives an empty loop rather than
+                ' wrapping around.
+                For i As Integer = 0 To numShapes - 1
+                    Dim currentPoly As New Polygon
+                    currentPoly.Origin.X = CSng(r.ReadSingle)
+                    currentPoly.Origin.Y = CSng(r.ReadSingle)
+                    Dim numVerts As UShort = CUShort(r.ReadUInt16)
+                    For j As Integer = 0 To numVerts - 1
+                        Dim v As New Vert
+                        v.i.X = CSng(r.ReadSingle)
+                        v.i.Y = CSng(r.ReadSingle)
+                        v.IsBezier = r.ReadByte <> 0
+                        If v.IsBezier Then
+                            v.BezierHandle1.X = CSng(r.ReadSingle)
+                            v.BezierHandle1.Y = CSng(r.ReadSingle)
+                            v.BezierHandle2.X = CSng(r.ReadSingle)
+                            v.BezierHandle2.Y = CSng(r.ReadSingle)
+                            v.BezierDetail = CInt(r.ReadUInt16)
+                        End If
+                        currentPoly.Verts.Add(v)
+                    Next
+                    Me.Shapes.Add(currentPoly)
                 Next
-                Me.Shapes.Add(currentPoly)
-            Next
 
-            r.Close()
+            End Using
             Me.SelectedThing.Kind = ThingAtPointKind.Nothing
             Me.Refresh()
         End If

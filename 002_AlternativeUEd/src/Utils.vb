@@ -53,6 +53,7 @@ Friend Module Utils
         f.Multiselect = False
         f.DereferenceLinks = True
         f.CheckFileExists = True
+        If title <> "" Then f.Title = title
         If initialDir <> "" Then f.InitialDirectory = initialDir
         ' An empty string means the dialog was cancelled.
         If f.ShowDialog = DialogResult.OK Then Return f.FileName Else Return ""
@@ -61,6 +62,7 @@ Friend Module Utils
         Dim f As SaveFileDialog = New SaveFileDialog
         f.Filter = filter
         If fileName <> "" Then f.FileName = fileName
+        If title <> "" Then f.Title = title
         If initialDir <> "" Then f.InitialDirectory = initialDir
         If f.ShowDialog = DialogResult.OK Then Return f.FileName Else Return ""
     End Function

@@ -42,9 +42,9 @@ Public Class ViewportForm
     End Function
 
     Public Sub RefreshCamera()
-        ' Resize can fire before OpenCamera, hence the guard. Refresh sends Height - 50, while
-        ' open sends the full Height.
-        If IsCameraOpened Then UnDllLoader.Exec("CAMERA " & CameraRefreshKeyword() & " X=0 Y=0 XR=" & Width & " YR=" & (Height - 50) & " NAME=" & GetMyUniqueName)
+        ' Resize can fire before OpenCamera, hence the guard. Refresh sends the full size, as open
+        ' does.
+        If IsCameraOpened Then UnDllLoader.Exec("CAMERA " & CameraRefreshKeyword() & " X=0 Y=0 XR=" & Width & " YR=" & Height & " NAME=" & GetMyUniqueName)
     End Sub
 
     Public Sub CloseCamera()
