@@ -313,15 +313,15 @@ Public MustInherit Class BrushBuilder
     End Sub
 
     ''' <summary>
-    ''' Ends a polygon description.
-    ''' </summary>
-    ''' <summary>
     ''' Adds a new vertex at V to the polygon begun by PolyBegin.
     ''' </summary>
     Protected Sub Polyv(ByVal V As Vector)
         Polyi(Vertexv(V))
     End Sub
 
+    ''' <summary>
+    ''' Ends a polygon description.
+    ''' </summary>
     Protected Sub PolyEnd()
         ' So this method doesn't actually do anything. And that's fine ^_^.
     End Sub
