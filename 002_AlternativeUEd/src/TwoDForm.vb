@@ -707,27 +707,27 @@ LabelSideLoop:
             ' four handle Singles and a UInt16 detail. btnOpen_Click must read in the same order.
             Dim w As New System.IO.BinaryWriter(New System.IO.FileStream(Me.SaveDlg.FileName, System.IO.FileMode.Create))
 
-            w.Write(CSng(TwoDForm.GlobalOrigin.X))
-            w.Write(CSng(TwoDForm.GlobalOrigin.Y))
+            w.Write(TwoDForm.GlobalOrigin.X)
+            w.Write(TwoDForm.GlobalOrigin.Y)
 
             ' CUShort is a checked conversion, so more than 65535 shapes or vertices throws
             ' OverflowException.
             w.Write(CUShort(Me.Shapes.Count))
             For i As Integer = 0 To Me.Shapes.Count - 1
                 Dim currentPoly As Polygon = Me.Shapes(i)
-                w.Write(CSng(currentPoly.Origin.X))
-                w.Write(CSng(currentPoly.Origin.Y))
+                w.Write(currentPoly.Origin.X)
+                w.Write(currentPoly.Origin.Y)
                 w.Write(CUShort(currentPoly.Verts.Count))
                 For j As Integer = 0 To currentPoly.Verts.Count - 1
-                    w.Write(CSng(currentPoly.Verts(j).i.X))
-                    w.Write(CSng(currentPoly.Verts(j).i.Y))
+                    w.Write(currentPoly.Verts(j).i.X)
+                    w.Write(currentPoly.Verts(j).i.Y)
                     Dim bz As Boolean = currentPoly.Verts(j).IsBezier
                     w.Write(CByte(If(bz, 1, 0)))
                     If bz Then
-                        w.Write(CSng(currentPoly.Verts(j).BezierHandle1.X))
-                        w.Write(CSng(currentPoly.Verts(j).BezierHandle1.Y))
-                        w.Write(CSng(currentPoly.Verts(j).BezierHandle2.X))
-                        w.Write(CSng(currentPoly.Verts(j).BezierHandle2.Y))
+                        w.Write(currentPoly.Verts(j).BezierHandle1.X)
+                        w.Write(currentPoly.Verts(j).BezierHandle1.Y)
+                        w.Write(currentPoly.Verts(j).BezierHandle2.X)
+                        w.Write(currentPoly.Verts(j).BezierHandle2.Y)
                         w.Write(CUShort(currentPoly.Verts(j).BezierDetail))
                     End If
                 Next
@@ -745,27 +745,27 @@ LabelSideLoop:
                 ' only the shapes read so far.
                 Me.Shapes.Clear()
 
-                TwoDForm.GlobalOrigin.X = CSng(r.ReadSingle)
-                TwoDForm.GlobalOrigin.Y = CSng(r.ReadSingle)
+                TwoDForm.GlobalOrigin.X = r.ReadSingle
+                TwoDForm.GlobalOrigin.Y = r.ReadSingle
 
-                Dim numShapes As UShort = CUShort(r.ReadUInt16)
+                Dim numShapes As UShort = r.ReadUInt16
                 ' numShapes - 1 widens to Integer, so a count of 0 gives an empty loop rather than
                 ' wrapping around.
                 For i As Integer = 0 To numShapes - 1
                     Dim currentPoly As New Polygon
-                    currentPoly.Origin.X = CSng(r.ReadSingle)
-                    currentPoly.Origin.Y = CSng(r.ReadSingle)
-                    Dim numVerts As UShort = CUShort(r.ReadUInt16)
+                    currentPoly.Origin.X = r.ReadSingle
+                    currentPoly.Origin.Y = r.ReadSingle
+                    Dim numVerts As UShort = r.ReadUInt16
                     For j As Integer = 0 To numVerts - 1
                         Dim v As New Vert
-                        v.i.X = CSng(r.ReadSingle)
-                        v.i.Y = CSng(r.ReadSingle)
+                        v.i.X = r.ReadSingle
+                        v.i.Y = r.ReadSingle
                         v.IsBezier = r.ReadByte <> 0
                         If v.IsBezier Then
-                            v.BezierHandle1.X = CSng(r.ReadSingle)
-                            v.BezierHandle1.Y = CSng(r.ReadSingle)
-                            v.BezierHandle2.X = CSng(r.ReadSingle)
-                            v.BezierHandle2.Y = CSng(r.ReadSingle)
+                            v.BezierHandle1.X = r.ReadSingle
+                            v.BezierHandle1.Y = r.ReadSingle
+                            v.BezierHandle2.X = r.ReadSingle
+                            v.BezierHandle2.Y = r.ReadSingle
                             v.BezierDetail = CInt(r.ReadUInt16)
                         End If
                         currentPoly.Verts.Add(v)
