@@ -39,9 +39,9 @@ Public Class FourViewports
     ''' </summary>
     Public Sub OpenCameras()
         lefttopCam = New ViewportForm
-        lefttopCam.REN = 13
-        ' Clears the 256 bit of FLAGS. The left-bottom view is the only one that keeps that bit.
-        lefttopCam.FLAGS = lefttopCam.FLAGS And Not 256
+        lefttopCam.REN = REN_ORTHXY
+        ' Clears SHOW_MENU from FLAGS. The left-bottom view is the only one that keeps that bit.
+        lefttopCam.FLAGS = lefttopCam.FLAGS And Not SHOW_MENU
         ' A top-level form cannot be given a parent control, so this must come before the Parent
         ' assignment.
         lefttopCam.TopLevel = False
@@ -51,8 +51,8 @@ Public Class FourViewports
         lefttopCam.Show()
         lefttopCam.OpenCamera()
         righttopCam = New ViewportForm
-        righttopCam.REN = 14
-        righttopCam.FLAGS = righttopCam.FLAGS And Not 256
+        righttopCam.REN = REN_ORTHXZ
+        righttopCam.FLAGS = righttopCam.FLAGS And Not SHOW_MENU
         righttopCam.TopLevel = False
         righttopCam.Location = Point.Empty
         righttopCam.Parent = SplitContainer3.Panel1
@@ -60,7 +60,7 @@ Public Class FourViewports
         righttopCam.Show()
         righttopCam.OpenCamera()
         leftbottomCam = New ViewportForm
-        leftbottomCam.REN = 5
+        leftbottomCam.REN = REN_DYNLIGHT
         leftbottomCam.TopLevel = False
         leftbottomCam.Location = Point.Empty
         leftbottomCam.Parent = SplitContainer2.Panel2
@@ -68,8 +68,8 @@ Public Class FourViewports
         leftbottomCam.Show()
         leftbottomCam.OpenCamera()
         rightbottomCam = New ViewportForm
-        rightbottomCam.REN = 15
-        rightbottomCam.FLAGS = rightbottomCam.FLAGS And Not 256
+        rightbottomCam.REN = REN_ORTHYZ
+        rightbottomCam.FLAGS = rightbottomCam.FLAGS And Not SHOW_MENU
         rightbottomCam.TopLevel = False
         rightbottomCam.Location = Point.Empty
         rightbottomCam.Parent = SplitContainer3.Panel2

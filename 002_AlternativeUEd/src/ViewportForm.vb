@@ -5,7 +5,7 @@ Public Class ViewportForm
     ''' Sent as they are in the CAMERA command; changes take effect only on the next OpenCamera.
     ''' </summary>
     Public FLAGS As Integer = 1881
-    Public REN As Integer = 5
+    Public REN As Integer = REN_DYNLIGHT
 
     Private IsCameraOpened As Boolean = False
 
