@@ -29,7 +29,7 @@ Friend Class TwoDBrushBuilder
 	''' </summary>
 	Private Sub BuildFlatSurface(zPosition As Single, facingUp As Boolean, isSheet As Boolean, Optional itemName As String = "")
 		For Each poly In Shapes
-			PolyBegin(If(facingUp, 1, -1), itemName, If(isSheet, 8, 0))
+			PolyBegin(If(facingUp, 1, -1), itemName, If(isSheet, PF_NOTSOLID, 0))
 			For Each pv As ProcessedVert In poly.Verts
 				Polyv(Vect(pv.Vert.X, pv.Vert.Y, zPosition))
 			Next
