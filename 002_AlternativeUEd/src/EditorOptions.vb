@@ -26,19 +26,19 @@ Public Class EditorOptions
             If tag.StartsWith("setting:") Then
                 ' Strips the 8 characters of "setting:". Radio tags then hold "key=value", e.g.
                 ' "viewports=one".
-                Dim tag2 As String = tag.Substring(8)
+                Dim settingName As String = tag.Substring(8)
                 If TypeOf cl(i) Is CheckBox Then
-                    EdSettings.Settings.SetBool(tag2, CType(cl(i), CheckBox).Checked)
+                    EdSettings.Settings.SetBool(settingName, CType(cl(i), CheckBox).Checked)
                 ElseIf TypeOf cl(i) Is RadioButton Then
                     ' Only the checked button of a group writes, so the key gets that button's
                     ' value. With none checked, the stored value is left as it is.
                     If CType(cl(i), RadioButton).Checked Then
-                        Dim tag3 As String = tag2.Substring(tag2.IndexOf("=") + 1)
-                        tag2 = tag2.Substring(0, tag2.IndexOf("="))
-                        EdSettings.Settings.SetProp(tag2, tag3)
+                        Dim settingValue As String = settingName.Substring(settingName.IndexOf("=") + 1)
+                        settingName = settingName.Substring(0, settingName.IndexOf("="))
+                        EdSettings.Settings.SetProp(settingName, settingValue)
                     End If
                 ElseIf TypeOf cl(i) Is TextBox Then
-                    EdSettings.Settings.SetProp(tag2, CType(cl(i), TextBox).Text)
+                    EdSettings.Settings.SetProp(settingName, CType(cl(i), TextBox).Text)
                 End If
             End If
         Next
@@ -55,21 +55,21 @@ Public Class EditorOptions
         For i As Integer = 0 To cl.Count - 1
             Dim tag As String = Utils.ObjToString(cl(i).Tag)
             If tag.StartsWith("setting:") Then
-                Dim tag2 As String = tag.Substring(8)
-                Dim tag3 As String = ""
-                If tag2.Contains("=") Then
-                    tag3 = tag2.Substring(tag2.IndexOf("=") + 1)
-                    tag2 = tag2.Substring(0, tag2.IndexOf("="))
+                Dim settingName As String = tag.Substring(8)
+                Dim settingValue As String = ""
+                If settingName.Contains("=") Then
+                    settingValue = settingName.Substring(settingName.IndexOf("=") + 1)
+                    settingName = settingName.Substring(0, settingName.IndexOf("="))
                 End If
                 If TypeOf cl(i) Is CheckBox Then
-                    CType(cl(i), CheckBox).Checked = EdSettings.Settings.GetBool(tag2)
+                    CType(cl(i), CheckBox).Checked = EdSettings.Settings.GetBool(settingName)
                 ElseIf TypeOf cl(i) Is RadioButton Then
                     ' When no button matches the stored value, the designer default stays checked.
-                    If tag3 = EdSettings.Settings.GetProp(tag2, "") Then
+                    If settingValue = EdSettings.Settings.GetProp(settingName, "") Then
                         CType(cl(i), RadioButton).Checked = True
                     End If
                 ElseIf TypeOf cl(i) Is TextBox Then
-                    CType(cl(i), TextBox).Text = EdSettings.Settings.GetProp(tag2, "")
+                    CType(cl(i), TextBox).Text = EdSettings.Settings.GetProp(settingName, "")
                 End If
             End If
         Next
