@@ -2,8 +2,7 @@ Public Class ProcessedPolygon
 	Public Verts As New List(Of ProcessedVert)
 
 	Public Function GetVert(index As Integer) As ProcessedVert
-		Dim i As Integer = Wrap(index)
-		Return Verts(i)
+		Return Verts(Wrap(index))
 	End Function
 
 	''' <summary>
