@@ -43,7 +43,7 @@ Friend NotInheritable Class PCXReader
             Dim width As Integer = (xmax - xmin) + 1 '319 - 0 + 1 = 320
             Dim height As Integer = (ymax - ymin) + 1
 
-            Dim bytes_per_line As UShort = CUShort(colorplanes) * CUShort(bytesperline)
+            Dim bytes_per_line As UShort = CUShort(colorplanes) * bytesperline
             ' Lines can be longer than width for padding, and those extra bytes are dropped when
             ' copied.
             If bytes_per_line < width Then Throw New Exception("Bad bytes per line.")
