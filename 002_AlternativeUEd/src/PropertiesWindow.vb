@@ -262,7 +262,7 @@ Public Class PropertiesWindow
         Else
             ActorPropKw &= " CATEGORY=" & cmbCategory.SelectedItem
         End If
-        PropList = ParseProperties(UnDllLoader.GetProp(("Actor"), ActorPropKw))
+        PropList = ParseProperties(UnDllLoader.GetProp("Actor", ActorPropKw))
         RefreshListView()
     End Sub
 
