@@ -6,7 +6,7 @@ Public Class PolyWindow
     ''' <summary>
     ''' 1/√2 ≈ 0.7071 is both cos 45° and sin 45°. It is formatted once for the rotation commands.
     ''' </summary>
-    ReadOnly Sqr2 As String = NumToStr(1 / Math.Sqrt(2))
+    ReadOnly InvSqr2 As String = NumToStr(1 / Math.Sqrt(2))
     Private WithEvents MainWindowRef As SingleWindowInterface = My.Forms.SingleWindowInterface
 
     Sub New()
@@ -215,11 +215,11 @@ Public Class PolyWindow
     Private Sub btnRotPlus45_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRotPlus45.Click
         ' This is a rotation matrix with UU = VV = cos and UV, VU = ±sin. The +45 and -45 commands
         ' differ only in which off-diagonal term is negative.
-        UnDllLoader.Exec("POLY TEXMULT UU=" & Sqr2 & " VV=" & Sqr2 & " UV=" & Sqr2 & " VU=-" & Sqr2)
+        UnDllLoader.Exec("POLY TEXMULT UU=" & InvSqr2 & " VV=" & InvSqr2 & " UV=" & InvSqr2 & " VU=-" & InvSqr2)
     End Sub
 
     Private Sub btnRotMinus45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRotMinus45.Click
-        UnDllLoader.Exec("POLY TEXMULT UU=" & Sqr2 & " VV=" & Sqr2 & " UV=-" & Sqr2 & " VU=" & Sqr2)
+        UnDllLoader.Exec("POLY TEXMULT UU=" & InvSqr2 & " VV=" & InvSqr2 & " UV=-" & InvSqr2 & " VU=" & InvSqr2)
     End Sub
 
     Private Sub btnRotPlus90_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRotPlus90.Click
