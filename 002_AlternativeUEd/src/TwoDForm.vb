@@ -24,14 +24,14 @@ Public Class TwoDForm
                 If Me.Verts(i).IsBezier Then
                     For j As Integer = 0 To Me.Verts(i).BezierDetail - 1
                         Dim p As PointF
-                        p = TwoDMath.Bezier(Me.Verts(i).i, Me.Verts(Me.Wrap(i + 1)).i, Me.Verts(i).BezierHandle1, Me.Verts(i).BezierHandle2, j / Me.Verts(i).BezierDetail)
+                        p = TwoDMath.Bezier(Me.Verts(i).Position, Me.Verts(Me.Wrap(i + 1)).Position, Me.Verts(i).BezierHandle1, Me.Verts(i).BezierHandle2, j / Me.Verts(i).BezierDetail)
                         p = TwoDMath.AddPoint(p, Me.Origin)
                         p = TwoDMath.SubtractPoint(p, TwoDForm.GlobalOrigin)
                         r.Verts.Add(p)
                     Next
                 Else
                     Dim p As PointF
-                    p = Me.Verts(i).i
+                    p = Me.Verts(i).Position
                     p = TwoDMath.AddPoint(p, Me.Origin)
                     p = TwoDMath.SubtractPoint(p, TwoDForm.GlobalOrigin)
                     r.Verts.Add(p)
@@ -46,7 +46,7 @@ Public Class TwoDForm
             Dim r As PointF
             r = New PointF(0, 0)
             For i As Integer = 0 To Me.Verts.Count - 1
-                r = TwoDMath.AddPoint(r, Me.Verts(i).i)
+                r = TwoDMath.AddPoint(r, Me.Verts(i).Position)
             Next
             r.X = r.X / Me.Verts.Count
             r.Y = r.Y / Me.Verts.Count
@@ -71,7 +71,7 @@ Public Class TwoDForm
     ''' Handle2 near the next one. All fields are in the owning polygon's local coordinates.
     ''' </summary>
     Class Vert
-        Public i As PointF
+        Public Position As PointF
         Public IsBezier As Boolean
         Public BezierHandle1 As PointF
         Public BezierHandle2 As PointF
@@ -82,7 +82,7 @@ Public Class TwoDForm
         ''' </summary>
         Public Shared Widening Operator CType(ByVal input As PointF) As Vert
             Dim r As New Vert
-            r.i = input
+            r.Position = input
             Return r
         End Operator
         Public Function Clone() As Vert
@@ -176,8 +176,8 @@ Public Class TwoDForm
     ''' </summary>
     Sub SplitSide(ByVal shape As Integer, ByVal side As Integer)
         Dim s As Polygon = Me.Shapes(shape)
-        Dim i1 As PointF = s.Verts(side).i
-        Dim i2 As PointF = s.Verts((side + 1) Mod s.Verts.Count).i
+        Dim i1 As PointF = s.Verts(side).Position
+        Dim i2 As PointF = s.Verts((side + 1) Mod s.Verts.Count).Position
         Dim avg As PointF
         avg.X = CSng(Grid((i1.X + i2.X) / 2, Me.GridSize))
         avg.Y = CSng(Grid((i1.Y + i2.Y) / 2, Me.GridSize))
@@ -302,8 +302,8 @@ Public Class TwoDForm
         For i As Integer = 0 To Me.Shapes.Count - 1
             Dim s As Polygon = Me.Shapes(i)
             For j As Integer = 0 To s.Verts.Count - 1
-                Dim v1 As PointF = Me.CoordsToScreen(TwoDMath.AddPoint(s.Verts(j).i, s.Origin))
-                Dim v2 As PointF = Me.CoordsToScreen(TwoDMath.AddPoint(s.Verts((j + 1) Mod s.Verts.Count).i, s.Origin))
+                Dim v1 As PointF = Me.CoordsToScreen(TwoDMath.AddPoint(s.Verts(j).Position, s.Origin))
+                Dim v2 As PointF = Me.CoordsToScreen(TwoDMath.AddPoint(s.Verts((j + 1) Mod s.Verts.Count).Position, s.Origin))
 
                 Dim selected As Boolean = (Me.SelectedThing.Kind = ThingAtPointKind.Vertex Or Me.SelectedThing.Kind = ThingAtPointKind.BezierHandle) And Me.SelectedThing.ShapeNum = i And Me.SelectedThing.VertNum = j
                 Dim c As Pen = If(selected, vertex2, vertex1)
@@ -385,7 +385,7 @@ Public Class TwoDForm
                 Dim s As Polygon = Me.Shapes(i)
                 For j As Integer = 0 To s.Verts.Count - 1
                     r.VertNum = j
-                    If Near(pt, TwoDMath.AddPoint(s.Verts(j).i, s.Origin)) Then
+                    If Near(pt, TwoDMath.AddPoint(s.Verts(j).Position, s.Origin)) Then
                         r.Kind = ThingAtPointKind.Vertex
                         Return r
                     ElseIf s.Verts(j).IsBezier Then
@@ -637,7 +637,7 @@ LabelSideLoop:
             Me.MouseDraggingStuff = True
             Me.MouseInitialPos = e.Location
             If Me.SelectedThing.Kind = ThingAtPointKind.Vertex Then
-                Me.ObjectInitialPos = Me.SelectedShape.Verts(Me.SelectedThing.VertNum).i
+                Me.ObjectInitialPos = Me.SelectedShape.Verts(Me.SelectedThing.VertNum).Position
             ElseIf Me.SelectedThing.Kind = ThingAtPointKind.BezierHandle Then
                 If Me.SelectedThing.BezierHandleNum = 1 Then
                     Me.ObjectInitialPos = Me.SelectedShape.Verts(Me.SelectedThing.VertNum).BezierHandle1
@@ -674,7 +674,7 @@ LabelSideLoop:
                 newPos.X = CSng(Grid(newPos.X, Me.GridSize))
                 newPos.Y = CSng(Grid(newPos.Y, Me.GridSize))
                 If Me.SelectedThing.Kind = ThingAtPointKind.Vertex Then
-                    Me.SelectedShape.Verts(Me.SelectedThing.VertNum).i = newPos
+                    Me.SelectedShape.Verts(Me.SelectedThing.VertNum).Position = newPos
                 ElseIf Me.SelectedThing.Kind = ThingAtPointKind.BezierHandle Then
                     If Me.SelectedThing.BezierHandleNum = 1 Then
                         Me.SelectedShape.Verts(Me.SelectedThing.VertNum).BezierHandle1 = newPos
@@ -719,8 +719,8 @@ LabelSideLoop:
                 w.Write(currentPoly.Origin.Y)
                 w.Write(CUShort(currentPoly.Verts.Count))
                 For j As Integer = 0 To currentPoly.Verts.Count - 1
-                    w.Write(currentPoly.Verts(j).i.X)
-                    w.Write(currentPoly.Verts(j).i.Y)
+                    w.Write(currentPoly.Verts(j).Position.X)
+                    w.Write(currentPoly.Verts(j).Position.Y)
                     Dim bz As Boolean = currentPoly.Verts(j).IsBezier
                     w.Write(CByte(If(bz, 1, 0)))
                     If bz Then
@@ -758,8 +758,8 @@ LabelSideLoop:
                     Dim numVerts As UShort = r.ReadUInt16
                     For j As Integer = 0 To numVerts - 1
                         Dim v As New Vert
-                        v.i.X = r.ReadSingle
-                        v.i.Y = r.ReadSingle
+                        v.Position.X = r.ReadSingle
+                        v.Position.Y = r.ReadSingle
                         v.IsBezier = r.ReadByte <> 0
                         If v.IsBezier Then
                             v.BezierHandle1.X = r.ReadSingle
@@ -807,8 +807,8 @@ LabelSideLoop:
                 vert.BezierDetail = 6
                 ' The handles start at one third and two thirds along the straight side, so the
                 ' new curve first matches the line.
-                vert.BezierHandle1 = TwoDMath.Lerp(vert.i, Me.SelectedShape.Verts(Me.SelectedShape.Wrap(Me.SelectedThing.VertNum + 1)).i, 1 / 3)
-                vert.BezierHandle2 = TwoDMath.Lerp(vert.i, Me.SelectedShape.Verts(Me.SelectedShape.Wrap(Me.SelectedThing.VertNum + 1)).i, 2 / 3)
+                vert.BezierHandle1 = TwoDMath.Lerp(vert.Position, Me.SelectedShape.Verts(Me.SelectedShape.Wrap(Me.SelectedThing.VertNum + 1)).Position, 1 / 3)
+                vert.BezierHandle2 = TwoDMath.Lerp(vert.Position, Me.SelectedShape.Verts(Me.SelectedShape.Wrap(Me.SelectedThing.VertNum + 1)).Position, 2 / 3)
                 Me.UpdateBezierDetailComboBox()
                 Me.Refresh()
             End If
@@ -888,7 +888,7 @@ LabelSideLoop:
         For Each s As Polygon In Me.Shapes
             s.Origin = TwoDMath.MultiplyPoint(s.Origin, multiplier)
             For Each v As Vert In s.Verts
-                v.i = TwoDMath.MultiplyPoint(v.i, multiplier)
+                v.Position = TwoDMath.MultiplyPoint(v.Position, multiplier)
                 v.BezierHandle1 = TwoDMath.MultiplyPoint(v.BezierHandle1, multiplier)
                 v.BezierHandle2 = TwoDMath.MultiplyPoint(v.BezierHandle2, multiplier)
             Next
@@ -898,7 +898,7 @@ LabelSideLoop:
         For Each s As Polygon In Me.Shapes
             s.Origin = TwoDMath.TransformPoint(s.Origin, xx, yy, xy, yx)
             For Each v As Vert In s.Verts
-                v.i = TwoDMath.TransformPoint(v.i, xx, yy, xy, yx)
+                v.Position = TwoDMath.TransformPoint(v.Position, xx, yy, xy, yx)
                 v.BezierHandle1 = TwoDMath.TransformPoint(v.BezierHandle1, xx, yy, xy, yx)
                 v.BezierHandle2 = TwoDMath.TransformPoint(v.BezierHandle2, xx, yy, xy, yx)
             Next
