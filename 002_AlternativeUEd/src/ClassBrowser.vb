@@ -160,11 +160,11 @@ Public Class ClassBrowser
     End Sub
 
     Private Sub SetByNameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetByNameToolStripMenuItem.Click
-        Dim class1 As String = InputBox("Set class:")
+        Dim className As String = InputBox("Set class:")
         ' InputBox returns "" on Cancel too. Unlike SetClass, this skips the existence check and
         ' leaves tbCurrentClass unchanged.
-        If class1 = "" Then Exit Sub
-        EdModule.UnrW.SetCurrentClass(class1)
+        If className = "" Then Exit Sub
+        EdModule.UnrW.SetCurrentClass(className)
     End Sub
 
     Private Sub cbActorClassesOnly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbActorClassesOnly.Click
