@@ -95,7 +95,7 @@ Public Class MusicBrowser
         If lbSongs.SelectedItems.Count = 1 Then
             Dim name As String = CStr(lbSongs.SelectedItem)
             Dim prop As String
-            Dim ext As String = name
+            Dim fileName As String = name
             ' Only the second syntax asks the engine for the file type, which becomes the default
             ' extension: song "Intro" with type "it" gives "Intro.it". With the first syntax the
             ' default is the bare name.
@@ -103,11 +103,11 @@ Public Class MusicBrowser
                 prop = UnDllLoader.GetProp("Music", _
                                            "FileType Package=" & Quotes(name) & " Name=" & Quotes(name))
                 If prop <> "" Then
-                    ext = ext & "." & prop
+                    fileName = fileName & "." & prop
                 End If
             End If
 
-            Dim path As String = ShowSaveDialog(filter, title, "", ext)
+            Dim path As String = ShowSaveDialog(filter, title, "", fileName)
             If path <> "" Then
                 If Is0867() Then
                     UnDllLoader.Exec("MUSIC EXPORT FILE=" & Quotes(path) & _
