@@ -114,7 +114,7 @@ Public Class TextureBrowser
         Dim camHWnd As String = CStr(TexturePanel.Handle.ToInt32()) ' VSCROLL parameter is in cam.misc2
         Dim camTexSize As String = CStr(TextureSize())
         Dim camVScroll As String = CStr(scroll)
-        Const camRen As String = "17"
+        Dim camRen As String = CStr(REN_TEXBROWSER)
         '
         Dim strPackage As String = Quotes(CType(cmbPackage.SelectedItem, String))
         Dim strFamily As String

@@ -19,7 +19,7 @@ Public Class TextureProperties
         End If
         Exec("CAMERA OPEN TEXTURE=" & Quotes(Texture) & _
              " NAME=TexPropCam X=0 Y=0 XR=" & NumToStr(w * v) & _
-             " YR=" & NumToStr(h * v) & " REN=" & 16 & _
+             " YR=" & NumToStr(h * v) & " REN=" & REN_TEXVIEW & _
              " FLAGS=" & 57856 & " HWND=" & pHolder.Handle.ToInt32)
         tbTexture.Text = Texture
         tbSize.Text = w & "x" & h
