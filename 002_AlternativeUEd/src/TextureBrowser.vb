@@ -117,13 +117,9 @@ Public Class TextureBrowser
         Dim camRen As String = CStr(REN_TEXBROWSER)
         '
         Dim strPackage As String = Quotes(CType(cmbPackage.SelectedItem, String))
-        Dim strFamily As String
-        Dim strSet As String
         Dim strGroup As String = Quotes(CType(cmbGroup.SelectedItem, String))
-        strFamily = strPackage
-        strSet = strPackage
 
-        UnDllLoader.Exec("CAMERA " + camText + " X=0 Y=0 XR=" + camXR + " YR=" + camYR + " FLAGS=" + camFlags + " " + "HWND=" + camHWnd + " MISC1=" + camTexSize + " MISC2=" + camVScroll + " REN=" + camRen + " NAME=" + camName + " PACKAGE=" + strPackage + " GROUP=" + strGroup + " FAMILY=" + strFamily + " SET=" + strSet)
+        UnDllLoader.Exec("CAMERA " + camText + " X=0 Y=0 XR=" + camXR + " YR=" + camYR + " FLAGS=" + camFlags + " " + "HWND=" + camHWnd + " MISC1=" + camTexSize + " MISC2=" + camVScroll + " REN=" + camRen + " NAME=" + camName + " PACKAGE=" + strPackage + " GROUP=" + strGroup + " FAMILY=" + strPackage + " SET=" + strPackage)
         ' This is set only after a command has been sent, so the first draw after Load is always
         ' OPEN.
         isCameraOpen = True
