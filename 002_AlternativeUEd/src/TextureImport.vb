@@ -111,8 +111,7 @@ Public Class TextureImport
     Public Sub ShowAddFileDialog()
         If OpenTextureDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
             For i = 0 To OpenTextureDlg.FileNames.GetUpperBound(0)
-                Dim f = OpenTextureDlg.FileNames(i)
-                AddFile(f)
+                AddFile(OpenTextureDlg.FileNames(i))
             Next
         End If
     End Sub
@@ -195,8 +194,7 @@ Public Class TextureImport
         ' Each removal shifts the later indices, so the first selected index is read again on
         ' every pass. The loop ends when nothing is selected.
         While lbFiles.SelectedItems.Count > 0
-            Dim num = lbFiles.SelectedIndices(0)
-            RemoveFile(num)
+            RemoveFile(lbFiles.SelectedIndices(0))
         End While
     End Sub
 
