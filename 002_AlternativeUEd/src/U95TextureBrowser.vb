@@ -47,9 +47,7 @@ Public Class U95TextureBrowser
 
         If Me.lvTextures.SelectedItems.Count = 1 Then
             Dim item As String = Me.lvTextures.SelectedItems(0).Text
-            Dim DlgResult As DialogResult
-            DlgResult = Me.ExportDlg.ShowDialog()
-            If DlgResult = Windows.Forms.DialogResult.OK Then
+            If Me.ExportDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                 UnDllLoader.Exec("RES EXPORT TYPE=TEXTURE FILE=" + Quotes(Me.ExportDlg.FileName) + " NAME=" + Quotes(item))
             End If
@@ -60,9 +58,7 @@ Public Class U95TextureBrowser
 
         If Me.lvTextures.SelectedItems.Count = 1 Then
             Dim item As String = Me.lvTextures.SelectedItems(0).Text
-            Dim DlgResult As DialogResult
-            DlgResult = MessageBox.Show("Delete texture: " + item + "?", "Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
-            If DlgResult = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show("Delete texture: " + item + "?", "Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
 
                 UnDllLoader.Exec("RES KILL TYPE=TEXTURE NAME=" + Quotes(item))
                 ' Rebuilt so the deleted name no longer shows.
