@@ -8,18 +8,17 @@ Public Class TextureProperties
         If i = -1 Then Exit Sub
         Dim w As Integer = CInt(res.Substring(0, i))
         Dim h As Integer = CInt(res.Substring(i + 1))
-        Dim f As Object = cmbZoom.SelectedItem
-        Dim v As Double
-        If f Is Nothing Then
-            v = 1
+        Dim zoom As Double
+        If cmbZoom.SelectedItem Is Nothing Then
+            zoom = 1
         Else
             ' Val stops at "%", so "50%" gives 0.5 and a 256x128 texture opens as 128x64. With no
             ' selection the zoom is 1.
-            v = Val(cmbZoom.SelectedItem) / 100
+            zoom = Val(cmbZoom.SelectedItem) / 100
         End If
         Exec("CAMERA OPEN TEXTURE=" & Quotes(Texture) & _
-             " NAME=TexPropCam X=0 Y=0 XR=" & NumToStr(w * v) & _
-             " YR=" & NumToStr(h * v) & " REN=" & REN_TEXVIEW & _
+             " NAME=TexPropCam X=0 Y=0 XR=" & NumToStr(w * zoom) & _
+             " YR=" & NumToStr(h * zoom) & " REN=" & REN_TEXVIEW & _
              " FLAGS=" & 57856 & " HWND=" & pHolder.Handle.ToInt32)
         tbTexture.Text = Texture
         tbSize.Text = w & "x" & h
