@@ -23,7 +23,7 @@ Public Class MeshImport
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
-        Dim strLongMapname As String
+        Dim strMeshMapName As String
         Dim i, j As Integer
 
         'Import mesh
@@ -55,18 +55,18 @@ Public Class MeshImport
         Next
 
         ' NEW must run before SCALE and SETTEXTURE, because those address the map by this name.
-        strLongMapname = tbMeshspriteName.Text
+        strMeshMapName = tbMeshspriteName.Text
 
         'And OR flags 
-        Call MeshMapCommand("NEW", strLongMapname, "MESH=" & Quotes(tbMeshName.Text) & " AND=" & nuAnd.Value & " OR=" & nuOr.Value)
+        Call MeshMapCommand("NEW", strMeshMapName, "MESH=" & Quotes(tbMeshName.Text) & " AND=" & nuAnd.Value & " OR=" & nuOr.Value)
 
         'Scale the meshmap
-        Call MeshMapCommand("SCALE", strLongMapname, "X=" & NumToStr(nuScaleX.Value) & " Y=" & NumToStr(nuScaleY.Value) & " Z=" & NumToStr(nuScaleZ.Value))
+        Call MeshMapCommand("SCALE", strMeshMapName, "X=" & NumToStr(nuScaleX.Value) & " Y=" & NumToStr(nuScaleY.Value) & " Z=" & NumToStr(nuScaleZ.Value))
 
         'Replace textures
         For i = 0 To dgvTextures.Rows.Count - 1
             If Not dgvTextures.Rows.Item(i).IsNewRow Then
-                MeshMapCommand("SETTEXTURE", strLongMapname, "NUM=" & dgvTextures.Rows(i).Cells(0).Value & " TEXTURE=" & Quotes(dgvTextures.Rows(i).Cells(1).Value))
+                MeshMapCommand("SETTEXTURE", strMeshMapName, "NUM=" & dgvTextures.Rows(i).Cells(0).Value & " TEXTURE=" & Quotes(dgvTextures.Rows(i).Cells(1).Value))
             End If
         Next
 
