@@ -64,7 +64,7 @@ Public Module UnClassTree
                 Dim line As String = classes(n)
 
                 'Construct the class
-                Dim puc As New UnClass
+                Dim child As New UnClass
                 If ClassGettingMethod = EClassGettingMethod.Unreal1995 Then
                     'If 1995 class getting method, break the string
                     'apart to names and IDs.
@@ -72,18 +72,18 @@ Public Module UnClassTree
                     ' The name is the last space-separated token and the ID the first; "12 Actor"
                     ' gives ID "12" and Name "Actor". A line with no space gives the same string
                     ' for both.
-                    puc.Name = parts(parts.GetUpperBound(0))
-                    puc.ID = parts(0)
+                    child.Name = parts(parts.GetUpperBound(0))
+                    child.ID = parts(0)
                 Else
                     'Otherwise we have no ID. Name is the name.
-                    puc.Name = line
+                    child.Name = line
                 End If
 
                 'Add our child to us
-                AddSubclass(puc)
+                AddSubclass(child)
 
                 'Generate subclasses on our child recursively
-                puc.GenerateSubclasses()
+                child.GenerateSubclasses()
             Next
         End Sub
 
