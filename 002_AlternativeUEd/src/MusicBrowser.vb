@@ -114,7 +114,7 @@ Public Class MusicBrowser
                                      " NAME=" & Quotes(name))
                 Else
                     ' The song is addressed with both package and name set to its name, as the
-                    ' import step below creates it.
+                    ' import above creates it.
                     UnDllLoader.Exec("OBJ EXPORT TYPE=Music " & _
                                      "Package=" & Quotes(name) & " Name=" & Quotes(name) & _
                                      " File=" & Quotes(path))

@@ -119,7 +119,7 @@ Public Class TextureBrowser
         Dim strPackage As String = Quotes(CType(cmbPackage.SelectedItem, String))
         Dim strGroup As String = Quotes(CType(cmbGroup.SelectedItem, String))
 
-        UnDllLoader.Exec("CAMERA " + camText + " X=0 Y=0 XR=" + camXR + " YR=" + camYR + " FLAGS=" + camFlags + " " + "HWND=" + camHWnd + " MISC1=" + camTexSize + " MISC2=" + camVScroll + " REN=" + camRen + " NAME=" + camName + " PACKAGE=" + strPackage + " GROUP=" + strGroup + " FAMILY=" + strPackage + " SET=" + strPackage)
+        UnDllLoader.Exec("CAMERA " + camText + " X=0 Y=0 XR=" + camXR + " YR=" + camYR + " FLAGS=" + camFlags + " HWND=" + camHWnd + " MISC1=" + camTexSize + " MISC2=" + camVScroll + " REN=" + camRen + " NAME=" + camName + " PACKAGE=" + strPackage + " GROUP=" + strGroup + " FAMILY=" + strPackage + " SET=" + strPackage)
         ' This is set only after a command has been sent, so the first draw after Load is always
         ' OPEN.
         isCameraOpen = True
