@@ -31,13 +31,13 @@ Partial Public Class SingleWindowInterface
     Public Sub RefreshBrushBuilders()
         flpBrushBuilders.Controls.Clear()
         For i As Integer = 0 To BrushBuilderLoader.BrushBuilders.Count - 1
-            Dim clrBB = BrushBuilderLoader.BrushBuilders(i)
+            Dim curBB = BrushBuilderLoader.BrushBuilders(i)
             Dim butBB As New Button()
             butBB.BackColor = Color.Gray
-            butBB.Image = CType(clrBB.Icon, System.Drawing.Image)
+            butBB.Image = curBB.Icon
             butBB.Margin = New System.Windows.Forms.Padding(0)
             butBB.Size = New System.Drawing.Size(37, 35)
-            MainToolTip.SetToolTip(butBB, clrBB.Name)
+            MainToolTip.SetToolTip(butBB, curBB.Name)
             ' The Tag holds the index into BrushBuilders that both handlers read back, so the
             ' buttons must be rebuilt whenever that list changes.
             butBB.Tag = i
