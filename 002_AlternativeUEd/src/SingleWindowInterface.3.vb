@@ -330,21 +330,21 @@ Partial Public Class SingleWindowInterface
         UnDllLoader.Exec("REND EXTRA3")
     End Sub
 
-    Private Sub Label1_Click(sender As Object, e As EventArgs) Handles lbMoverKey0.Click
+    Private Sub lbMoverKey0_Click(sender As Object, e As EventArgs) Handles lbMoverKey0.Click
         ' The labels and the mover menu items set the same four keys; key 0 here is the menu's
         ' base key.
         EdModule.UnrW.SetMoverKey(0)
     End Sub
 
-    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles lbMoverKey1.Click
+    Private Sub lbMoverKey1_Click(sender As Object, e As EventArgs) Handles lbMoverKey1.Click
         EdModule.UnrW.SetMoverKey(1)
     End Sub
 
-    Private Sub Label3_Click(sender As Object, e As EventArgs) Handles lbMoverKey2.Click
+    Private Sub lbMoverKey2_Click(sender As Object, e As EventArgs) Handles lbMoverKey2.Click
         EdModule.UnrW.SetMoverKey(2)
     End Sub
 
-    Private Sub Label4_Click(sender As Object, e As EventArgs) Handles lbMoverKey3.Click
+    Private Sub lbMoverKey3_Click(sender As Object, e As EventArgs) Handles lbMoverKey3.Click
         EdModule.UnrW.SetMoverKey(3)
     End Sub
     Private Sub ImageThreeStateSwitch1_StateChangedByUser(sender As Object, e As EventArgs) Handles ImageThreeStateSwitch1.StateChangedByUser
