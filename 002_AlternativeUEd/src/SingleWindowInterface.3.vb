@@ -172,20 +172,16 @@ Partial Public Class SingleWindowInterface
         EdModule.UnrW.PolysFromBrush()
     End Sub
 
-    ''' <summary>
-    ''' All three brush-type buttons pass 40 as the second argument. That is 8 + 32, the two values
-    ''' the nonsolid and semisolid buttons pass first; solid passes 0 for both.
-    ''' </summary>
     Private Sub btnBrushSolid_Click(sender As Object, e As EventArgs) Handles btnBrushSolid.Click
-        EdModule.UnrW.BrushSetFlags(0, 40)
+        EdModule.UnrW.BrushSetFlags(0, PF_NOTSOLID Or PF_SEMISOLID)
     End Sub
 
     Private Sub btnBrushSemisolid_Click(sender As Object, e As EventArgs) Handles btnBrushSemisolid.Click
-        EdModule.UnrW.BrushSetFlags(32, 40)
+        EdModule.UnrW.BrushSetFlags(PF_SEMISOLID, PF_NOTSOLID Or PF_SEMISOLID)
     End Sub
 
     Private Sub btnBrushNonsolid_Click(sender As Object, e As EventArgs) Handles btnBrushNonsolid.Click
-        EdModule.UnrW.BrushSetFlags(8, 40)
+        EdModule.UnrW.BrushSetFlags(PF_NOTSOLID, PF_NOTSOLID Or PF_SEMISOLID)
     End Sub
 
     Private Sub btnSetBrushGroup_Click(sender As Object, e As EventArgs) Handles btnSetBrushGroup.Click
