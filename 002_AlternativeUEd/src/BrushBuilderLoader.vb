@@ -18,16 +18,16 @@ Module BrushBuilderLoader
 
     Public Sub LoadBuilders()
         BrushBuilders.Clear()
-        Dim d As String, base As String, f As String, files() As String
-        d = InMyDir("BrushBuilders")
-        base = Path.Combine(d, "StandardBuilders.dll")
-        f = Path.Combine(d, "BrushBuilderBase.dll")
+        Dim builderDir As String, standardDll As String, baseDll As String, files() As String
+        builderDir = InMyDir("BrushBuilders")
+        standardDll = Path.Combine(builderDir, "StandardBuilders.dll")
+        baseDll = Path.Combine(builderDir, "BrushBuilderBase.dll")
         ' Added first so its builders lead the list; the loop below skips it and the base library.
-        AddFile(base)
-        files = Directory.GetFiles(d, "*.dll")
-        Dim o As String
-        For Each o In files
-            If o <> base And o <> f Then AddFile(o)
+        AddFile(standardDll)
+        files = Directory.GetFiles(builderDir, "*.dll")
+        Dim dll As String
+        For Each dll In files
+            If dll <> standardDll And dll <> baseDll Then AddFile(dll)
         Next
     End Sub
 End Module
