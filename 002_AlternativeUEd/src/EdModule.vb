@@ -97,15 +97,15 @@ Public Module EdModule
         My.Forms.SingleWindowInterface.RefreshStatusBar()
     End Sub
 
-    Private h As Integer
+    Private macroCounter As Integer
 
     ''' <summary>
     ''' The first call returns "Macro0", then "Macro1" and so on. The counter is not stored, so
     ''' names start over at each run.
     ''' </summary>
     Function GetUniqueMacroName() As String
-        h = h + 1
-        Return "Macro" & h - 1
+        macroCounter = macroCounter + 1
+        Return "Macro" & macroCounter - 1
     End Function
 
     Sub SetBrush(ByVal t3d As String)
