@@ -175,15 +175,15 @@ Public Class BrushBuilderPropertiesAsync
 
     Private Sub TextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         Dim tb As TextBox = CType(sender, TextBox)
-        Dim nextIndex, prevIndex As Integer
+        Dim rowIndex As Integer
 
         If e.KeyCode = Keys.Down Then
-            nextIndex = textboxes.IndexOf(tb)
+            rowIndex = textboxes.IndexOf(tb)
             ' Arrow keys move between rows and stop at the first and last row.
-            If nextIndex < textboxes.Count - 1 Then textboxes(nextIndex + 1).Focus()
+            If rowIndex < textboxes.Count - 1 Then textboxes(rowIndex + 1).Focus()
         ElseIf e.KeyCode = Keys.Up Then
-            prevIndex = textboxes.IndexOf(tb)
-            If prevIndex > 0 Then textboxes(prevIndex - 1).Focus()
+            rowIndex = textboxes.IndexOf(tb)
+            If rowIndex > 0 Then textboxes(rowIndex - 1).Focus()
         ElseIf e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Then
             ' Enum boxes are unaffected here, because their text is never "true" or "false".
             If IsTextBoxBool(tb) Then SwitchTextBoxBool(tb)
