@@ -92,7 +92,7 @@ Public Module EdModule
     Sub MapChanged(ByVal file As String)
         ' Storing the path here lets the next startup reopen this map when "startup lastmap" is
         ' on.
-        EdSettings.settings.SetProp("startup lastmappath", file)
+        EdSettings.Settings.SetProp("startup lastmappath", file)
         UnClassTree.GenerateTree()
         My.Forms.SingleWindowInterface.RefreshStatusBar()
     End Sub
@@ -111,7 +111,7 @@ Public Module EdModule
     Sub SetBrush(ByVal t3d As String)
         UnrW.BrushSet(t3d)
         ' When this setting is on, the editor switches to camera move after each build.
-        If EdSettings.settings.GetBool("editing cameramove on brushbuild") Then UnrW.SetMode(EMode.CameraMove)
+        If EdSettings.Settings.GetBool("editing cameramove on brushbuild") Then UnrW.SetMode(EMode.CameraMove)
     End Sub
 
     Public Structure U95Resource
@@ -127,7 +127,7 @@ Public Module EdModule
     '  - The Brush Builders
     Sub Init1(ByVal callbackWindow As Form)
         ' Settings load first, because later steps and Init2 read them.
-        EdSettings.settings.Load()
+        EdSettings.Settings.Load()
         ' The DLL must be loaded before Init and Exec can call into it.
         UnDllLoader.LoadDLL()
         BrushBuilderLoader.LoadBuilders()
@@ -142,12 +142,12 @@ Public Module EdModule
         UnrW.SetRotGrid(True)
         UnrW.SetRotGrid(16, 16, 16)
         Backups.Init()
-        Backups.SetSettings(EdSettings.settings.GetBool("backups"), EdSettings.settings.GetProp("backups timeminutes", 5))
-        BrushBuilder.UseU95Syntax = EdSettings.settings.GetBool("compat u95")
+        Backups.SetSettings(EdSettings.Settings.GetBool("backups"), EdSettings.Settings.GetProp("backups timeminutes", 5))
+        BrushBuilder.UseU95Syntax = EdSettings.Settings.GetBool("compat u95")
 
         ' The match ignores case. Any other value, including empty, leaves the log window as it
         ' is.
-        Select Case EdSettings.settings.GetProp("startup log", "").ToLower()
+        Select Case EdSettings.Settings.GetProp("startup log", "").ToLower()
             Case "minimize"
                 UnDllLoader.Exec("APP MINIMIZE")
             Case "hide"
@@ -171,8 +171,8 @@ Public Module EdModule
 
         ' A map from the command line takes priority over reopening the last map.
         If mapWasLoaded = False Then
-            If EdSettings.settings.GetBool("startup lastmap") Then
-                mapName = EdSettings.settings.GetProp("startup lastmappath", "")
+            If EdSettings.Settings.GetBool("startup lastmap") Then
+                mapName = EdSettings.Settings.GetProp("startup lastmappath", "")
                 If mapName <> "" Then
                     If System.IO.File.Exists(mapName) = True Then
                         MapLoad(mapName)
@@ -196,7 +196,7 @@ Public Module EdModule
 
     Function GetTexBrMode() As ETexBrMode
         ' An empty or unrecognised setting falls back to Packages. This match is case-sensitive.
-        Select Case EdSettings.settings.GetProp("texbr", "")
+        Select Case EdSettings.Settings.GetProp("texbr", "")
             Case "families"
                 Return ETexBrMode.Families
             Case "sets"
@@ -222,13 +222,13 @@ Public Module EdModule
     ''' </summary>
     Function GetDiffDefProps(ByVal clas As UnClassTree.UnClass) As String
         Dim props As Generic.List(Of PropertiesWindow.ActorProperty)
-        props = PropertiesWindow.ParseProperties(UnDLLLoader.GetProp("Actor", "DefaultProperties Class=" & clas.Name))
+        props = PropertiesWindow.ParseProperties(UnDllLoader.GetProp("Actor", "DefaultProperties Class=" & clas.Name))
         If clas.Parent Is Nothing Then
             Return PropListToDefProps(props)
         End If
 
         Dim parentProps As Generic.List(Of PropertiesWindow.ActorProperty)
-        parentProps = PropertiesWindow.ParseProperties(UnDLLLoader.GetProp("Actor", "DefaultProperties Class=" & clas.Parent.Name))
+        parentProps = PropertiesWindow.ParseProperties(UnDllLoader.GetProp("Actor", "DefaultProperties Class=" & clas.Parent.Name))
 
         Dim diffProps As New Generic.List(Of PropertiesWindow.ActorProperty)
 
