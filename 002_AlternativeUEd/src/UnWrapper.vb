@@ -160,8 +160,7 @@ Public Class UnWrapper
     Public Function GetMeshes088() As String()
 
         Dim s As String = UnDllLoader.GetProp("Obj", "Query Type=Mesh")
-        Dim sSplitted() As String = s.Split(" "c)
-        Return sSplitted
+        Return s.Split(" "c)
 
     End Function
     '    NumAnimSeqs Name=XXX
