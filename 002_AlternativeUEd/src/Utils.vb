@@ -8,11 +8,9 @@ Friend Module Utils
     End Function
     Public Function StrToNum(ByVal str As String) As Double
         Dim out As Double = Nothing
-        Dim b As Boolean = False
         ' Failure gives NaN, which callers must test with Double.IsNaN because NaN never equals
         ' itself.
-        b = Double.TryParse(str, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, out)
-        If b Then
+        If Double.TryParse(str, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, out) Then
             Return out
         Else
             Return Double.NaN
