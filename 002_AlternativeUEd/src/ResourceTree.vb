@@ -12,19 +12,19 @@ Public Class ResourceTree
         While (i <= names.GetUpperBound(0))
             ' Each entry keeps only the text before its first "|".
             names(i) = names(i).Split(New Char() {"|"c})(0)
-            i = (i + 1)
+            i += 1
         End While
         Dim n As Integer = 0
         While (n <= names.GetUpperBound(0))
             Me.ListView1.Items.Add(names(n))
-            n = (n + 1)
+            n += 1
         End While
 
         Me.ListView1.EndUpdate()
     End Sub
 
     Private Sub cmbName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbName.SelectedIndexChanged
-        If (Not (Me.cmbName.SelectedIndex = -1)) Then
+        If Me.cmbName.SelectedIndex <> -1 Then
             Dim str As String = ""
             If (Me.cmbName.SelectedIndex = 0) Then
                 str = "Array Root"
