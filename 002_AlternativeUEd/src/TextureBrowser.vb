@@ -137,7 +137,7 @@ Public Class TextureBrowser
     End Sub
 
     Private Sub cmbPackage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPackage.SelectedIndexChanged
-        If EdModule.GetTexBrMode() < ETexBrMode.Packages Then
+        If EdModule.GetTexBrMode() <> ETexBrMode.Packages Then
             ' Families and Sets have no groups, so the scroll is reset here.
             ResetScrollBar()
             OpenOrUpdateBrowser()
